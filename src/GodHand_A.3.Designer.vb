@@ -1,0 +1,54 @@
+Partial Class GodHand_A
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents TaskBarMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 終了XToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ToolStripDropDownButton2 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripMenuItem21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Windowを最大化するToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Windowを最小化するWToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents デスクトップショートカットを作成DToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents カテゴリアイコン変更IToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents カテゴリBook１BToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BookMenu1 As System.Windows.Forms.ImageList
+    Friend WithEvents カテゴリブックAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents カテゴリブックCToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BookMenu2 As System.Windows.Forms.ImageList
+    Friend WithEvents BookMenu3 As System.Windows.Forms.ImageList
+    Friend WithEvents フォルダDToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BookMenu4 As System.Windows.Forms.ImageList
+    Friend WithEvents ドアEToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents へんな昆虫FToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BookMenu5 As System.Windows.Forms.ImageList
+    Friend WithEvents BookMenu6 As System.Windows.Forms.ImageList
+    Friend WithEvents ニコちゃんGToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BookMenu7 As System.Windows.Forms.ImageList
+    Friend WithEvents 地球HToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ＲＳＳIToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BookMenu8 As System.Windows.Forms.ImageList
+    Friend WithEvents レイヤJToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BookMenu9 As System.Windows.Forms.ImageList
+    Friend WithEvents BookMenu10 As System.Windows.Forms.ImageList
+    Friend WithEvents ショッピングカートKToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 豆電球LToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BookMenu11 As System.Windows.Forms.ImageList
+End Class

@@ -1,0 +1,1622 @@
+Option Explicit On
+
+Imports System.ComponentModel
+Imports System.IO.Path
+Imports System.Reflection.Assembly
+Imports System.Windows.Forms
+Imports System.IO
+Imports System.Net
+Public Class GodHand_K1
+
+
+    Private WithEvents _WebClient As New WebClient
+
+    Dim FirstFlg As Integer
+    Dim INETFILEPATH As String
+    Dim INETRIREKI As String
+    Dim AUCTIONINI As String
+    Dim INETTHUMBNAIL As String
+    Dim URL_PRINT As String
+    Dim CategoryErrMsg As String
+
+    Dim CateLoadCancelFlg As Boolean
+
+    Dim PictureCnt As Integer = 0
+    Dim PicGetFlg As Boolean = False
+
+    Private Sub SetDispCategory()
+
+        ToolStripLabel11.Text = GlobalKensakuPath
+        ToolStripLabel10.Text = GlobalKensakuName
+        ToolStripLabel9.Text = Mid(GlobalKensakuURL, 1, 85)
+
+        ToolStripLabel8.Text = "カテゴリ件数取得中....."
+        ToolStripLabel7.Text = "カテゴリページ数取得中....."
+        If InStr(GlobalKensakuURL, "search/auc?") = 0 Then
+            ToolStripLabel12.ForeColor = Color.Blue
+            ToolStripLabel12.Text = "取得モード - 【カテゴリ内の全商品を取得】"
+        Else
+            ToolStripLabel12.ForeColor = Color.Green
+            ToolStripLabel12.Text = "取得モード - 【指定された条件で商品を取得】"
+        End If
+    End Sub
+    Private Sub SetDispCategory_Add()
+        ToolStripLabel9.Text = Mid(GlobalKensakuURL, 1, 85)
+    End Sub
+
+    Private Sub GodHand_K1_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+        Timer1.Start()
+    End Sub
+    Private Sub MainCategoryDownloadProc(ByVal CateDownURL As String, ByVal SyohinCnt As String)
+
+        On Error Resume Next
+
+        Dim PicCountReset As Boolean
+        Dim BufLine As String
+        Dim FileNum As Integer
+        Dim SyosaiNum As Integer
+        Dim JpgFileName As String
+        Dim JpgFileName2 As String
+        Dim StartsPos As Integer
+
+        Dim POS As String
+        Dim HANBETU_STRING As String
+        Dim IKO_FLG As Integer
+
+        Dim LogKen As String
+        Dim LogSyo As String
+
+        If InStr(GlobalKensakuURL, "search/auc?p") = 0 Then
+            LogKen = "LogKen_Data"
+            LogSyo = "LogSyo_Data"
+        Else
+            LogKen = "LogKen_J_Data"
+            LogSyo = "LogSyo_J_Data"
+        End If
+
+        PicCountReset = True
+        FileNum = FreeFile()
+        SyosaiNum = FreeFile()
+        StartsPos = 0
+        ProgressBar2.Maximum = GlobalSyouhinCnt
+        ProgressBar2.Value = StartsPos
+        ToolStripLabel8.Text = "[" & SyohinCnt & "]件中[" & 1 & "]件目 取得中"
+
+        Dim ii As Integer
+        Dim AucID As String
+        Dim Chiiki As String
+        Dim SyouhinCntNum As Integer
+        Dim Tobira1 As String
+        Dim StartDate As String
+        Dim Susupe8 As String
+        Dim Tobira2 As String
+        Dim Susupe1 As String
+        Dim Susupe2 As String
+        Dim HyoukaSeigen As String
+        Dim Susupe6 As String
+        Dim Susupe7 As String
+        Dim Susupe3 As String
+        Dim Susupe5 As String
+        Dim EndDate As String
+        Dim Susupe4 As String
+        Dim AucTitle As String
+        Dim ListCnt As Integer
+        Dim ITEM_LIST_MOGO As String
+        Dim strURL As String
+        Dim objEncode As System.Text.Encoding
+        Dim objStreamReader As System.IO.StreamReader
+        Dim objStream As System.IO.Stream
+        Dim objWebReq As System.Net.HttpWebRequest
+        Dim objWebRes As System.Net.HttpWebResponse
+        Dim wc As System.Net.WebClient
+        Dim wi As Integer
+
+
+        FileOpen(4, INETTHUMBNAIL, OpenMode.Append)
+
+        FileOpen(3, INETFILEPATH & LogKen & "_Load.dat", OpenMode.Input)
+        While EOF(3) = False
+
+            BufLine = LineInput(3)
+
+
+            strURL = BufLine
+            IKO_FLG = -1
+
+            If IKO_FLG < 0 Then
+
+                objWebReq = HttpWebRequest.Create(BufLine)
+                objWebRes = objWebReq.GetResponse()
+                objEncode = System.Text.Encoding.GetEncoding("euc-jp")
+                objStream = objWebRes.GetResponseStream()
+                objStreamReader = New System.IO.StreamReader(objStream, objEncode)
+                ITEM_LIST_MOGO = objStreamReader.ReadToEnd
+
+                FileOpen(1, INETFILEPATH & LogSyo & ".dat", OpenMode.Output)
+                PrintLine(1, ITEM_LIST_MOGO)
+                FileClose(1)
+                objStreamReader.Close()
+
+            End If
+            If CateLoadCancelFlg = False Then
+                FileClose(3)
+                FileClose(4)
+                Exit Sub
+            End If
+
+            AucTitle = ""
+            Susupe4 = ""
+            Tobira1 = ""
+            AucID = ""
+            SyouhinCntNum = 0
+            Tobira2 = ""
+            Susupe1 = ""
+            Susupe2 = ""
+            POS = ""
+            Susupe3 = ""
+            Susupe5 = ""
+            Susupe7 = ""
+            Susupe8 = ""
+            Susupe6 = ""
+            Chiiki = ""
+            StartDate = ""
+            EndDate = ""
+            HyoukaSeigen = ""
+            JpgFileName2 = ""
+            HANBETU_STRING = ""
+
+            HyoukaSeigen = "なし"
+            '/////////詳細ページロード
+            FileOpen(FileNum, INETFILEPATH & LogSyo & ".dat", OpenMode.Input)
+            While EOF(FileNum) = False
+
+                BufLine = LineInput(FileNum)
+                '商品名
+                If InStr(BufLine, "<title>") > 0 Or InStr(BufLine, "<TR><TD><FONT SIZE=""+1"" COLOR=""000000""><B>") > 0 Or InStr(BufLine, "<TR><TD><FONT SIZE=""+1"" COLOR=") > 0 And InStr(BufLine, "</B></FONT>") > 0 Then
+
+                    If InStr(BufLine, "</title>") > 0 Then
+                        AucTitle = Mid(BufLine, InStr(BufLine, "-") + 2)
+                        AucTitle = Mid(AucTitle, 1, InStr(AucTitle, "</title>") - 1)
+                    Else
+                        AucTitle = Mid(BufLine, InStr(BufLine, "<B>") + 3)
+                        AucTitle = Mid(AucTitle, 1, InStr(AucTitle, "</B>") - 1)
+                    End If
+
+                End If
+
+                If InStr(BufLine, "<TR><TD><FONT SIZE=""+1"" COLOR=""000000""><B>") > 0 Then
+                    If AucTitle <> "" Then
+
+                        AucTitle = Mid(BufLine, InStr(BufLine, "<B>") + 3)
+                        AucTitle = Mid(AucTitle, 1, InStr(AucTitle, "</B>") - 1)
+
+                    End If
+                End If
+
+                '出品者
+                If InStr(BufLine, "http://openuser.auctions.yahoo.co.jp/jp/user/") > 0 And InStr(BufLine, "出品者のその他のオークション") = 0 And InStr(BufLine, "<B>Copyright(C)") = 0 Then
+                    If Susupe4 = "" Then
+                        If InStr(BufLine, "userID=") > 0 Then
+                            Susupe4 = Mid(BufLine, InStr(BufLine, ">") + 1)
+                            BufLine = Mid(BufLine, InStr(BufLine, ">") + 1)
+                            Susupe4 = Mid(Susupe4, 1, InStr(Susupe4, "</A>") - 1)
+                            BufLine = Mid(BufLine, InStr(BufLine, "userID=" & Susupe4))
+                            Tobira1 = Mid(BufLine, InStr(BufLine, ">") + 1)
+                            Tobira1 = Mid(Tobira1, 1, InStr(Tobira1, "</A>") - 1)
+                        End If
+                    End If
+                End If
+
+                '支払い方法
+                If InStr(BufLine, "支払い方法") > 0 Then
+                    SyouhinCntNum = 0
+                    Do
+                        Tobira2 = "×"
+                        If InStr(BufLine, "発送方法") > 0 Then
+                            Exit Do
+                        End If
+                        If InStr(BufLine, "・Yahoo!かんたん決済") > 0 Then
+                            Tobira2 = "○"
+                            Exit Do
+                        End If
+                        If BufLine <> "" Then
+                            BufLine = LineInput(FileNum)
+                        End If
+                        SyouhinCntNum += 1
+                        If SyouhinCntNum > 50 Then
+                            Exit Do
+                        End If
+                    Loop
+
+                End If
+
+                '現在の価格
+                If InStr(BufLine, "現在の価格：") > 0 Then
+                    Susupe1 = Mid(BufLine, InStr(BufLine, "<B>") + 3)
+                    Susupe1 = Mid(Susupe1, 1, InStr(Susupe1, "</B>") - 1)
+                    Susupe1 = Trim(Mid(Susupe1, 1, InStr(Susupe1, "円") - 1))
+                End If
+
+                '残り時間
+                If InStr(BufLine, "残り時間：") > 0 Then
+
+                    BufLine = LineInput(FileNum)
+                    If InStr(BufLine, "<font color=""red"">") = 0 Then
+                        Susupe2 = BufLine
+                    Else
+                        Susupe2 = Mid(BufLine, InStr(BufLine, "red") + 5)
+                        Susupe2 = Mid(Susupe2, 1, InStr(Susupe2, "</font>") - 1)
+                    End If
+                    If InStr(Susupe2, " ") > 0 Then
+                        POS = Mid(Susupe2, 1, InStr(Susupe2, " ") - 1)
+                        POS = POS & Mid(Susupe2, InStr(Susupe2, " ") + 1)
+                        Susupe2 = POS
+                    End If
+
+                End If
+                '最高額入札者
+                If InStr(BufLine, "最高額入札者：") > 0 Then
+
+                    BufLine = LineInput(FileNum)
+                    BufLine = LineInput(FileNum)
+
+                    If BufLine <> "なし" Then
+                        Susupe3 = Mid(BufLine, InStr(BufLine, ">") + 1)
+                        Susupe3 = Trim(Mid(Susupe3, 1, InStr(Susupe3, "</") - 1))
+                    Else
+                        Susupe3 = ""
+                    End If
+
+                End If
+
+
+                '数量
+                If InStr(BufLine, "数量：") > 0 Then
+
+                    Susupe5 = Mid(BufLine, InStr(BufLine, "</FONT></TD><TD><FONT COLOR=""#000000"">") + 38)
+                    Susupe5 = Trim(Mid(Susupe5, 1, InStr(Susupe5, "</FONT") - 1))
+                    If InStr(Susupe5, "COLOR=") > 0 Then
+                        Susupe5 = Mid(Susupe5, InStr(Susupe5, "COLOR="))
+                        Susupe5 = Trim(Mid(Susupe5, InStr(Susupe5, ">") + 1))
+                    End If
+
+                End If
+
+
+                '入札件数
+                If InStr(BufLine, "入札件数：") > 0 Then
+
+                    Susupe7 = Mid(BufLine, InStr(BufLine, "<SMALL>") - 10)
+                    Susupe7 = Mid(Susupe7, InStr(Susupe7, ">") + 1)
+                    Susupe7 = Trim(Mid(Susupe7, 1, InStr(Susupe7, "<") - 1))
+
+                End If
+
+                '開始価格
+                If InStr(BufLine, "開始価格：") > 0 Then
+
+                    Susupe8 = Mid(BufLine, InStr(BufLine, "円") - 15)
+                    Susupe8 = Mid(Susupe8, InStr(Susupe8, ">") + 1)
+                    Susupe8 = Mid(Susupe8, 1, InStr(Susupe8, "<") - 1)
+                    Susupe8 = Trim(Mid(Susupe8, 1, InStr(Susupe8, "円") - 1))
+
+
+                End If
+
+
+                '入札単位
+                If InStr(BufLine, "入札単位：") > 0 Then
+
+                    Susupe6 = Mid(BufLine, InStr(BufLine, "円") - 20, 25)
+                    Susupe6 = Mid(Susupe6, InStr(Susupe6, ">") + 1)
+                    Susupe6 = Mid(Susupe6, 1, InStr(Susupe6, "<") - 1)
+                    Susupe6 = Trim(Mid(Susupe6, 1, InStr(Susupe6, "円") - 1))
+
+
+                End If
+
+
+                '出品地域
+                If InStr(BufLine, "出品地域：") > 0 Then
+                    BufLine = LineInput(FileNum)
+                    Chiiki = Trim(BufLine)
+                End If
+
+
+                '開始日時
+                If InStr(BufLine, "開始日時：") > 0 Then
+                    StartDate = Mid(BufLine, InStr(BufLine, "月") - 5)
+                    StartDate = Mid(StartDate, InStr(StartDate, ">") + 1)
+                    StartDate = Trim(Mid(StartDate, 1, InStr(StartDate, "<") - 1))
+                End If
+                '終了日時
+                If InStr(BufLine, "終了日時：") > 0 Then
+                    EndDate = Mid(BufLine, InStr(BufLine, "月") - 5)
+                    EndDate = Trim(Mid(EndDate, InStr(EndDate, ">") + 1))
+                End If
+
+
+                'オークションID
+                If InStr(BufLine, "オークションID：") > 0 Then
+                    BufLine = LineInput(FileNum)
+                    AucID = Trim(BufLine)
+                End If
+
+                '入札者評価制限
+                If InStr(BufLine, "入札者評価制限") > 0 Then
+                    HyoukaSeigen = "あり"
+                End If
+
+
+                '商品画像
+                If InStr(BufLine, "<CENTER><IMG SRC=""http://") > 0 And InStr(BufLine, ".yahoo.co.jp/users/") > 0 And InStr(BufLine, ".jpg") > 0 Then
+
+                    If JpgFileName2 = "" Then
+
+                        JpgFileName2 = Mid(BufLine, InStr(BufLine, "http://"))
+                        JpgFileName2 = Mid(JpgFileName2, 1, InStr(JpgFileName2, ".jpg") + 3)
+
+                    End If
+
+                End If
+
+
+            End While
+            FileClose(FileNum)
+
+            ListCnt = GodHand_A.ListView1.Items.Count()
+
+            If ListCnt >= 1 Then
+
+                For ii = 0 To ListCnt - 1
+                    If ListCnt >= 1 Then
+                        If AucID = GodHand_A.ListView1.Items(ii).SubItems(1).Text() Then
+                            GoTo AucIDMatch
+                        End If
+                    End If
+                Next ii
+            End If
+
+            JpgFileName = "None"
+
+            If ImgIndication <> "0" Then
+
+
+                PicGetFlg = False
+
+                If JpgFileName2 <> "" Then
+
+                    wc = New System.Net.WebClient()
+
+                    If IsPlainFileName(AucID) Then
+                        JpgFileName = AucID
+                        If Not System.IO.File.Exists(INETFILEPATH & JpgFileName & ".jpg") Then
+
+                            If DownLoadType = "0" Then
+                                wc.DownloadFile(JpgFileName2, INETFILEPATH & JpgFileName & ".jpg")
+                                wc.Dispose()
+                            Else
+                                Call ItemPicDownloadProc(JpgFileName2, INETFILEPATH & JpgFileName & ".jpg")
+                            End If
+
+                        Else
+                            JpgFileName = JpgFileName & "_2"
+                            For wi = 0 To 100
+                                If System.IO.File.Exists(INETFILEPATH & JpgFileName & ".jpg") Then
+                                    JpgFileName = JpgFileName & "2"
+                                Else
+                                    Exit For
+                                End If
+                            Next wi
+
+                            If DownLoadType = "0" Then
+                                wc.DownloadFile(JpgFileName2, INETFILEPATH & JpgFileName & ".jpg")
+                                wc.Dispose()
+                            Else
+                                Call ItemPicDownloadProc(JpgFileName2, INETFILEPATH & JpgFileName & ".jpg")
+                            End If
+                        End If
+                    Else
+                        If Not System.IO.File.Exists(INETFILEPATH & "None.jpg") Then
+                            FileCopy(INETRIREKI & "dat\None.jpg", INETFILEPATH & "None.jpg")
+                        End If
+                    End If
+
+                Else
+                    If Not System.IO.File.Exists(INETFILEPATH & "None.jpg") Then
+                        FileCopy(INETRIREKI & "dat\None.jpg", INETFILEPATH & "None.jpg")
+                    End If
+                End If
+            Else
+                If IsPlainFileName(AucID) And JpgFileName2 <> "" Then
+                    JpgFileName = AucID
+                    If Not System.IO.File.Exists(INETFILEPATH & JpgFileName & ".jpg") Then
+                        Call ItemPicDownloadProc(JpgFileName2, INETFILEPATH & JpgFileName & ".jpg")
+                    End If
+                Else
+                    If Not System.IO.File.Exists(INETFILEPATH & "None.jpg") Then
+                        FileCopy(INETRIREKI & "dat\None.jpg", INETFILEPATH & "None.jpg")
+                    End If
+                End If
+            End If
+
+            'サムネイル一覧の出力
+            If JpgFileName2 <> "" Then
+
+
+                HANBETU_STRING = ""
+                HANBETU_STRING = HANBETU_STRING & "<a href=" & strURL
+                HANBETU_STRING = HANBETU_STRING & " target=""_blank"" title=""価格:\" & Susupe1
+                HANBETU_STRING = HANBETU_STRING & "　入札:" & Susupe7 & "件　残り:" & Susupe2 & """>"
+                HANBETU_STRING = HANBETU_STRING & "<img src=" & JpgFileName2 & " WIDTH=130 HEIGHT=120 BORDER=0></a>"
+
+                PrintLine(4, HANBETU_STRING)
+            End If
+
+            With GodHand_A.ListView1
+
+                If ImgIndication <> "0" Then
+
+                    If DownLoadType = "0" Then
+                        Call OnTimeGetPictureProc(JpgFileName)
+                    End If
+                End If
+                .Items.Add("", 0)
+
+                If DrowGrdRevers = "1" Then ' リバースする時
+                    If PicCountReset = True Then
+                        RGBCutData = Trim(ListReversColRGB)
+                        RGBColorR = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
+                        RGBCutData = Mid(RGBCutData, InStr(RGBCutData, ",") + 1)
+                        RGBColorG = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
+                        RGBCutData = Mid(RGBCutData, InStr(RGBCutData, ",") + 1)
+                        RGBColorB = Trim(RGBCutData)
+                        .Items.Item(ListCnt).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
+                        RGBCutData = ""
+                        PicCountReset = False
+                    Else
+                        RGBCutData = Trim(ListBackColorRGB)
+                        RGBColorR = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
+                        RGBCutData = Mid(RGBCutData, InStr(RGBCutData, ",") + 1)
+                        RGBColorG = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
+                        RGBCutData = Mid(RGBCutData, InStr(RGBCutData, ",") + 1)
+                        RGBColorB = Trim(RGBCutData)
+                        .Items.Item(ListCnt).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
+                        RGBCutData = ""
+                        PicCountReset = True
+                    End If
+                End If
+
+                If ImgIndication <> "0" Then
+                    If DownLoadType = "0" Then
+                        .Items.Item(ListCnt).ImageKey = CStr(PictureCnt - 1)
+                    End If
+                End If
+
+                .Items.Item(ListCnt).SubItems.Add(AucID)
+                .Items.Item(ListCnt).SubItems.Add(AucTitle)
+                .Items.Item(ListCnt).SubItems.Add(Susupe1)
+                .Items.Item(ListCnt).SubItems.Add(Susupe6)
+                .Items.Item(ListCnt).SubItems.Add(Susupe8)
+                .Items.Item(ListCnt).SubItems.Add(Susupe2)
+                .Items.Item(ListCnt).SubItems.Add(Susupe7)
+                .Items.Item(ListCnt).SubItems.Add(Susupe3)
+                .Items.Item(ListCnt).SubItems.Add(Tobira2)
+                .Items.Item(ListCnt).SubItems.Add(StartDate)
+                .Items.Item(ListCnt).SubItems.Add(EndDate)
+                .Items.Item(ListCnt).SubItems.Add(Susupe5)
+                .Items.Item(ListCnt).SubItems.Add(Susupe4 & "(" & Tobira1 & ")")
+                .Items.Item(ListCnt).SubItems.Add(Chiiki)
+                .Items.Item(ListCnt).SubItems.Add(HyoukaSeigen)
+                .Items.Item(ListCnt).SubItems.Add(strURL)
+
+                My.Application.DoEvents()
+
+            End With
+
+
+AucIDMatch:
+            JpgFileName2 = ""
+            AucID = ""
+
+            Call SetListViewColor()
+
+            StartsPos += 1
+            ProgressBar2.Value = StartsPos
+            ToolStripLabel8.Text = "[" & SyohinCnt & "]件中[" & StartsPos & "]件目 取得中"
+
+            If EditionMode = 0 Then
+                If GodHand_A.ListView1.Items.Count >= "100" Then
+                    CateLoadCancelFlg = False
+                    FileClose(3)
+                    FileClose(4)
+
+                    GodHand_E.Label1.Text = "FreeEditionの最大検索数は１００件です"
+                    GodHand_E.ShowDialog()
+                    GodHand_E.Dispose()
+                    Exit Sub
+                End If
+            End If
+
+            If EditionMode = 1 Then
+                If GodHand_A.ListView1.Items.Count >= "500" Then
+                    CateLoadCancelFlg = False
+                    FileClose(3)
+                    FileClose(4)
+
+                    GodHand_E.Label1.Text = "StandardEditionの最大検索数は５００件です"
+                    GodHand_E.ShowDialog()
+                    GodHand_E.Dispose()
+                    Exit Sub
+                End If
+            End If
+
+            If CateLoadCancelFlg = False Then
+                FileClose(3)
+                FileClose(4)
+                Exit Sub
+            End If
+
+        End While
+
+        FileClose(3)
+        FileClose(4)
+        If Err.Number <> 0 Then
+            Err.Clear()
+            CateLoadCancelFlg = True
+            FileClose(3)
+            FileClose(4)
+            Exit Sub
+        End If
+
+
+    End Sub
+
+
+    Private Sub MainCategoryDownloadProc2(ByVal CateDownURL As String, ByVal SyohinCnt As String)
+
+        On Error Resume Next
+
+        Dim PicCountReset As Boolean
+        Dim BufLine As String
+        Dim FileNum As Integer
+        Dim SyosaiNum As Integer
+        Dim StartsPos As Integer
+
+        Dim HANBETU_STRING As String
+
+        Dim DoumeiHantei As String
+
+        Dim LogKen As String
+        Dim LogSyo As String
+
+        If InStr(GlobalKensakuURL, "search/auc?p") = 0 Then
+            LogKen = "LogKen_Data"
+            LogSyo = "LogSyo_Data"
+        Else
+            LogKen = "LogKen_J_Data"
+            LogSyo = "LogSyo_J_Data"
+        End If
+
+        PicCountReset = True
+        FileNum = FreeFile()
+        SyosaiNum = FreeFile()
+        StartsPos = 0
+        ProgressBar2.Maximum = GlobalSyouhinCnt
+        ProgressBar2.Value = StartsPos
+        ToolStripLabel8.Text = "[" & SyohinCnt & "]件中[" & 1 & "]件目 取得中"
+
+        Dim JapanTime As String
+        Dim JapanSize As String
+
+        Dim AucID As String
+        Dim AucTitle As String
+        Dim SellerID As String
+        Dim SyouhinCntNum As Integer
+        Dim ListCnt As Integer
+        Dim Tekkai As String
+
+        Dim ImgURL As String
+
+
+        FileOpen(4, INETTHUMBNAIL, OpenMode.Append)
+
+
+        FileOpen(3, INETFILEPATH & LogKen & "_Load.dat", OpenMode.Input)
+        While EOF(3) = False
+
+            BufLine = LineInput(3)
+            DoumeiHantei = BufLine
+
+
+            If CateLoadCancelFlg = False Then
+                FileClose(3)
+                FileClose(4)
+                Exit Sub
+            End If
+
+            AucTitle = ""
+            SellerID = ""
+            AucID = ""
+            SyouhinCntNum = 0
+            JapanSize = ""
+            JapanTime = ""
+            Tekkai = ""
+            ImgURL = ""
+            HANBETU_STRING = ""
+
+            '/////////一覧ページロード
+            FileOpen(FileNum, INETFILEPATH & LogKen & ".dat", OpenMode.Input)
+            While EOF(FileNum) = False
+
+                BufLine = LineInput(FileNum)
+
+                If InStr(BufLine, DoumeiHantei) > 0 And InStr(BufLine, "<td ALIGN=") > 0 Then
+
+
+                    While BufLine <> "</tr>"
+
+                        AucID = Trim(Mid(DoumeiHantei, InStr(DoumeiHantei, "/auction/") + 9))
+                        If InStr(BufLine, DoumeiHantei) > 0 Then
+                            AucTitle = Mid(BufLine, InStr(BufLine, AucID))
+                            AucTitle = Mid(AucTitle, InStr(AucTitle, ">") + 1)
+                            AucTitle = Mid(AucTitle, 1, InStr(AucTitle, "<") - 1)
+                        End If
+
+
+                        '入札件数
+                        If InStr(BufLine, "<td ALIGN=""center"" nowrap>") > 0 Then
+                            Tekkai = Mid(BufLine, InStr(BufLine, ">") + 1)
+                            If Mid(Tekkai, 1, 1) = "-" Then
+                                Tekkai = "0"
+                            Else
+                                Tekkai = Mid(Tekkai, InStr(Tekkai, "<b>") + 3)
+                                Tekkai = Mid(Tekkai, InStr(Tekkai, ">") + 1)
+                                Tekkai = Mid(Tekkai, 1, InStr(Tekkai, "<") - 1)
+                            End If
+                        End If
+
+
+                        '価格
+                        If InStr(BufLine, "円</") > 0 Then
+                            JapanSize = Mid(BufLine, InStr(BufLine, "<b>") + 3)
+                            JapanSize = Trim(Mid(JapanSize, 1, InStr(JapanSize, "円") - 1))
+                        End If
+
+                        '残り時間
+                        If InStr(BufLine, "日</") > 0 Then
+                            JapanTime = Mid(BufLine, InStr(BufLine, "日") - 4)
+                            JapanTime = Mid(JapanTime, InStr(JapanTime, ">") + 1)
+                            JapanTime = Trim(Mid(JapanTime, 1, InStr(JapanTime, "日")))
+                        End If
+
+                        If InStr(BufLine, "時間</") > 0 Then
+                            JapanTime = Mid(BufLine, InStr(BufLine, "時間") - 5)
+                            JapanTime = Mid(JapanTime, InStr(JapanTime, ">") + 1)
+                            JapanTime = Trim(Mid(JapanTime, 1, InStr(JapanTime, "時間") + 1))
+                        End If
+
+                        If InStr(BufLine, "分</") > 0 Then
+                            JapanTime = Mid(BufLine, InStr(BufLine, "分") - 4)
+                            JapanTime = Mid(JapanTime, InStr(JapanTime, ">") + 1)
+                            JapanTime = Trim(Mid(JapanTime, 1, InStr(JapanTime, "分")))
+                        End If
+
+                        BufLine = LineInput(FileNum)
+
+                    End While
+
+
+                    While InStr(BufLine, "<img src=") <= 0
+                        BufLine = LineInput(FileNum)
+                    End While
+                    ImgURL = Mid(BufLine, InStr(BufLine, "<img src=") + 10)
+                    ImgURL = Mid(ImgURL, 1, InStr(ImgURL, ".jpg") + 3)
+
+                    While InStr(BufLine, "出品者") <= 0
+                        BufLine = LineInput(FileNum)
+                    End While
+
+
+                    SellerID = Mid(BufLine, InStr(BufLine, ">") + 1)
+                    SellerID = Mid(SellerID, 1, InStr(SellerID, "<") - 1)
+
+                    ListCnt = GodHand_A.ListView1.Items.Count()
+
+                    If ImgURL <> "" Then
+                        HANBETU_STRING = ""
+                        HANBETU_STRING = "<a href=" & DoumeiHantei
+                        HANBETU_STRING = HANBETU_STRING & " target=""_blank"" title=""価格:\" & JapanSize
+                        HANBETU_STRING = HANBETU_STRING & "　入札:" & Tekkai & "件　残り:" & JapanTime & """>"
+                        HANBETU_STRING = HANBETU_STRING & "<img src=" & ImgURL & " WIDTH=130 HEIGHT=120 BORDER=0></a>"
+
+                        PrintLine(4, HANBETU_STRING)
+                    End If
+
+                    With GodHand_A.ListView1
+
+                        .Items.Add("", 0)
+
+                        If DrowGrdRevers = "1" Then ' リバースする時
+                            If PicCountReset = True Then
+                                RGBCutData = Trim(ListReversColRGB)
+                                RGBColorR = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
+                                RGBCutData = Mid(RGBCutData, InStr(RGBCutData, ",") + 1)
+                                RGBColorG = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
+                                RGBCutData = Mid(RGBCutData, InStr(RGBCutData, ",") + 1)
+                                RGBColorB = Trim(RGBCutData)
+                                .Items.Item(ListCnt).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
+                                RGBCutData = ""
+                                PicCountReset = False
+                            Else
+                                RGBCutData = Trim(ListBackColorRGB)
+                                RGBColorR = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
+                                RGBCutData = Mid(RGBCutData, InStr(RGBCutData, ",") + 1)
+                                RGBColorG = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
+                                RGBCutData = Mid(RGBCutData, InStr(RGBCutData, ",") + 1)
+                                RGBColorB = Trim(RGBCutData)
+                                .Items.Item(ListCnt).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
+                                RGBCutData = ""
+                                PicCountReset = True
+                            End If
+                        End If
+
+                        .Items.Item(ListCnt).SubItems.Add(AucID)
+                        .Items.Item(ListCnt).SubItems.Add(AucTitle)
+                        .Items.Item(ListCnt).SubItems.Add(JapanSize)
+                        .Items.Item(ListCnt).SubItems.Add("")
+                        .Items.Item(ListCnt).SubItems.Add("")
+                        .Items.Item(ListCnt).SubItems.Add(JapanTime)
+                        .Items.Item(ListCnt).SubItems.Add(Tekkai)
+                        .Items.Item(ListCnt).SubItems.Add("")
+                        .Items.Item(ListCnt).SubItems.Add("")
+                        .Items.Item(ListCnt).SubItems.Add("")
+                        .Items.Item(ListCnt).SubItems.Add("")
+                        .Items.Item(ListCnt).SubItems.Add("")
+                        .Items.Item(ListCnt).SubItems.Add(SellerID)
+                        .Items.Item(ListCnt).SubItems.Add("")
+                        .Items.Item(ListCnt).SubItems.Add(ImgURL)
+                        .Items.Item(ListCnt).SubItems.Add(DoumeiHantei)
+
+                        My.Application.DoEvents()
+
+                    End With
+
+                    ImgURL = ""
+                    AucID = ""
+
+                    Call SetListViewColor()
+
+                    StartsPos += 1
+                    ProgressBar2.Value = StartsPos
+                    ToolStripLabel8.Text = "[" & SyohinCnt & "]件中[" & StartsPos & "]件目 取得中"
+
+                    If SyohinCnt < StartsPos Then
+                        FileClose(FileNum)
+                        FileClose(3)
+                        FileClose(4)
+                        Exit Sub
+                    End If
+
+                    If EditionMode = 0 Then
+                        If GodHand_A.ListView1.Items.Count >= "100" Then
+                            CateLoadCancelFlg = False
+                            FileClose(FileNum)
+                            FileClose(3)
+                            FileClose(4)
+
+                            GodHand_E.Label1.Text = "FreeEditionの最大検索数は１００件です"
+                            GodHand_E.ShowDialog()
+                            GodHand_E.Dispose()
+                            Exit Sub
+                        End If
+                    End If
+
+                    If EditionMode = 1 Then
+                        If GodHand_A.ListView1.Items.Count >= "500" Then
+                            CateLoadCancelFlg = False
+                            FileClose(FileNum)
+                            FileClose(3)
+                            FileClose(4)
+
+                            GodHand_E.Label1.Text = "StandardEditionの最大検索数は５００件です"
+                            GodHand_E.ShowDialog()
+                            GodHand_E.Dispose()
+                            Exit Sub
+                        End If
+                    End If
+
+                    If CateLoadCancelFlg = False Then
+                        FileClose(FileNum)
+                        FileClose(3)
+                        FileClose(4)
+                        Exit Sub
+                    End If
+
+                End If
+            End While
+            FileClose(FileNum)
+
+            If CateLoadCancelFlg = False Then
+                FileClose(3)
+                FileClose(4)
+                Exit Sub
+            End If
+
+
+        End While
+
+        FileClose(3)
+        FileClose(4)
+
+        If Err.Number <> 0 Then
+            Err.Clear()
+            CateLoadCancelFlg = True
+            FileClose(3)
+            FileClose(4)
+            Exit Sub
+        End If
+
+    End Sub
+
+
+    Private Sub ItemPicDownloadProc(ByVal DownURL As String, ByVal jpgName As String)
+        Dim FileDLrl As String
+        Dim SaveFile As String
+        Dim uri As Uri
+        Dim downloadClient As System.Net.WebClient = Nothing
+
+        FileDLrl = DownURL
+
+        SaveFile = jpgName
+        uri = New Uri(FileDLrl)
+
+        If downloadClient Is Nothing Then
+            downloadClient = New System.Net.WebClient()
+            AddHandler downloadClient.DownloadProgressChanged, AddressOf downloadClient_DownloadProgressChanged
+            AddHandler downloadClient.DownloadFileCompleted, AddressOf downloadClient_DownloadFileCompleted
+        End If
+
+        downloadClient.DownloadFileAsync(uri, SaveFile)
+
+    End Sub
+
+    'DownloadProgressChangedイベントハンドラ
+    'ダウンロードの進行状況が変わったときに発生する
+    Private Sub downloadClient_DownloadProgressChanged(ByVal sender As Object, ByVal e As  _
+                                                       System.Net.DownloadProgressChangedEventArgs)
+        ToolStripLabel9.Text = e.ProgressPercentage.ToString() & "% (" & e.BytesReceived.ToString() & _
+                           "byte 中 " & e.TotalBytesToReceive.ToString() & "byte) ダウンロードが終了しました。"
+
+    End Sub
+
+    'DownloadFileCompletedイベントハンドラ
+    'ダウンロードが完了したときに発生する
+    Private Sub downloadClient_DownloadFileCompleted(ByVal sender As Object, ByVal e As _
+                                                    System.ComponentModel.AsyncCompletedEventArgs)
+
+        If e.Error IsNot Nothing Then
+            ToolStripLabel9.Text = "エラー:" & e.Error.Message
+        ElseIf e.Cancelled Then
+            ToolStripLabel9.Text = "キャンセルされました。"
+        Else
+            ToolStripLabel9.Text = "ダウンロードが完了しました。"
+
+
+            PicGetFlg = True
+
+
+        End If
+
+    End Sub
+
+
+    Private Function createThumbnail(ByVal image As Image, ByVal w As Integer, ByVal h As Integer) As Image
+        Dim canvas As New Bitmap(w, h)
+        Dim g As Graphics = Graphics.FromImage(canvas)
+
+        g.FillRectangle(New SolidBrush(Color.White), 0, 0, w, h)
+
+        Dim vRatio As Double = CDbl(w) / CDbl(image.Width)
+        Dim hRatio As Double = CDbl(h) / CDbl(image.Height)
+        Dim Ratio As Double = Math.Min(vRatio, hRatio)
+
+        Dim width2 As Integer = CInt(image.Width * Ratio)
+        Dim height As Integer = CInt(image.Height * Ratio)
+
+        g.DrawImage(image, (w - width2) \ 2, (h - height) \ 2, width2, height)
+        g.Dispose()
+
+        Return canvas
+
+    End Function
+
+    Private Function IsPlainFileName(ByVal name As String) As Boolean
+        Return name <> "" AndAlso name <> "." AndAlso name <> ".." AndAlso _
+            name.IndexOfAny(System.IO.Path.GetInvalidFileNameChars()) < 0
+    End Function
+
+    Private Sub FirstCategoryDownload()
+        On Error Resume Next
+
+        Dim LogKen As String
+        Dim LogSyo As String
+        Dim ITEM_LIST_TEXT As String
+        Dim ParamString As String
+        Dim r As Integer
+
+
+        Dim TitleURL As String
+        Dim ShouhinCount As Integer
+        Dim NextPageStart As String
+        Dim NextPageEnd As String
+        Dim objEncode As System.Text.Encoding
+        Dim objStreamReader As System.IO.StreamReader
+        Dim objStream As System.IO.Stream
+        Dim objWebReq As System.Net.HttpWebRequest
+        Dim objWebRes As System.Net.HttpWebResponse
+
+        If InStr(GlobalKensakuURL, "search/auc?p") = 0 Then
+            LogKen = "LogKen_Data"
+            LogSyo = "LogSyo_Data"
+        Else
+            LogKen = "LogKen_J_Data"
+            LogSyo = "LogSyo_J_Data"
+        End If
+
+        GodHand_A.ToolStripStatusLabel1.Text = GlobalKensakuURL & " 読込中.........."
+        GodHand_A.ToolStripStatusLabel1.Image = My.Resources.ftp_connect_b
+
+        If InStr(GlobalKensakuURL, "?") = 0 Then
+            Select Case SearchModeType
+                Case "0"
+                Case "1"
+                    GlobalKensakuURL = GlobalKensakuURL & "?alocale=0jp&apg=1&s1=end&o1=a&mode=2"
+                Case "2"
+                    GlobalKensakuURL = GlobalKensakuURL & "?alocale=0jp&apg=1&s1=end&o1=d&mode=2"
+                Case "3"
+                    GlobalKensakuURL = GlobalKensakuURL & "?alocale=0jp&apg=1&s1=cbids&o1=a&mode=2"
+                Case "4"
+                    GlobalKensakuURL = GlobalKensakuURL & "?alocale=0jp&apg=1&s1=cbids&o1=d&mode=2"
+                Case "5"
+                    GlobalKensakuURL = GlobalKensakuURL & "?alocale=0jp&apg=1&s1=bids&o1=d&mode=2"
+                Case "6"
+                    GlobalKensakuURL = GlobalKensakuURL & "?alocale=0jp&apg=1&s1=bids&o1=a&mode=2"
+            End Select
+
+        ElseIf InStr(GlobalKensakuURL, "&s1=") = 0 And InStr(GlobalKensakuURL, "&o1=") = 0 And InStr(GlobalKensakuURL, "&mode=") = 0 Then
+            Select Case SearchModeType
+                Case "0"
+                Case "1"
+                    GlobalKensakuURL = GlobalKensakuURL & "&s1=end&o1=a&mode=2"
+                Case "2"
+                    GlobalKensakuURL = GlobalKensakuURL & "&s1=end&o1=d&mode=2"
+                Case "3"
+                    GlobalKensakuURL = GlobalKensakuURL & "&s1=cbids&o1=a&mode=2"
+                Case "4"
+                    GlobalKensakuURL = GlobalKensakuURL & "&s1=cbids&o1=d&mode=2"
+                Case "5"
+                    GlobalKensakuURL = GlobalKensakuURL & "&s1=bids&o1=d&mode=2"
+                Case "6"
+                    GlobalKensakuURL = GlobalKensakuURL & "&s1=bids&o1=a&mode=2"
+            End Select
+        End If
+
+
+        ParamString = "-d " & INETFILEPATH & " -j sjis -o " & LogKen & ".dat " & GlobalKensakuURL
+
+        r = W3getv(ParamString, 0)
+
+        If r < 0 Then
+
+            objWebReq = HttpWebRequest.Create(GlobalKensakuURL)
+            objWebRes = objWebReq.GetResponse()
+            objEncode = System.Text.Encoding.GetEncoding("euc-jp")
+            objStream = objWebRes.GetResponseStream()
+            objStreamReader = New System.IO.StreamReader(objStream, objEncode)
+            ITEM_LIST_TEXT = objStreamReader.ReadToEnd
+
+            FileOpen(1, INETFILEPATH & LogKen & ".dat", OpenMode.Output)
+
+
+            PrintLine(1, ITEM_LIST_TEXT)
+            FileClose(1)
+            objStreamReader.Close()
+
+
+        End If
+
+        GlobalNextURL = ""
+        ShouhinCount = 0
+
+        NextPageStart = CStr(0)
+        NextPageEnd = ""
+
+        FileOpen(2, INETFILEPATH & LogKen & "_Load.dat", OpenMode.Output)
+
+        FileOpen(1, INETFILEPATH & LogKen & ".dat", OpenMode.Input)
+
+        While EOF(1) = False
+
+            ITEM_LIST_TEXT = LineInput(1)
+
+
+            If InStr(ITEM_LIST_TEXT, "一致する商品はありませんでした。") > 0 Then
+                GodHand_A.ToolStripStatusLabel1.Text = "一致する商品はありませんでした"
+                GodHand_A.ToolStripStatusLabel1.Image = My.Resources.ftp_off_b
+                CategoryErrMsg = "一致する商品はありませんでした。"
+                FileClose(1)
+                FileClose(2)
+                GodHand_A.ToolStripStatusLabel1.Image = My.Resources.ftp_normal_b
+                Exit Sub
+            End If
+            If InStr(ITEM_LIST_TEXT, "一致するオークションはありません。") > 0 Then
+                GodHand_A.ToolStripStatusLabel1.Text = "一致するオークションはありません"
+                GodHand_A.ToolStripStatusLabel1.Image = My.Resources.ftp_off_b
+                CategoryErrMsg = "一致するオークションはありません。"
+                FileClose(1)
+                FileClose(2)
+                GodHand_A.ToolStripStatusLabel1.Image = My.Resources.ftp_normal_b
+                Exit Sub
+            End If
+
+            'ページング数
+            If InStr(ITEM_LIST_TEXT, "ページ目を表示") > 0 Then
+                NextPageStart = Mid(ITEM_LIST_TEXT, InStr(ITEM_LIST_TEXT, "<small><b>") + 10)
+                NextPageStart = Mid(NextPageStart, 1, InStr(NextPageStart, "</b>") - 1)
+            End If
+
+            '次ページのURL
+            If InStr(ITEM_LIST_TEXT, "次の25件") > 0 Or (InStr(ITEM_LIST_TEXT, "/search?") > 0 And InStr(ITEM_LIST_TEXT, "&apg=") > 0) Then
+
+                If InStr(ITEM_LIST_TEXT, "<a href=") > 0 Then
+                    NextPageEnd = Mid(ITEM_LIST_TEXT, InStr(ITEM_LIST_TEXT, "<a href=") + 9)
+
+                    NextPageEnd = Mid(NextPageEnd, 1, InStr(NextPageEnd, ">") - 2)
+                End If
+
+
+            End If
+
+            '商品ページのURL
+            If InStr(ITEM_LIST_TEXT, "<td ALIGN=""left""><a href=""http://") > 0 Or InStr(ITEM_LIST_TEXT, "<td ALIGN=""left""><b><a href=""http://") > 0 Then
+                ITEM_LIST_TEXT = Mid(ITEM_LIST_TEXT, InStr(ITEM_LIST_TEXT, "http://"))
+                ITEM_LIST_TEXT = Mid(ITEM_LIST_TEXT, 1, InStr(ITEM_LIST_TEXT, ">") - 2)
+                PrintLine(2, ITEM_LIST_TEXT)
+                ShouhinCount += 1
+
+            End If
+
+        End While
+
+
+        FileClose(1)
+        FileClose(2)
+
+
+        If Val(NextPageStart) > 1 Then
+            If InStr(GlobalKensakuURL, "/jp/") > 0 Then
+                TitleURL = Mid(GlobalKensakuURL, 1, InStr(GlobalKensakuURL, "/jp/") - 1)
+            Else
+                TitleURL = Mid(GlobalKensakuURL, 1, InStr(GlobalKensakuURL, ".jp/") + 2)
+            End If
+            GlobalAllPages = NextPageStart
+            GlobalNextURL = TitleURL & NextPageEnd
+            GlobalSyouhinCnt = ShouhinCount
+
+        Else
+            GlobalAllPages = NextPageStart
+            GlobalNextURL = ""
+            GlobalSyouhinCnt = ShouhinCount
+        End If
+
+        If Err.Number <> 0 Then
+            Err.Clear()
+            CateLoadCancelFlg = True
+            Exit Sub
+        End If
+    End Sub
+
+
+
+    Private Sub GodHand_K1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+        If e.KeyCode = Keys.Escape Then
+            If EscapeCancel = "1" Then
+                CateLoadCancelFlg = False
+            End If
+        End If
+    End Sub
+
+    Private Sub GodHand_K1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Select Case EditionMode
+            Case 0
+                Me.Text = "カテゴリ取得 - 【神の手 Auction for Yahoo! Free Edition】"
+            Case 1
+                Me.Text = "カテゴリ取得 - 【神の手 Auction for Yahoo! Standard Edition】"
+            Case 2
+                Me.Text = "カテゴリ取得 - 【神の手 Auction for Yahoo! Professional Edition】"
+        End Select
+
+
+        INETFILEPATH = "C:\GodHand.NET\"
+        INETRIREKI = GetAppPath() & "\system\"
+        AUCTIONINI = GetAppPath() & "\system\Secure.ini"
+        INETTHUMBNAIL = GetAppPath() & "\system\dat\Thumbnail.html"
+
+        ToolStrip1.ForeColor = Color.FromArgb(Val(ForeRGBColorR), Val(ForeRGBColorG), Val(ForeRGBColorB))
+        ToolStrip2.ForeColor = Color.FromArgb(Val(ForeRGBColorR), Val(ForeRGBColorG), Val(ForeRGBColorB))
+        ToolStrip3.ForeColor = Color.FromArgb(Val(ForeRGBColorR), Val(ForeRGBColorG), Val(ForeRGBColorB))
+        ToolStrip4.ForeColor = Color.FromArgb(Val(ForeRGBColorR), Val(ForeRGBColorG), Val(ForeRGBColorB))
+        ToolStrip5.ForeColor = Color.FromArgb(Val(ForeRGBColorR), Val(ForeRGBColorG), Val(ForeRGBColorB))
+        ToolStrip6.ForeColor = Color.FromArgb(Val(ForeRGBColorR), Val(ForeRGBColorG), Val(ForeRGBColorB))
+
+        ToolStrip2.BackColor = Color.FromArgb(Val(MenuRGBColorR), Val(MenuRGBColorG), Val(MenuRGBColorB))
+        ToolStrip3.BackColor = Color.FromArgb(Val(MenuRGBColorR), Val(MenuRGBColorG), Val(MenuRGBColorB))
+        ToolStrip4.BackColor = Color.FromArgb(Val(MenuRGBColorR), Val(MenuRGBColorG), Val(MenuRGBColorB))
+        ToolStrip5.BackColor = Color.FromArgb(Val(MenuRGBColorR), Val(MenuRGBColorG), Val(MenuRGBColorB))
+        ToolStrip6.BackColor = Color.FromArgb(Val(MenuRGBColorR), Val(MenuRGBColorG), Val(MenuRGBColorB))
+
+        URL_PRINT = GlobalKensakuURL
+
+        CateLoadCancelFlg = True
+
+        SetFormSetting()
+        SetFormPoint()
+        SetDispCategory()
+        Me.TopMost = True
+
+        GodHand_A.AuctionPic.Images.Clear()
+        GodHand_A.ListView1.Items.Clear()
+        Dim iii As Integer
+        Dim files() As String = System.IO.Directory.GetFiles(
+       "C:\GodHand.NET", "*.jpg")
+        For iii = 0 To files.Length - 1
+
+            On Error Resume Next
+            Dim dddd As String
+            dddd = INETFILEPATH & "*.jpg"
+            Kill(dddd)
+
+            Exit Sub
+        Next
+
+    End Sub
+
+    Public Shared Sub DeleteFile(ByVal stFilePath As String)
+        ' ファイルの情報を取得する
+        Dim cFileInfo As New System.IO.FileInfo(stFilePath)
+
+        If cFileInfo.Exists Then
+            '読み取り専用属性があれば、読み取り専用属性を解除する
+            If (cFileInfo.Attributes And IO.FileAttributes.ReadOnly) = _
+                IO.FileAttributes.ReadOnly Then
+
+                cFileInfo.Attributes = IO.FileAttributes.Normal
+            End If
+            'ファイルを削除する
+            cFileInfo.Delete()
+        End If
+    End Sub
+
+    Private Sub SetFormSetting()
+        If CancelAvailable = "1" Then
+            ToolStripButton1.Visible = True
+            ToolStripSeparator8.Visible = True
+
+        Else
+            ToolStripButton1.Visible = False
+            ToolStripSeparator8.Visible = False
+        End If
+
+        If SearchStatus = "1" Then
+            Me.Height = 183
+        Else
+            Me.Height = 131
+        End If
+    End Sub
+    Public Shared Function GetAppPath() As String
+
+
+        Return GetDirectoryName(GetExecutingAssembly().Location)
+
+    End Function
+
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        CateLoadCancelFlg = False
+
+
+    End Sub
+
+    Private Sub ThumbNailClearProc()
+        Dim NewTumFileNum As Integer
+        NewTumFileNum = FreeFile()
+
+        FileOpen(NewTumFileNum, INETTHUMBNAIL, OpenMode.Output)
+
+        FileClose(NewTumFileNum)
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+
+        Dim CompletMessageTime As Integer
+        Dim CancelMessageTime As Integer
+
+        CompletMessageTime = CompletPopTimer * 1000
+        CancelMessageTime = CancelPopTimer * 1000
+
+        Dim ii As Integer
+
+        If FirstFlg <> 9 Then
+            FirstFlg = 9
+
+            GlobalNextURL = ""
+            GlobalSyouhinCnt = ""
+            GlobalAllPages = ""
+
+            Call ThumbNailClearProc()
+
+            Call MainFormEnableSetProc(False)
+            SetDispCategory()
+
+            Call FirstCategoryDownload()
+
+            Dim LoopCount As Integer
+            LoopCount = 0
+
+
+            If GlobalAllPages = "" Or Val(GlobalAllPages) < -1 Then
+
+                If SearchFailurePop = "1" Then
+                    GodHand_A.NotifyIcon1.ShowBalloonTip(4000, "カテゴリの取得に失敗しました", "ステータス　 【 " & CategoryErrMsg & " 】", ToolTipIcon.Error)
+                End If
+
+                If ImgIndication <> "0" Then
+                    If DownLoadType = "1" Then
+                        Call ChangesListPictures()
+                    End If
+                End If
+
+
+            Else
+                ProgressBar1.Maximum = GlobalAllPages
+                ProgressBar1.Value = LoopCount
+                GlobalInfoPages = GlobalAllPages
+
+                If GlobalNextURL <> "" Then
+
+                    For ii = 1 To CInt(Val(GlobalAllPages))
+
+                        If ii > 1 Then
+                            If ChangeStageMsg = 1 Then
+                                If Not CateLoadCancelFlg Then
+                                    Exit For
+                                End If
+                                Dim YesNo As Integer
+                                YesNo = MsgBox("全 " & CStr(ii - 1) & " ページの取得が完了しました。" & vbLf & vbCr & "引き続き " & CStr(ii) & " ページ目の取得を行いますか？", MsgBoxStyle.Information Or MsgBoxStyle.YesNo, "取得ページ切替確認")
+                                If YesNo = DialogResult.No Then
+                                    Exit For
+                                End If
+                            End If
+                        End If
+
+                        If ii > 1 Then
+                            Call FirstCategoryDownload()
+                        End If
+                        ToolStripLabel7.Text = "[" & GlobalAllPages & "]ページ中[" & CStr(ii) & "]ページ目 取得中"
+
+                        Call SetDispCategory_Add()
+                        If Not CateLoadCancelFlg Then
+                            Exit For
+                        End If
+
+                        LoopCount += 1
+
+                        If GlobalAllPages < LoopCount Then
+                            ProgressBar1.Value = GlobalAllPages
+                        Else
+                            ProgressBar1.Value = LoopCount
+                        End If
+
+
+                        If SearchSpeedPlus = "0" Then
+                            Call MainCategoryDownloadProc(GlobalKensakuURL, GlobalSyouhinCnt)
+
+                        ElseIf SearchSpeedPlus = "1" Then
+                            Call MainCategoryDownloadProc2(GlobalKensakuURL, GlobalSyouhinCnt)
+
+                        Else
+                            GodHand_A.ListView1.BeginUpdate()
+
+                            Call MainCategoryDownloadProc2(GlobalKensakuURL, GlobalSyouhinCnt)
+
+                            GodHand_A.ListView1.EndUpdate()
+                        End If
+
+                        If GlobalNextURL = "" Then
+                            Exit For
+                        Else
+                            GlobalKensakuURL = GlobalNextURL
+                        End If
+                        If Not CateLoadCancelFlg Then
+                            Exit For
+                        End If
+                    Next
+                Else
+
+                    ToolStripLabel7.Text = "[" & GlobalAllPages & "]ページ中[1]ページ目 取得中"
+
+                    ProgressBar1.Value = CInt(GlobalAllPages)
+
+                    If SearchSpeedPlus = "0" Then
+                        Call MainCategoryDownloadProc(GlobalKensakuURL, GlobalSyouhinCnt)
+                    ElseIf SearchSpeedPlus = "1" Then
+                        Call MainCategoryDownloadProc2(GlobalKensakuURL, GlobalSyouhinCnt)
+                    Else
+                        GodHand_A.ListView1.BeginUpdate()
+
+                        Call MainCategoryDownloadProc2(GlobalKensakuURL, GlobalSyouhinCnt)
+
+                        GodHand_A.ListView1.EndUpdate()
+                    End If
+
+
+                End If
+
+                GodHand_A.NotifyIcon1.Visible = True
+
+                If ImgIndication <> "0" Then
+                    If DownLoadType = "1" Then 'ロード完了後
+
+                        If SearchSpeedPlus = "0" Then
+                            ChangesListPictures()
+                            GodHand_A.ListView1.Refresh()
+                        End If
+                    End If
+                End If
+
+
+                If CateLoadCancelFlg = True Then
+                    If SearchEndPop = "1" Then
+                        GodHand_A.NotifyIcon1.ShowBalloonTip(CompletMessageTime, "カテゴリの取得が完了しました", "取得カテゴリ　 【 " & GlobalKensakuName & " 】" & vbLf & vbCr & "取得商品件数　 【 全 " & GodHand_A.ListView1.Items.Count & " 件 】" & vbLf & vbCr & "取得ページ数　 【 全 " & GlobalAllPages & " ページ 】", ToolTipIcon.Info)
+                    End If
+                Else
+                    If SearchCancelPop = "1" Then
+                        GodHand_A.NotifyIcon1.ShowBalloonTip(CancelMessageTime, "処理がキャンセルされました", "取得カテゴリ　 【 " & GlobalKensakuName & " 】" & vbLf & vbCr & "取得商品件数　 【 全 " & GodHand_A.ListView1.Items.Count & " 件 】" & vbLf & vbCr & "取得ページ数　 【 全 " & ii & " ページ 】", ToolTipIcon.Info)
+                    End If
+                End If
+
+            End If
+
+            Call SetListViewColor()
+            GlobalKensakuPath = ""
+            GlobalKensakuName = ""
+            GlobalKensakuURL = ""
+            GlobalNextURL = ""
+            GlobalSyouhinCnt = ""
+            GlobalAllPages = ""
+            FirstFlg = 0
+
+            Call MainFormEnableSetProc(True)
+            GodHand_A.ToolStripStatusLabel1.Text = "完了"
+            GodHand_A.ToolStripStatusLabel1.Image = My.Resources.ftp_normal_b
+            Me.Close()
+
+            GodHand_A.Activate()
+
+        End If
+
+    End Sub
+
+
+    Private Sub ChangesListPictures()
+        Dim listview_cnt As Integer
+        Dim JpgFileName As String
+        Dim TokutyouCnt As Integer
+        Dim ItemName As String = ""
+        Dim localinetfilestr As String
+        Dim width As Integer
+        Dim height As Integer
+        Dim img As Image
+        Dim canvas As Image
+
+        JpgFileName = ""
+        TokutyouCnt = 0
+        PictureCnt = 0
+        On Error Resume Next
+        GodHand_A.ListView1.Items(0).Selected = True
+        ProgressBar2.Maximum = GodHand_A.ListView1.Items.Count - 1
+        ProgressBar2.Value = 0
+        ToolStripLabel9.Text = "画像展開中....."
+        GodHand_A.ListView1.GridLines = False
+        GodHand_A.ListView1.Visible = False
+        GodHand_A.Enabled = False
+        Me.Enabled = False
+
+
+        GodHand_A.ListView1.BeginUpdate()
+
+
+        For listview_cnt = 0 To GodHand_A.ListView1.Items.Count - 1
+
+            ItemName = GodHand_A.ListView1.Items(listview_cnt).SubItems(1).Text
+
+            If Not System.IO.File.Exists(INETFILEPATH & ItemName & ".jpg") Then
+                JpgFileName = "None"
+
+                If Not System.IO.File.Exists(INETFILEPATH & "None.jpg") Then
+                    FileCopy(INETRIREKI & "dat\None.jpg", INETFILEPATH & "None.jpg")
+                End If
+            Else
+                JpgFileName = ItemName
+            End If
+
+            localinetfilestr = Mid(INETFILEPATH, 1, INETFILEPATH.Length - 1)
+            width = CInt(Val(ImgPixel))
+            height = CInt(Val(ImgPixel))
+
+            GodHand_A.AuctionPic.ImageSize = New Size(width, height)
+
+            GodHand_A.ListView1.SmallImageList = GodHand_A.AuctionPic
+
+            GodHand_B.Text = "画像展開中[" & JpgFileName & ".jpg]"
+
+            Do
+                img = Image.FromFile(localinetfilestr & "\" & JpgFileName & ".jpg")
+                canvas = createThumbnail(img, width, height)
+                If Err.Number <> 0 Then
+                    Err.Clear()
+                    TokutyouCnt += 1
+                    If TokutyouCnt < 20 Then
+                        System.Threading.Thread.Sleep(100)
+                    End If
+                    If TokutyouCnt = 20 Then
+                        JpgFileName = "None"
+                        If Not System.IO.File.Exists(INETFILEPATH & "None.jpg") Then
+                            FileCopy(INETRIREKI & "dat\None.jpg", INETFILEPATH & "None.jpg")
+                        End If
+                    End If
+                    If TokutyouCnt > 20 Then
+                        GoTo AllTokutyou
+                    End If
+                    JpgFileName = "None"
+                Else
+                    Exit Do
+                End If
+            Loop
+
+            GodHand_A.AuctionPic.Images.Add(CStr(PictureCnt), canvas)
+            canvas.Dispose()
+            GodHand_A.ListView1.Items(listview_cnt).ImageKey = CStr(PictureCnt)
+            PictureCnt += 1
+
+            If ProgressBar2.Maximum < listview_cnt Then
+                ProgressBar2.Value = GodHand_B.ProgressBar1.Maximum
+            Else
+                ProgressBar2.Value = listview_cnt
+            End If
+            GodHand_A.ListView1.Refresh()
+
+        Next listview_cnt
+
+AllTokutyou:
+        GodHand_A.ListView1.EndUpdate()
+
+
+        Me.Enabled = True
+        GodHand_A.Enabled = True
+        GodHand_A.ListView1.Visible = True
+
+        If DrawGrdLine = "1" Then
+            GodHand_A.ListView1.GridLines = True
+        End If
+    End Sub
+
+    Private Sub OnTimeGetPictureProc(ByVal JpegName As String)
+        Dim localinetfilestr As String
+        Dim width As Integer 'Width(These Var are thumbnailimage in a defined.)
+        Dim height As Integer 'Height
+        Dim img As Image                     'read the image
+        Dim canvas As Image                 'Make thumbnail in this image here, and then return of function.
+
+        localinetfilestr = INETFILEPATH
+
+        localinetfilestr = Mid(localinetfilestr, 1, localinetfilestr.Length - 1)
+
+        width = Val(ImgPixel)
+        height = Val(ImgPixel)
+
+        GodHand_A.AuctionPic.ImageSize = New Size(width, height)
+
+        GodHand_A.ListView1.SmallImageList = GodHand_A.AuctionPic
+
+        img = Image.FromFile(localinetfilestr & "\" & JpegName & ".jpg")
+        'thumbnail create -> canvas
+        canvas = createThumbnail(img, width, height)
+        'add image list
+        GodHand_A.AuctionPic.Images.Add(CStr(PictureCnt), canvas)
+
+        'dispose memory
+        canvas.Dispose()
+
+
+        PictureCnt += 1
+
+    End Sub
+
+    Private Sub SetListViewColor()
+        Dim i As Integer
+        Dim FlgCloce As Boolean
+        FlgCloce = True
+
+        If GodHand_A.ListView1.Items.Count = 0 Then
+            Exit Sub
+        End If
+
+        With GodHand_A.ListView1
+            If DrowGrdRevers = "1" Then ' リバースする時
+                For i = 0 To GodHand_A.ListView1.Items.Count - 1
+                    If FlgCloce Then
+                        RGBCutData = Trim(ListReversColRGB)
+                        RGBColorR = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
+                        RGBCutData = Mid(RGBCutData, InStr(RGBCutData, ",") + 1)
+                        RGBColorG = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
+                        RGBCutData = Mid(RGBCutData, InStr(RGBCutData, ",") + 1)
+                        RGBColorB = Trim(RGBCutData)
+                        GodHand_A.ListView1.Items(i).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
+                        RGBCutData = ""
+                        FlgCloce = False
+                    Else
+                        RGBCutData = Trim(ListBackColorRGB)
+                        RGBColorR = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
+                        RGBCutData = Mid(RGBCutData, InStr(RGBCutData, ",") + 1)
+                        RGBColorG = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
+                        RGBCutData = Mid(RGBCutData, InStr(RGBCutData, ",") + 1)
+                        RGBColorB = Trim(RGBCutData)
+                        GodHand_A.ListView1.Items(i).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
+                        RGBCutData = ""
+                        FlgCloce = True
+
+                    End If
+                Next
+            End If
+        End With
+    End Sub
+    Private Sub MainFormEnableSetProc(ByVal SetEnable As Boolean)
+
+        With GodHand_A
+
+            If SearchAllEnabled = "0" Then
+                .実行BToolStripMenuItem.Enabled = SetEnable
+                .TreeView1.Enabled = SetEnable
+                .終了XToolStripMenuItem1.Enabled = SetEnable
+                .ファイルFToolStripMenuItem.Enabled = SetEnable
+                .YahooオークションToolStripMenuItem.Enabled = SetEnable
+                .ToolStripComboBox1.Enabled = SetEnable
+                .ToolStripButton1.Enabled = SetEnable
+                .ToolStripButton2.Enabled = SetEnable
+                .ToolStripButton4.Enabled = SetEnable
+                .ToolStripButton5.Enabled = SetEnable
+                .リストデータの保存PToolStripMenuItem.Enabled = SetEnable
+                .リストデータの保存PToolStripMenuItem1.Visible = SetEnable
+                .Jikkou.Enabled = SetEnable
+                .ToolStripButton6.Enabled = SetEnable
+                .システム設定OToolStripMenuItem.Enabled = SetEnable
+            Else
+                .Enabled = SetEnable
+            End If
+
+        End With
+    End Sub
+
+    Private Sub SetFormPoint()
+        Dim rcWork As Rectangle
+
+        'プライマリスクリーンのワークエリア(スタートバー以外)
+        rcWork = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea
+        Me.Left = rcWork.Width - Me.Width
+        Me.Top = rcWork.Height - Me.Height
+
+
+    End Sub
+
+End Class
