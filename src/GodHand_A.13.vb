@@ -587,3 +587,62 @@ End Class
         End Property
 
     End Class
+
+    <System.Runtime.InteropServices.ComImport(), System.Runtime.InteropServices.Guid("34A715A0-6587-11D0-924A-0020AFC7AC4D"), _
+     System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch), _
+     System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)> _
+    Public Interface DWebBrowserEvents2
+        <System.Runtime.InteropServices.DispId(251)> _
+        Sub NewWindow2(<System.Runtime.InteropServices.InAttribute(), System.Runtime.InteropServices.OutAttribute(), System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.IDispatch)> ByRef ppDisp As Object, <System.Runtime.InteropServices.InAttribute(), System.Runtime.InteropServices.OutAttribute()> ByRef cancel As Boolean)
+    End Interface
+
+    Public Delegate Sub WebBrowserNewWindow2EventHandler(ByVal sender As Object, ByVal e As WebBrowserNewWindow2EventArgs)
+
+    ''' <summary>
+    ''' メニューの色を MenuRGBColorR/G/B から取る配色表
+    ''' </summary>
+    Public Class CustomProfessionalRenderer
+        Inherits ProfessionalColorTable
+
+        Private ReadOnly Property MenuColor() As Color
+            Get
+                Return Color.FromArgb(Val(mGodHAnd.MenuRGBColorR), Val(mGodHAnd.MenuRGBColorG), Val(mGodHAnd.MenuRGBColorB))
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property ToolStripDropDownBackground() As Color
+            Get
+                Return MenuColor
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property ImageMarginGradientBegin() As Color
+            Get
+                Return MenuColor
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property ImageMarginGradientMiddle() As Color
+            Get
+                Return MenuColor
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property ImageMarginGradientEnd() As Color
+            Get
+                Return MenuColor
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property MenuStripGradientBegin() As Color
+            Get
+                Return MenuColor
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property MenuStripGradientEnd() As Color
+            Get
+                Return MenuColor
+            End Get
+        End Property
+    End Class
