@@ -1,10 +1,4 @@
 Module mGodHAnd
-    ''' <summary>
-    ''' The A aliases are the ANSI entry points, so section names, keys, values and paths pass
-    ''' through the system code page, and characters it cannot hold are lost.
-    ''' </summary>
-    Declare Function WritePrivateProfileString Lib "KERNEL32.DLL" Alias "WritePrivateProfileStringA" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
-    Declare Function GetPrivateProfileString Lib "KERNEL32.DLL" Alias "GetPrivateProfileStringA" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
     '神の手エディション情報
     Public EditionMode As Integer = 0			'0=FreeEdition, 1=StardardEdition, 2=ProfessionalEdition
     Public EditionLicense As String = "XXXX-XXXX-XXXX-XXXX" 'lisence
@@ -219,7 +213,5 @@ Module mGodHAnd
         WritePrivateProfileString(ApName, KeyName, Param, Filename)
     End Sub
     'MSライブラリー参照(業界参照サイト確認)
-    Declare Function GetActiveWindow Lib "user32" () As IntPtr
-    Declare Function W3getv Lib "binetx.dll" (ByRef para As String, ByRef callback As Integer) As Integer
 
 End Module

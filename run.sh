@@ -1,0 +1,42 @@
+#!/usr/bin/env bash
+# ./run.sh test   builds the program, the site stand-in and the tests, and runs the tests
+# ./run.sh start  builds them and starts the program against the site stand-in
+set -euo pipefail
+cd "$(dirname "$0")"
+top=$PWD
+dotnet build -v q -nologo tests/GodHand.Tests.vbproj
+dotnet build -v q -nologo stubs/AuctionSite/AuctionSite.vbproj
+
+# The site stand-in, reached as an HTTP proxy so the program's own URLs stay.
+port=${SITE_PORT:-18080}
+if ! curl -s -o /dev/null -x "http://127.0.0.1:$port" http://auctions.yahoo.co.jp/jp/0-all.html; then
+  mono stubs/AuctionSite/bin/Debug/net48/AuctionSite.exe "$port" >/dev/null 2>&1 &
+  for _ in $(seq 50); do
+    curl -s -o /dev/null -x "http://127.0.0.1:$port" http://auctions.yahoo.co.jp/jp/0-all.html && break
+    sleep 0.2
+  done
+fi
+export http_proxy="http://127.0.0.1:$port" HTTP_PROXY="http://127.0.0.1:$port"
+if [ -z "${DISPLAY:-}" ]; then
+  Xvfb :77 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  export DISPLAY=:77
+  sleep 1
+fi
+export MONO_IOMAP=all PATH="$top/stubs/bin:$PATH"
+
+case "${1:-start}" in
+  test)
+    trap 'kill $(jobs -p) 2>/dev/null || true' EXIT
+    runner=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
+    mono "$runner" tests/bin/Debug/net48/GodHand.Tests.dll -parallel none -noshadow -xml /tmp/godhand-tests.xml "${@:2}" || true
+    python3 - <<'PY'
+import xml.etree.ElementTree as E, sys
+a = E.parse('/tmp/godhand-tests.xml').getroot().find('assembly')
+p, f = int(a.get('passed')), int(a.get('failed')) + int(a.get('errors', 0))
+print(f"{p} passed, {f} failed")
+sys.exit(1 if f or not p else 0)
+PY
+    ;;
+  start)
+    exec mono src/bin/Debug/net48/GodHand.exe ;;
+esac
