@@ -118,7 +118,7 @@ Module AuctionSite
     End Function
 
     Function TimeLeft(it As Item, sp As String) As String
-        Dim n = CInt(Math.Max(0, Math.Floor((it.Ends - Date.Now).TotalMinutes)))
+        Dim n = CInt(Math.Max(0, Math.Ceiling((it.Ends - Date.Now).TotalMinutes)))
         If n >= 1440 Then Return (n \ 1440) & sp & "日"
         If n >= 60 Then Return (n \ 60) & sp & "時間"
         Return n & sp & "分"
