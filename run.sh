@@ -17,9 +17,13 @@ if ! curl -s -o /dev/null -x "http://127.0.0.1:$port" http://auctions.yahoo.co.j
   done
 fi
 export http_proxy="http://127.0.0.1:$port" HTTP_PROXY="http://127.0.0.1:$port"
+# No display: Xvfb, with a window manager to activate windows as a desktop does.
 if [ -z "${DISPLAY:-}" ]; then
-  Xvfb :77 -screen 0 1280x1024x24 >/dev/null 2>&1 &
-  export DISPLAY=:77
+  n=77; while [ -e /tmp/.X11-unix/X$n ]; do n=$((n + 1)); done
+  Xvfb :$n -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  export DISPLAY=:$n
+  sleep 1
+  openbox >/dev/null 2>&1 &
   sleep 1
 fi
 export MONO_IOMAP=all PATH="$top/stubs/bin:$PATH"
@@ -28,10 +32,10 @@ case "${1:-start}" in
   test)
     trap 'kill $(jobs -p) 2>/dev/null || true' EXIT
     runner=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
-    mono "$runner" tests/bin/Debug/net48/GodHand.Tests.dll -parallel none -noshadow -xml /tmp/godhand-tests.xml "${@:2}" || true
+    mono "$runner" tests/bin/Debug/net48/GodHand.Tests.dll -parallel none -noshadow -noappdomain -xml tests/bin/results.xml "${@:2}" || true
     python3 - <<'PY'
 import xml.etree.ElementTree as E, sys
-a = E.parse('/tmp/godhand-tests.xml').getroot().find('assembly')
+a = E.parse('tests/bin/results.xml').getroot().find('assembly')
 p, f = int(a.get('passed')), int(a.get('failed')) + int(a.get('errors', 0))
 print(f"{p} passed, {f} failed")
 sys.exit(1 if f or not p else 0)

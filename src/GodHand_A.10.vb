@@ -476,7 +476,7 @@ Partial Public Class GodHand_A
         Dim Index As Object = GetWebBrowserIndex()
         ' InStr returns 0 when the text is absent, so local help pages under this path are not
         ' copied into the address box.
-        If InStr(MyWebBrowser(Index).Url.ToString, "C:/GodHand.NET") = 0 Then ToolStripComboBox1.Text = MyWebBrowser(Index).Url.ToString
+        If InStr(MyWebBrowser(Index).Url.ToString, IO.Path.GetTempPath() & "GodHand.NET") = 0 Then ToolStripComboBox1.Text = MyWebBrowser(Index).Url.ToString
 
         Dim i As Integer
         ' Finds the clicked header by hit-testing each tab rectangle. Only the first match is

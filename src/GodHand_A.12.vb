@@ -318,7 +318,7 @@ Partial Public Class GodHand_A
         ToolStripStatusLabel1.Text = e.Url.ToString & " 接続中....."
         ToolStripStatusLabel1.Image = My.Resources.ftp_connect_b
         GlobalAccessUrl = e.Url.ToString
-        If e.Url.ToString.Length > 10 And InStr(e.Url.ToString, "res://") = 0 And InStr(e.Url.ToString, "C:/GodHand.NET") = 0 Then
+        If e.Url.ToString.Length > 10 And InStr(e.Url.ToString, "res://") = 0 And InStr(e.Url.ToString, IO.Path.GetTempPath() & "GodHand.NET") = 0 Then
             ToolStripComboBox1.Text = e.Url.ToString
         End If
     End Sub

@@ -535,7 +535,7 @@ Partial Public Class GodHand_A
         If Not PrevInstance() Then
             '-----------------------------------
 
-            INETFILEPATH = "C:\GodHand.NET\" 'ファイルの出力パス 
+            INETFILEPATH = IO.Path.GetTempPath() & "GodHand.NET\" 'ファイルの出力パス 
             INETRIREKI = GetAppPath() & "\system\" '履歴のパス
             XMLFILEPATH = GetAppPath() & "\xml\system.xml"
             AUCTIONINI = GetAppPath() & "\system\Secure.ini"
@@ -549,7 +549,7 @@ Partial Public Class GodHand_A
             SetFormSize()
             SetFormPoint()
 
-            strPrefixPath = "C:\GodHand.NET"
+            strPrefixPath = IO.Path.GetTempPath() & "GodHand.NET"
 
             ' Kill with a wildcard raises an error when no file matches. Writing a dummy file
             ' first means the folder is never empty, so the clear-out below always has something
@@ -558,7 +558,7 @@ Partial Public Class GodHand_A
                 FileOpen(1, strPrefixPath & "\dummy.dat", OpenMode.Output)
                 PrintLine(1, "Dummy")
                 FileClose(1)
-                ' Everything in C:\GodHand.NET is deleted at each startup, including any
+                ' Everything in the work folder is deleted at each startup, including any
                 ' Preview.html left by an earlier run.
                 Kill(strPrefixPath & "\*.*")
             Else

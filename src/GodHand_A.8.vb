@@ -8,8 +8,8 @@ Partial Public Class GodHand_A
     'ファイルのコピーをする
     Private Sub CheckSystemFiles()
         ' The DLL is copied only when it is not already in the system folder. An existing copy is
-        ' never overwritten.
-        Dim SysDir As String = System.Environment.SystemDirectory
+        ' never overwritten. Where there is no system folder (Mono), it stays in dll\.
+        Dim SysDir As String = If(System.Environment.SystemDirectory <> "", System.Environment.SystemDirectory, GetAppPath() & "\dll")
         SysDir = SysDir & "\Binetx.dll"
         If File.Exists(SysDir) = False Then
             FileCopy(INETDLLPATH & "Binetx.dll", SysDir)
@@ -183,7 +183,7 @@ Partial Public Class GodHand_A
         ' shutdown finish.
         On Error Resume Next
         Kill(INETFILEPATH & "*.*")
-        RmDir("C:\GodHand.NET")
+        RmDir(IO.Path.GetTempPath() & "GodHand.NET")
     End Sub
 
     Private Sub WebBrowser2_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser2.DocumentCompleted

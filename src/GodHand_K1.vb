@@ -1138,7 +1138,7 @@ AucIDMatch:
         End Select
 
 
-        INETFILEPATH = "C:\GodHand.NET\"
+        INETFILEPATH = IO.Path.GetTempPath() & "GodHand.NET\"
         INETRIREKI = GetAppPath() & "\system\"
         AUCTIONINI = GetAppPath() & "\system\Secure.ini"
         INETTHUMBNAIL = GetAppPath() & "\system\dat\Thumbnail.html"
@@ -1169,7 +1169,7 @@ AucIDMatch:
         GodHand_A.ListView1.Items.Clear()
         Dim iii As Integer
         Dim files() As String = System.IO.Directory.GetFiles(
-       "C:\GodHand.NET", "*.jpg")
+       IO.Path.GetTempPath() & "GodHand.NET", "*.jpg")
         For iii = 0 To files.Length - 1
 
             On Error Resume Next
