@@ -515,6 +515,8 @@ Partial Public Class GodHand_A
                     'ブラウザあった場合
                     If InStr(Global_J_URL, "searchAuction") > 0 Or _
                         InStr(Global_J_URL, "searchName") > 0 Then
+                        ' WebBrowser2 is never assigned elsewhere: it is placed in the current tab first.
+                        HoseiWebBrowserProc(TabControl1.SelectedIndex)
                         Me.WebBrowser2.Navigate(Trim(Global_J_URL))
                         Exit Sub
                     End If

@@ -159,7 +159,8 @@ Partial Public Class GodHand_A
         Dim req As HttpWebRequest
         Dim res As HttpWebResponse
 
-        strOption = "-d " & INETPREVIEW & " " & "-j sjis" & " " & "-o " & strFilePath & " " & mGodHAnd.GlobalKensakuURL
+        ' Written into INETFILEPATH, like the fallback below, so that the page shown is the one fetched.
+        strOption = "-d " & INETFILEPATH & " " & "-j sjis" & " " & "-o " & strFilePath & " " & mGodHAnd.GlobalKensakuURL
         intRes = W3getv(strOption, 0)
 
         ' A negative result from W3getv is taken as failure, and the page is fetched here instead.
@@ -181,7 +182,9 @@ Partial Public Class GodHand_A
 
         End If
 
-        ' Both paths end by showing the file under INETFILEPATH.
+        ' Both paths end by showing the file under INETFILEPATH, in a WebBrowser2 placed in the
+        ' current tab (it is never assigned elsewhere).
+        HoseiWebBrowserProc(TabControl1.SelectedIndex)
         WebBrowser2.Navigate(INETFILEPATH & strFilePath)
 
     End Sub

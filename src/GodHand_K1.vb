@@ -1490,7 +1490,8 @@ AucIDMatch:
             PictureCnt += 1
 
             If ProgressBar2.Maximum < listview_cnt Then
-                ProgressBar2.Value = GodHand_B.ProgressBar1.Maximum
+                ' This form's own bar, not GodHand_B's.
+                ProgressBar2.Value = ProgressBar2.Maximum
             Else
                 ProgressBar2.Value = listview_cnt
             End If

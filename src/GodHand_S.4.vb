@@ -482,7 +482,8 @@ Partial Public Class GodHand_S
             IndicationCheck = "0"
         End If
 
-        Select Case ComboBox12.SelectedIndex
+        ' By the text shown: editions 0 and 1 list only "50", at index 0.
+        Select Case Array.IndexOf(New String() {"25", "50", "75", "100"}, ComboBox12.Text)
             Case 0
                 ImgPixel = "25"
             Case 1

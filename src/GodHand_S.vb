@@ -156,9 +156,14 @@ Partial Public Class GodHand_S
         ' Pixel".
         Label44.Text = ": " & i & " * " & j & " Pixel"
         '電源状況
-        Dim pStatus As System.Windows.Forms.PowerStatus = System.Windows.Forms.SystemInformation.PowerStatus
+        ' Mono has no power status (NotImplementedException, which would end the program): unknown then.
+        Dim pLine As PowerLineStatus = PowerLineStatus.Unknown
+        Try
+            pLine = System.Windows.Forms.SystemInformation.PowerStatus.PowerLineStatus
+        Catch ex As NotImplementedException
+        End Try
         ' PowerLineStatus has only these three values, so Label47 is always set.
-        Select Case pStatus.PowerLineStatus
+        Select Case pLine
             Case PowerLineStatus.Online
                 Label47.Text = ": AC電源に接続されています"
             Case PowerLineStatus.Offline
