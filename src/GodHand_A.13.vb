@@ -10,7 +10,8 @@ Partial Public Class GodHand_A
 
         ' The list is rebuilt, not cleared. Everything the designer set on the old instance has to
         ' be set again here: the ColumnClick handler, the sorter, the parent panel and the context
-        ' menu. Otherwise the new list would lose them.
+        ' menu. Otherwise the new list would lose them. The sorter goes on the list at the first
+        ' column click, so until then rows stay in the order they were added.
         Me.ListView1.Dispose()
         Me.ListView1 = New System.Windows.Forms.ListView()
         Me.ListView1.View = System.Windows.Forms.View.Details
@@ -19,8 +20,6 @@ Partial Public Class GodHand_A
         ' Column 0 sorts as String and column 1 as Integer. Any further column keeps the last mode
         ' used.
         listViewItemSorter.ColumnModes = New ListViewItemComparer.ComparerMode() {ListViewItemComparer.ComparerMode.String, ListViewItemComparer.ComparerMode.Integer}
-        Me.ListView1.ListViewItemSorter = listViewItemSorter
-        Me.ListView1.Sort()
 
         ' Nothing here sets Orientation. The layout below assumes SplitContainer2 is already
         ' oriented as PanelType says.

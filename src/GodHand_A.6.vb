@@ -247,9 +247,9 @@ Partial Public Class GodHand_A
             WK = W3getv(strFTPCMDLine, 0)
             If WK < 0 Then
                 WebClientX = New System.Net.WebClient
-                WebClientX.DownloadFile(stKakutyousi, INETFILEPATH & stKenName & ".dat ")
+                WebClientX.DownloadFile(stKakutyousi, INETFILEPATH & stKenName & ".dat")
                 WebClientX.Dispose()
-                FileOpen(1, INETFILEPATH & stKenName & ".dat ", OpenMode.Binary, OpenAccess.Read)
+                FileOpen(1, INETFILEPATH & stKenName & ".dat", OpenMode.Binary, OpenAccess.Read)
                 bytsz = CInt(LOF(1))
                 ReDim strFILEDATA(bytsz - 1)
                 FileGet(1, strFILEDATA)
@@ -257,7 +257,7 @@ Partial Public Class GodHand_A
                 ' The fallback file holds raw EUC-JP (code page 51932) bytes. It is rewritten
                 ' through PrintLine so LineInput can read it back as text.
                 ReadURL = System.Text.Encoding.GetEncoding(51932).GetString(strFILEDATA)
-                FileOpen(1, INETFILEPATH & stKenName & ".dat ", OpenMode.Output) '出力
+                FileOpen(1, INETFILEPATH & stKenName & ".dat", OpenMode.Output) '出力
                 PrintLine(1, ReadURL)
                 FileClose(1)
             End If
@@ -282,7 +282,7 @@ Partial Public Class GodHand_A
 
             ' Each new child record goes to both lists, so the history copy keeps everything the
             ' working copy has.
-            FileOpen(3, INETRIREKI & "Catelist.dat", OpenMode.Append, OpenAccess.Write) '出力
+            FileOpen(3, INETRIREKI & "CateList.dat", OpenMode.Append, OpenAccess.Write) '出力
             FileOpen(2, INETFILEPATH & "Catelist.dat", OpenMode.Append, OpenAccess.Write) '出力
 
             FileOpen(1, INETFILEPATH & stKenName & "_Reader.dat", OpenMode.Input) '入力
@@ -341,7 +341,7 @@ Partial Public Class GodHand_A
 
             ' Removing the temporary copy lets the next File.Move succeed, because File.Move fails
             ' when its target exists.
-            Kill(INETFILEPATH & "Catelist_dum.dat")
+            Kill(INETFILEPATH & "Catelist_Dum.dat")
             ' Uses the saved base name, because stKenName now holds the last child's label.
             Kill(INETFILEPATH & Option2Set & "_Reader.dat")
             Kill(INETFILEPATH & Option2Set & ".dat")

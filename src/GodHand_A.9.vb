@@ -95,6 +95,7 @@ Partial Public Class GodHand_A
         End If
 
         'ソート押下処理
+        ListView1.ListViewItemSorter = listViewItemSorter
         If SortJikkouFlg = False Then
             listViewItemSorter.Column = e.Column
             ListView1.Sort()

@@ -979,9 +979,9 @@ AucIDMatch:
                 Case "4"
                     GlobalKensakuURL = GlobalKensakuURL & "?alocale=0jp&apg=1&s1=cbids&o1=d&mode=2"
                 Case "5"
-                    GlobalKensakuURL = GlobalKensakuURL & "?alocale=0jp&apg=1&s1=bids&o1=d&mode=2"
-                Case "6"
                     GlobalKensakuURL = GlobalKensakuURL & "?alocale=0jp&apg=1&s1=bids&o1=a&mode=2"
+                Case "6"
+                    GlobalKensakuURL = GlobalKensakuURL & "?alocale=0jp&apg=1&s1=bids&o1=d&mode=2"
             End Select
 
         ElseIf InStr(GlobalKensakuURL, "&s1=") = 0 And InStr(GlobalKensakuURL, "&o1=") = 0 And InStr(GlobalKensakuURL, "&mode=") = 0 Then
@@ -996,9 +996,9 @@ AucIDMatch:
                 Case "4"
                     GlobalKensakuURL = GlobalKensakuURL & "&s1=cbids&o1=d&mode=2"
                 Case "5"
-                    GlobalKensakuURL = GlobalKensakuURL & "&s1=bids&o1=d&mode=2"
-                Case "6"
                     GlobalKensakuURL = GlobalKensakuURL & "&s1=bids&o1=a&mode=2"
+                Case "6"
+                    GlobalKensakuURL = GlobalKensakuURL & "&s1=bids&o1=d&mode=2"
             End Select
         End If
 
@@ -1461,7 +1461,7 @@ AucIDMatch:
             GodHand_B.Text = "画像展開中[" & JpgFileName & ".jpg]"
 
             Do
-                img = Image.FromFile(localinetfilestr & "\" & JpgFileName & ".jpg")
+                img = Image.FromFile(Path.Combine(localinetfilestr, JpgFileName & ".jpg"))
                 canvas = createThumbnail(img, width, height)
                 If Err.Number <> 0 Then
                     Err.Clear()
@@ -1485,7 +1485,6 @@ AucIDMatch:
             Loop
 
             GodHand_A.AuctionPic.Images.Add(CStr(PictureCnt), canvas)
-            canvas.Dispose()
             GodHand_A.ListView1.Items(listview_cnt).ImageKey = CStr(PictureCnt)
             PictureCnt += 1
 
@@ -1530,14 +1529,11 @@ AllTokutyou:
 
         GodHand_A.ListView1.SmallImageList = GodHand_A.AuctionPic
 
-        img = Image.FromFile(localinetfilestr & "\" & JpegName & ".jpg")
+        img = Image.FromFile(Path.Combine(localinetfilestr, JpegName & ".jpg"))
         'thumbnail create -> canvas
         canvas = createThumbnail(img, width, height)
         'add image list
         GodHand_A.AuctionPic.Images.Add(CStr(PictureCnt), canvas)
-
-        'dispose memory
-        canvas.Dispose()
 
 
         PictureCnt += 1
