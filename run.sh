@@ -32,7 +32,7 @@ case "${1:-start}" in
   test)
     trap 'kill $(jobs -p) 2>/dev/null || true' EXIT
     runner=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
-    mono "$runner" tests/bin/Debug/net48/GodHand.Tests.dll -parallel none -noshadow -noappdomain -xml tests/bin/results.xml "${@:2}" || true
+    timeout 1800 mono "$runner" tests/bin/Debug/net48/GodHand.Tests.dll -parallel none -noshadow -noappdomain -xml tests/bin/results.xml "${@:2}" || true
     python3 - <<'PY'
 import xml.etree.ElementTree as E, sys
 a = E.parse('tests/bin/results.xml').getroot().find('assembly')

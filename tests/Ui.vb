@@ -25,13 +25,14 @@ Public Module Ui
     Public Sub Run(ByVal a As Action)
         Ensure()
         Dim err As Exception = Nothing
-        host.Invoke(New MethodInvoker(Sub()
-                                          Try
-                                              a()
-                                          Catch ex As Exception
-                                              err = ex
-                                          End Try
-                                      End Sub))
+        Dim r As IAsyncResult = host.BeginInvoke(New MethodInvoker(Sub()
+                                                                     Try
+                                                                         a()
+                                                                     Catch ex As Exception
+                                                                         err = ex
+                                                                     End Try
+                                                                 End Sub))
+        If Not r.AsyncWaitHandle.WaitOne(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("the UI thread did not answer")
         If err IsNot Nothing Then Throw New Exception(err.Message, err)
     End Sub
 
