@@ -543,14 +543,24 @@ Partial Public Class GodHand_A
         '二重起動していればTrueを返す 
 
         '自分自身のプロセスのプロセス名を取得 
-        Dim myProcessName As String = Process.GetCurrentProcess.ProcessName
+        ' The program's own name, as a host process running it (a test) has another name.
+        Dim myProcessName As String = GetType(GodHand_A).Assembly.GetName().Name
 
         'プロセス名から同じ名前のプロセスを取得() 
 
         Dim ps() As Process = Process.GetProcessesByName(myProcessName)
+        ' Mono names every other copy after the runtime (mono-sgen), so their command lines are
+        ' read for this program's exe.
+        Dim n As Integer = ps.Length
+        For Each p As Process In Process.GetProcessesByName("mono-sgen")
+            Try
+                If IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(myProcessName & ".exe" & Chr(0)) Then n += 1
+            Catch
+            End Try
+        Next
 
         '同じアプリケーションが２つ以上起動している場合 
-        If ps.Length > 1 Then
+        If n > 1 Then
             Return True
         Else
             Return False
