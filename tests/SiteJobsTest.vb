@@ -1,6 +1,3 @@
-Imports System.Linq
-Imports System.Reflection
-
 ' J6, J9, J12, J13: the tree and the item list fill from the site stand-in, started as a user starts them.
 Public Class SiteJobsTest
 
