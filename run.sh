@@ -17,13 +17,18 @@ if ! curl -s -o /dev/null -x "http://127.0.0.1:$port" http://auctions.yahoo.co.j
   done
 fi
 export http_proxy="http://127.0.0.1:$port" HTTP_PROXY="http://127.0.0.1:$port"
-# No display: Xvfb, with a window manager to activate windows as a desktop does.
+# The Japanese UI font the forms were laid out for.
+export FONTCONFIG_FILE="$top/desktop/fonts.conf"
+# No display: Xvfb, with a window manager that activates new windows as a desktop does
+# (Debian's openbox settings, with focus given to every new window).
 if [ -z "${DISPLAY:-}" ]; then
   n=77; while [ -e /tmp/.X11-unix/X$n ]; do n=$((n + 1)); done
   Xvfb :$n -screen 0 1280x1024x24 >/dev/null 2>&1 &
   export DISPLAY=:$n
   sleep 1
-  openbox >/dev/null 2>&1 &
+  rc=$(mktemp --suffix=.xml)
+  sed 's|</applications>|<application class="*"><focus>yes</focus></application></applications>|' /etc/xdg/openbox/rc.xml >"$rc"
+  openbox --config-file "$rc" >/dev/null 2>&1 &
   sleep 1
 fi
 export MONO_IOMAP=all PATH="$top/stubs/bin:$PATH"

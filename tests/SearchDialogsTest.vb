@@ -25,19 +25,11 @@ Public Class SearchDialogsTest
     End Function
 
     ' Runs proc, lets answer close the dialog, and waits until a GodHand_K1 it started has closed.
-    ' K1 starts when activated: it is activated, as a click would, if the window manager has not.
+    ' K1 starts when the window manager activates it.
     Private Shared Sub Run(ByVal main As GodHand_A, ByVal proc As String, ByVal dialog As String, ByVal answer As Action(Of Form))
         Ui.WhenOpen(dialog, answer)
         Ui.Run(Sub() Invoke(main, proc))
-        Ui.WaitFor(Function()
-                       For Each f As Form In Application.OpenForms
-                           If TypeOf f Is GodHand_K1 Then
-                               If Form.ActiveForm IsNot f Then f.Activate()
-                               Return False
-                           End If
-                       Next
-                       Return True
-                   End Function, 120)
+        Ui.WaitFor(Function() Not Application.OpenForms.OfType(Of GodHand_K1).Any(), 120)
     End Sub
 
     ' F6 on デスクトップ: the keyword, the result choice, then 検索 or キャンセル.

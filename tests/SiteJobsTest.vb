@@ -49,9 +49,8 @@ Public Class SiteJobsTest
         WaitK1(main)
     End Sub
 
-    ' K1 starts when it is activated: a click on it, as the window manager here may not activate it.
+    ' K1 starts when it is activated, which the window manager does as it shows it.
     Private Shared Sub WaitK1(ByVal main As GodHand_A)
-        Ui.Run(Sub() Array.ForEach(Application.OpenForms.OfType(Of GodHand_K1).ToArray(), Sub(k) k.Activate()))
         Ui.WaitFor(Function() Not Application.OpenForms.OfType(Of GodHand_K1).Any() AndAlso main.TreeView1.Enabled)
     End Sub
 
