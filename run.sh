@@ -6,6 +6,7 @@ cd "$(dirname "$0")"
 top=$PWD
 dotnet build -v q -nologo tests/GodHand.Tests.vbproj
 dotnet build -v q -nologo stubs/AuctionSite/AuctionSite.vbproj
+dotnet build -v q -nologo stubs/MonoWebKit/MonoWebKit.vbproj
 
 # The site stand-in, reached as an HTTP proxy so the program's own URLs stay.
 port=${SITE_PORT:-18080}
@@ -31,7 +32,8 @@ if [ -z "${DISPLAY:-}" ]; then
   openbox --config-file "$rc" >/dev/null 2>&1 &
   sleep 1
 fi
-export MONO_IOMAP=all PATH="$top/stubs/bin:$PATH"
+# MONO_BROWSER_ENGINE: Mono's WebBrowser takes its engine from mono-webkit.dll, the renderer stand-in.
+export MONO_IOMAP=all MONO_BROWSER_ENGINE=webkit PATH="$top/stubs/bin:$PATH"
 
 case "${1:-start}" in
   test)

@@ -1,7 +1,8 @@
 ' Stand-in for the auction site (auctions.yahoo.co.jp and its page. / img. hosts) that the program
 ' browses. Run `mono AuctionSite.exe PORT` and set http_proxy=http://127.0.0.1:PORT: it answers
 ' proxy requests for the category list, category pages and listings, searches, item pages and item
-' images, all built from site.dat beside the exe and served in EUC-JP. Anything else answers 404.
+' images, the login/logout page, the top page and the account pages (signed in by the cookie Y), all
+' built from site.dat beside the exe and served in EUC-JP. Anything else answers 404.
 Module AuctionSite
     Class Cat
         Public No, Parent As Integer, Name As String
@@ -14,12 +15,22 @@ Module AuctionSite
     End Class
 
     Const Top As String = "http://auctions.yahoo.co.jp/jp/"
+    ReadOnly T0 As Date = Date.Now.AddSeconds(-Date.Now.Second)
     ReadOnly Euc As Encoding = Encoding.GetEncoding("euc-jp")
     ReadOnly Cats As New Dictionary(Of Integer, Cat)
     ReadOnly Items As New List(Of Item)
+    ReadOnly Users As New Dictionary(Of String, String())
+    ReadOnly Sessions As New Collections.Concurrent.ConcurrentDictionary(Of String, String)
+    ' The account pages as the program opens them: マイオークション first, then its five lists.
+    ReadOnly MyUrls As String() = {"http://user.auctions.yahoo.co.jp/jp/show/mystatus",
+        "http://openuser.auctions.yahoo.co.jp/jp/show/mystatus?select=bidding",
+        "http://openuser.auctions.yahoo.co.jp/jp/show/mystatus?select=selling",
+        "http://openwatchlist2.auctions.yahoo.co.jp/jp/show/mystatus?select=watchlist&watchclosed=0",
+        "http://closeduser.auctions.yahoo.co.jp/jp/show/mystatus?select=won",
+        "http://closeduser.auctions.yahoo.co.jp/jp/show/mystatus?select=closed&hasWinner=1"}
+    ReadOnly MyNames As String() = {"マイオークション", "入札中", "出品中", "ウォッチリスト", "落札分", "出品終了分"}
 
     Sub Main(args As String())
-        Dim t0 = Date.Now.AddSeconds(-Date.Now.Second)
         For Each l In File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "site.dat"), Encoding.UTF8)
             Dim f = l.Split("|"c)
             If f(0) = "C" Then
@@ -28,7 +39,9 @@ Module AuctionSite
                 Items.Add(New Item With {.Id = f(1), .Cat = CInt(f(2)), .Title = f(3), .Seller = f(4), .Rating = CInt(f(5)),
                     .Price = CInt(f(6)), .Bids = CInt(f(7)), .Start = CInt(f(8)), .Stp = CInt(f(9)), .Qty = CInt(f(10)),
                     .Region = f(11), .Easy = f(12) = "1", .Bidder = f(13), .Limit = f(14) = "1",
-                    .Opens = t0.AddHours(-CInt(f(15))), .Ends = t0.AddMinutes(CInt(f(16)))})
+                    .Opens = T0.AddHours(-CInt(f(15))), .Ends = T0.AddMinutes(CInt(f(16)))})
+            ElseIf f(0) = "U" Then
+                Users(f(1)) = f
             End If
         Next
         Dim listener As New TcpListener(IPAddress.Loopback, CInt(args(0)))
@@ -40,26 +53,37 @@ Module AuctionSite
         Loop
     End Sub
 
-    ' Reads one request (absolute-URI proxy form, or a path with a Host header) and answers it
-    ' HTTP/1.0 style, closing the connection.
+    ' Reads one request (absolute-URI proxy form, or a path with a Host header; a POST's body by its
+    ' Content-Length) and answers it HTTP/1.0 style, closing the connection.
     Sub Serve(c As TcpClient)
         Try
             Using c
                 Dim s = c.GetStream(), r As New StreamReader(s, Encoding.ASCII)
-                Dim u = r.ReadLine().Split(" "c)(1), host = "", h As String = r.ReadLine()
+                Dim l = r.ReadLine().Split(" "c), u = l(1), host = "", cookie = "", n = 0, h As String = r.ReadLine()
                 While h <> ""
-                    If h.StartsWith("Host:", StringComparison.OrdinalIgnoreCase) Then host = h.Substring(5).Trim()
+                    Dim v = h.Substring(h.IndexOf(":"c) + 1).Trim()
+                    Select Case h.Split(":"c)(0).Trim().ToLower()
+                        Case "host" : host = v
+                        Case "cookie" : cookie = v
+                        Case "content-length" : n = CInt(v)
+                        Case "expect" : If v.ToLower() = "100-continue" Then s.Write(Encoding.ASCII.GetBytes("HTTP/1.1 100 Continue" & vbCrLf & vbCrLf), 0, 25)
+                    End Select
                     h = r.ReadLine()
+                End While
+                Dim post(n - 1) As Char, got = 0, k = 1
+                While got < n AndAlso k > 0
+                    k = r.Read(post, got, n - got) : got += k
                 End While
                 If u.StartsWith("http://") Then
                     u = u.Substring(7)
                     host = u.Split("/"c)(0)
                     u = u.Substring(host.Length)
                 End If
-                Dim q = "", k = u.IndexOf("?"c), type = "text/html; charset=EUC-JP"
+                Dim q = "", type = "text/html; charset=EUC-JP", head = "HTTP/1.0 200 OK"
+                k = u.IndexOf("?"c)
                 If k >= 0 Then q = u.Substring(k + 1) : u = u.Substring(0, k)
-                Dim body = Route(host.Split(":"c)(0).ToLower(), u, q, type)
-                Dim head = "HTTP/1.0 200 OK"
+                Dim body = Route(host.Split(":"c)(0).ToLower(), u, q, If(l(0) = "POST", New String(post, 0, got), Nothing),
+                    Regex.Match(cookie, "(?:^|;)\s*Y=([^;]*)").Groups(1).Value.Trim(), type, head)
                 If body Is Nothing Then head = "HTTP/1.0 404 Not Found" : type = "text/plain" : body = Encoding.ASCII.GetBytes("Not Found")
                 head &= vbCrLf & "Content-Type: " & type & vbCrLf & "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf
                 s.Write(Encoding.ASCII.GetBytes(head), 0, head.Length)
@@ -70,11 +94,48 @@ Module AuctionSite
         End Try
     End Sub
 
-    Function Route(host As String, p As String, q As String, ByRef type As String) As Byte()
-        Dim m As Match, it As Item = Nothing, html As String = Nothing
-        If host = "auctions.yahoo.co.jp" Then
+    ' post is the body of a POST (Nothing for a GET), token the cookie Y; head may become a 302 and
+    ' gain a Set-Cookie line.
+    Function Route(host As String, p As String, q As String, post As String, token As String, ByRef type As String, ByRef head As String) As Byte()
+        Dim m As Match, it As Item = Nothing, html As String = Nothing, user As String = Nothing
+        Sessions.TryGetValue(token, user)
+        If host = "login.yahoo.co.jp" AndAlso p = "/config/login" Then
+            Dim a = If(post Is Nothing, HttpUtility.ParseQueryString(q), HttpUtility.ParseQueryString(post, Euc)), done = If(a(".done"), Top)
+            If post Is Nothing AndAlso a("logout") = "1" Then
+                Sessions.TryRemove(token, user)
+                head &= vbCrLf & "Set-Cookie: Y=; expires=Thu, 01-Jan-1970 00:00:00 GMT; path=/; domain=.yahoo.co.jp"
+                html = Page("ログアウト - Yahoo! JAPAN", "<p>ログアウトしました。</p>" & vbLf, True)
+            ElseIf post Is Nothing Then
+                html = LoginPage(done, "")
+            ElseIf Users.ContainsKey(a("login") & "") AndAlso Users(a("login"))(2) = a("passwd") Then
+                token = Guid.NewGuid().ToString("N")
+                Sessions(token) = a("login")
+                head = "HTTP/1.0 302 Found" & vbCrLf & "Location: " & done & vbCrLf & "Set-Cookie: Y=" & token & "; path=/; domain=.yahoo.co.jp"
+                Return New Byte() {}
+            Else
+                html = LoginPage(done, "<p>IDまたはパスワードが正しくありません。</p>" & vbLf)
+            End If
+        ElseIf p = "/jp/show/mystatus" Then
+            Dim sel = HttpUtility.ParseQueryString(q)("select"), i = Array.FindIndex(MyUrls, Function(x) New Uri(x).Host = host AndAlso
+                HttpUtility.ParseQueryString(New Uri(x).Query)("select") = sel)
+            If i >= 0 AndAlso user Is Nothing Then
+                html = LoginPage("http://" & host & p & If(q = "", "", "?" & q), "")
+            ElseIf i = 0 Then
+                html = Page(MyNames(0) & " - Yahoo!オークション", "<p>ID：<b>" & user & "</b></p>" & vbLf & String.Concat(Enumerable.Range(1, 5).Select(Function(j) _
+                    "<a href=""" & MyUrls(j) & """>" & MyNames(j) & "</a>(" & Mine(user, New Uri(MyUrls(j)).Query.TrimStart("?"c)).Count() & ")<br>" & vbLf)), True)
+            ElseIf i > 0 Then
+                Dim hits = Mine(user, q)
+                html = Page(MyNames(i) & " - Yahoo!オークション", "<p>ID：<b>" & user & "</b></p>" & vbLf & If(Not hits.Any(), "<p>該当するオークションはありません。</p>" & vbLf,
+                    "<table>" & vbLf & "<tr><th>商品名</th><th>現在の価格</th><th>入札</th><th>終了日時</th></tr>" & vbLf & String.Concat(hits.Select(Function(x) _
+                    "<tr><td><a href=""http://page.auctions.yahoo.co.jp/jp/auction/" & x.Id & """>" & x.Title & "</a></td><td>" & Yen(x.Price) & "円</td><td>" &
+                    x.Bids & "</td><td>" & Stamp(x.Ends) & "</td></tr>" & vbLf)) & "</table>" & vbLf), True)
+            End If
+        ElseIf host = "auctions.yahoo.co.jp" Then
             m = Regex.Match(p, "^/jp/(\d+)-category\.html$")
-            If p = "/jp/0-all.html" Then
+            If p = "/jp" OrElse p = "/jp/" Then
+                html = Page("Yahoo!オークション", If(user Is Nothing, "", "<p>ログイン中：<b>" & user & "</b></p>" & vbLf) &
+                    String.Concat(Cats.Values.Where(Function(x) x.Parent = 0).Select(Function(x) "<a href=""" & Top & x.No & "-category.html"">" & x.Name & "</a><br>" & vbLf)), True)
+            ElseIf p = "/jp/0-all.html" Then
                 html = AllPage()
             ElseIf p = "/jp/search/auc" Then
                 html = Page("検索結果", Listing(p, q, CInt(Val(HttpUtility.ParseQueryString(q)("auccat")))))
@@ -97,9 +158,35 @@ Module AuctionSite
         Return Euc.GetBytes(html)
     End Function
 
-    Function Page(title As String, body As String) As String
+    ' The title follows "Yahoo!オークション - ", or stands alone (whole).
+    Function Page(title As String, body As String, Optional whole As Boolean = False) As String
         Return "<html><head>" & vbLf & "<meta http-equiv=""Content-Type"" content=""text/html; charset=EUC-JP"">" & vbLf &
-            "<title>Yahoo!オークション - " & title & "</title>" & vbLf & "</head><body>" & vbLf & body & "</body></html>" & vbLf
+            "<title>" & If(whole, "", "Yahoo!オークション - ") & title & "</title>" & vbLf & "</head><body>" & vbLf & body & "</body></html>" & vbLf
+    End Function
+
+    ' Its first form posts .done, login and passwd back to /config/login.
+    Function LoginPage(done As String, msg As String) As String
+        Return Page("ログイン - Yahoo! JAPAN", msg & "<form method=""post"" action=""http://login.yahoo.co.jp/config/login"">" & vbLf &
+            "<input type=""hidden"" name="".done"" value=""" & done.Replace("""", "%22") & """>" & vbLf &
+            "ID：<input type=""text"" name=""login""><br>" & vbLf & "パスワード：<input type=""password"" name=""passwd""><br>" & vbLf &
+            "<input type=""submit"" value=""ログイン"">" & vbLf & "</form>" & vbLf, True)
+    End Function
+
+    ' user's items for an account list's query: open ones bid on or sold, watched ones (watchclosed=0:
+    ' open only), ended ones won or sold (hasWinner=1: with a top bidder).
+    Function Mine(user As String, q As String) As List(Of Item)
+        Dim a = HttpUtility.ParseQueryString(q), now = Date.Now, f = Users(user)
+        Dim watch = If(f.Length > 3, f(3).Split(","c), New String() {})
+        Return Items.Where(Function(x)
+                               Select Case a("select")
+                                   Case "bidding" : Return x.Ends > now AndAlso x.Bidder = user
+                                   Case "selling" : Return x.Ends > now AndAlso x.Seller = user
+                                   Case "watchlist" : Return watch.Contains(x.Id) AndAlso (a("watchclosed") <> "0" OrElse x.Ends > now)
+                                   Case "won" : Return x.Ends <= now AndAlso x.Bidder = user
+                                   Case "closed" : Return x.Ends <= now AndAlso x.Seller = user AndAlso (a("hasWinner") <> "1" OrElse x.Bidder <> "-")
+                               End Select
+                               Return False
+                           End Function).ToList()
     End Function
 
     Function InCat(c As Integer, root As Integer) As Boolean
@@ -109,8 +196,9 @@ Module AuctionSite
         Return c = root
     End Function
 
+    ' Items closed in site.dat (closing minutes not above 0) are left out of counts and listings.
     Function Count(no As Integer) As Integer
-        Return Items.Where(Function(x) InCat(x.Cat, no)).Count()
+        Return Items.Where(Function(x) x.Ends > T0 AndAlso InCat(x.Cat, no)).Count()
     End Function
 
     Function Yen(n As Integer) As String
@@ -145,7 +233,7 @@ Module AuctionSite
     Function Listing(p As String, q As String, root As Integer) As String
         Dim a = HttpUtility.ParseQueryString(q, Euc)
         Dim words = (a("p") & "").Split(New Char() {" "c, "　"c}, StringSplitOptions.RemoveEmptyEntries)
-        Dim hits = Items.Where(Function(x) InCat(x.Cat, root) AndAlso words.All(Function(w) x.Title.Contains(w)))
+        Dim hits = Items.Where(Function(x) x.Ends > T0 AndAlso InCat(x.Cat, root) AndAlso words.All(Function(w) x.Title.Contains(w)))
         Dim key As Func(Of Item, Long) = Nothing
         Select Case a("s1")
             Case "end" : key = Function(x) x.Ends.Ticks
