@@ -64,9 +64,9 @@ Namespace Mono.WebKit
         Private Shared ReadOnly Cookies As New Net.CookieContainer()
         Private ReadOnly history As New List(Of String)
         Private index As Integer = -1
-        ' Counts the navigations asked for: a posted load runs only while it is the latest. begun is
-        ' the last one that ran (or was dropped).
-        Private asked, begun As Integer
+        ' Counts the navigations asked for: a posted load runs only while it is the latest, and
+        ' waiting is True until it begins.
+        Private asked As Integer, waiting As Boolean
         Private current As Document
 
         Public ReadOnly Property Document As IDocument
@@ -110,12 +110,14 @@ Namespace Mono.WebKit
             Go(index, False)
         End Sub
         Public Function Back() As Boolean Implements INavigation.Back
+            Dim could As Boolean = CanGoBack
             Go(-1, True)
-            Return CanGoBack
+            Return could
         End Function
         Public Function Forward() As Boolean Implements INavigation.Forward
+            Dim could As Boolean = CanGoForward
             Go(1, True)
-            Return CanGoForward
+            Return could
         End Function
         ' No home page is set: a blank one.
         Public Sub Home() Implements INavigation.Home
@@ -129,11 +131,12 @@ Namespace Mono.WebKit
         ' anew, and a reload asked for while another page is on its way, which would drop that page,
         ' is left out.
         Public Sub Reload(ByVal opt As ReloadOption) Implements INavigation.Reload
-            If begun = asked AndAlso index >= 0 Then Open(history(index), Nothing, False, opt <> ReloadOption.Full)
+            If Not waiting AndAlso index >= 0 Then Open(history(index), Nothing, False, opt <> ReloadOption.Full)
         End Sub
         ' Drops a load that has been asked for and not yet begun.
         Public Sub [Stop]() Implements INavigation.Stop
             asked += 1
+            waiting = False
         End Sub
         Public ReadOnly Property CanGoBack As Boolean Implements INavigation.CanGoBack
             Get
@@ -164,13 +167,14 @@ Namespace Mono.WebKit
         ' as a browser's message loop would; a new page (not one of the history's) goes into it.
         Friend Sub Open(ByVal url As String, ByVal body As Byte(), Optional ByVal isNew As Boolean = True, Optional ByVal cached As Boolean = False)
             asked += 1
+            waiting = True
             Dim mine As Integer = asked
             Threading.SynchronizationContext.Current.Post(Sub(state) Show(url, body, isNew, cached, mine), Nothing)
         End Sub
 
         Private Sub Show(ByVal url As String, ByVal body As Byte(), ByVal isNew As Boolean, ByVal cached As Boolean, ByVal mine As Integer)
-            begun = mine
             If mine <> asked Then Return
+            waiting = False
             Dim started As New LoadStartedEventArgs(url, "")
             RaiseEvent LoadStarted(Me, started)
             If started.Cancel Then Return
