@@ -195,11 +195,12 @@ Namespace Mono.WebKit
             ' DocumentTitle is empty until then: the page's document is made ready for it first, as
             ' a browser's is when the load finishes.
             For Each control As Object In LoadFinishedEvent.GetInvocationList().Select(Function(h) h.Target)
-                Dim t As Type = control.GetType()
-                Do Until t.GetField("documentReady", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) IsNot Nothing
+                Dim t As Type = control.GetType(), ready As Reflection.FieldInfo = Nothing
+                Do While ready Is Nothing
+                    ready = t.GetField("documentReady", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                     t = t.BaseType
                 Loop
-                t.GetField("documentReady", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(control, True)
+                ready.SetValue(control, True)
                 control.GetType().GetProperty("Document").GetValue(control)
             Next
             RaiseEvent LoadFinished(Me, New LoadFinishedEventArgs(page.Url))
