@@ -62,6 +62,8 @@ Namespace Mono.WebKit
 
         ' The cookies are the browser's, shared by all its windows.
         Private Shared ReadOnly Cookies As New Net.CookieContainer()
+        ' Mono's WebBrowserBase field that its Document waits for.
+        Private Shared ReadOnly DocumentReady As Reflection.FieldInfo = GetType(Windows.Forms.WebBrowserBase).GetField("documentReady", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Private ReadOnly history As New List(Of String)
         Private index As Integer = -1
         ' Counts the navigations asked for: a posted load runs only while it is the latest, and
@@ -194,14 +196,9 @@ Namespace Mono.WebKit
             ' Mono's WebBrowser makes its HtmlDocument only when its Document is read, and its
             ' DocumentTitle is empty until then: the page's document is made ready for it first, as
             ' a browser's is when the load finishes.
-            For Each control As Object In LoadFinishedEvent.GetInvocationList().Select(Function(h) h.Target)
-                Dim t As Type = control.GetType(), ready As Reflection.FieldInfo = Nothing
-                Do While ready Is Nothing
-                    ready = t.GetField("documentReady", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                    t = t.BaseType
-                Loop
-                ready.SetValue(control, True)
-                control.GetType().GetProperty("Document").GetValue(control)
+            For Each control As Windows.Forms.WebBrowser In LoadFinishedEvent.GetInvocationList().Select(Function(h) h.Target)
+                DocumentReady.SetValue(control, True)
+                Dim made As Windows.Forms.HtmlDocument = control.Document
             Next
             RaiseEvent LoadFinished(Me, New LoadFinishedEventArgs(page.Url))
         End Sub
