@@ -63,6 +63,9 @@ Public Class BrowserTest
         Finally
             Ui.Run(Sub() Array.ForEach(rows, Sub(r) main.ListView1.Items.Remove(r)))
             OneTab(main)
+            ' A tab titled by a row's ID would mark that row [表示中] in a later fill.
+            Click(main.ヘルプを開くHToolStripMenuItem)
+            Loaded(main, New Uri(GodHand_A.GetAppPath() & "/system/help/SystemHelp.html").AbsoluteUri)
         End Try
     End Sub
 

@@ -99,6 +99,8 @@ Public Class LifecycleTest
             If p.WaitForExit(15000) Then Exit For
         Next
         Assert.True(p.HasExited, "the program did not end")
+        ' The tabs' browsers, finalized at the end, leave the status 0.
+        Assert.Equal(0, p.ExitCode)
         Assert.Equal("終了しています", watch.StandardOutput.ReadToEnd().Trim())
         Dim ini As String = IO.Path.Combine(dir, "system", "Secure.ini")
         For i As Integer = 1 To 15

@@ -94,10 +94,16 @@ Public Class SearchDialogsTest
         Try
             For Each choice As String In {"RadioButton2", "RadioButton3"}
                 Dim before As Control = Ui.Get(Function() tab.Controls(0))
+                Dim text As String = Ui.Get(Function() tab.Text)
                 Search(main, If(choice = "RadioButton2", "美品", "seller01"), choice)
                 Dim shown As Control = Ui.Get(Function() tab.Controls(0))
                 Assert.NotSame(before, shown)
                 Assert.IsType(Of WebBrowser)(shown)
+                If choice = "RadioButton2" Then
+                    ' The site's title, "Yahoo!オークション - 検索結果", read as the page's UTF-8 leaves the tab's text.
+                    Ui.WaitFor(Function() CType(shown, WebBrowser).ReadyState = WebBrowserReadyState.Complete AndAlso CType(shown, WebBrowser).Url.AbsoluteUri.EndsWith("Preview.html"))
+                    Assert.Equal(text, Ui.Get(Function() tab.Text))
+                End If
             Next
             Assert.Contains("x100000001", File.ReadAllText(preview))
         Finally

@@ -32,8 +32,13 @@ Namespace Mono.WebKit
 
         Private ReadOnly engine As New Engine()
 
+        ' The engine is given a context of its own, which no thread is in. Mono calls a
+        ' context-bound proxy's member directly, with no Invoke, from a thread in the proxy's
+        ' context, and a proxy made here names none, as Mono's finalizer thread is in none: the
+        ' Shutdown that a browser's finalizer calls would then run the interface's bodiless member.
         Public Sub New(ByVal serverType As Type)
             MyBase.New(serverType)
+            GetType(Runtime.Remoting.Proxies.RealProxy).GetField("_targetContext", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Me, New Runtime.Remoting.Contexts.Context())
         End Sub
 
         Public Property TypeName As String Implements Runtime.Remoting.IRemotingTypeInfo.TypeName
@@ -324,9 +329,13 @@ Namespace Mono.WebKit
             Me.browser = browser
             Me.Url = url
             Size = data.Length
-            ' The charset the server names, else the page's own meta tag, else the system's.
+            ' The charset that a byte order mark names, as a browser reads it first, else the one
+            ' the server names, else the page's own meta tag, else the system's.
+            Dim bom As Text.Encoding = {Text.Encoding.UTF8, Text.Encoding.Unicode, Text.Encoding.BigEndianUnicode}.FirstOrDefault(Function(e) data.Take(e.GetPreamble().Length).SequenceEqual(e.GetPreamble()))
             Dim m As Match = Regex.Match(type & " " & Text.Encoding.ASCII.GetString(data, 0, Math.Min(data.Length, 1024)), "charset=[""']?([\w-]+)", RegexOptions.IgnoreCase)
-            If m.Success Then
+            If bom IsNot Nothing Then
+                Encoding = bom
+            ElseIf m.Success Then
                 Try
                     Encoding = Text.Encoding.GetEncoding(m.Groups(1).Value)
                 Catch ex As ArgumentException ' an unknown name: the system's
