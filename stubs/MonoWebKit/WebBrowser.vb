@@ -32,10 +32,10 @@ Namespace Mono.WebKit
 
         Private ReadOnly engine As New Engine()
 
-        ' The engine is given a context of its own, which no thread is in. Mono calls a
-        ' context-bound proxy's member directly, with no Invoke, from a thread in the proxy's
-        ' context, and a proxy made here names none, as Mono's finalizer thread is in none: the
-        ' Shutdown that a browser's finalizer calls would then run the interface's bodiless member.
+        ' Mono calls a context-bound proxy's member directly, with no Invoke, on a thread in the
+        ' context that the proxy names. A proxy made here names none, and Mono's finalizer thread
+        ' is in none, so the Shutdown that a browser's finalizer calls would run the interface's
+        ' bodiless member: the proxy names a context of its own, which no thread is in.
         Public Sub New(ByVal serverType As Type)
             MyBase.New(serverType)
             GetType(Runtime.Remoting.Proxies.RealProxy).GetField("_targetContext", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Me, New Runtime.Remoting.Contexts.Context())
