@@ -31,6 +31,8 @@ Namespace Mono.WebKit
         Implements Runtime.Remoting.IRemotingTypeInfo
 
         Private ReadOnly engine As New Engine()
+        ' Mono's RealProxy field naming the context that the proxy's target is in.
+        Private Shared ReadOnly TargetContext As Reflection.FieldInfo = GetType(Runtime.Remoting.Proxies.RealProxy).GetField("_targetContext", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
 
         ' Mono calls a context-bound proxy's member directly, with no Invoke, on a thread in the
         ' context that the proxy names. A proxy made here names none, and Mono's finalizer thread
@@ -38,7 +40,7 @@ Namespace Mono.WebKit
         ' bodiless member: the proxy names a context of its own, which no thread is in.
         Public Sub New(ByVal serverType As Type)
             MyBase.New(serverType)
-            GetType(Runtime.Remoting.Proxies.RealProxy).GetField("_targetContext", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Me, New Runtime.Remoting.Contexts.Context())
+            TargetContext.SetValue(Me, New Runtime.Remoting.Contexts.Context())
         End Sub
 
         Public Property TypeName As String Implements Runtime.Remoting.IRemotingTypeInfo.TypeName
