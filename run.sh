@@ -8,6 +8,8 @@ dotnet build -v q -nologo tests/GodHand.Tests.vbproj
 dotnet build -v q -nologo stubs/AuctionSite/AuctionSite.vbproj
 dotnet build -v q -nologo stubs/MonoWebKit/MonoWebKit.vbproj
 
+# What this script started (the site stand-in, Xvfb, openbox) ends with it; it exits with the tests' or the program's status.
+trap 'kill $(jobs -p) 2>/dev/null || true' EXIT
 # The site stand-in, reached as an HTTP proxy so the program's own URLs stay.
 port=${SITE_PORT:-18080}
 if ! curl -s -o /dev/null -x "http://127.0.0.1:$port" http://auctions.yahoo.co.jp/jp/0-all.html; then
@@ -37,7 +39,6 @@ export MONO_IOMAP=all MONO_BROWSER_ENGINE=webkit PATH="$top/stubs/bin:$PATH"
 
 case "${1:-start}" in
   test)
-    trap 'kill $(jobs -p) 2>/dev/null || true' EXIT
     runner=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
     timeout 1800 mono "$runner" tests/bin/Debug/net48/GodHand.Tests.dll -parallel none -noshadow -noappdomain -xml tests/bin/results.xml "${@:2}" || true
     python3 - <<'PY'
@@ -49,5 +50,5 @@ sys.exit(1 if f or not p else 0)
 PY
     ;;
   start)
-    exec mono src/bin/Debug/net48/GodHand.exe ;;
+    mono src/bin/Debug/net48/GodHand.exe ;;
 esac

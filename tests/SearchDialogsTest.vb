@@ -99,11 +99,10 @@ Public Class SearchDialogsTest
                 Dim shown As Control = Ui.Get(Function() tab.Controls(0))
                 Assert.NotSame(before, shown)
                 Assert.IsType(Of WebBrowser)(shown)
-                If choice = "RadioButton2" Then
-                    ' The site's title, "Yahoo!オークション - 検索結果", read as the page's UTF-8 leaves the tab's text.
-                    Ui.WaitFor(Function() CType(shown, WebBrowser).ReadyState = WebBrowserReadyState.Complete AndAlso CType(shown, WebBrowser).Url.AbsoluteUri.EndsWith("Preview.html"))
-                    Assert.Equal(text, Ui.Get(Function() tab.Text))
-                End If
+                ' The site's titles, "Yahoo!オークション - …", leave the tab's text (the results page read as its UTF-8).
+                Dim done As String = If(choice = "RadioButton2", "Preview.html", "searchAuction?userID=seller01")
+                Ui.WaitFor(Function() CType(shown, WebBrowser).ReadyState = WebBrowserReadyState.Complete AndAlso CType(shown, WebBrowser).Url.AbsoluteUri.EndsWith(done))
+                Assert.Equal(text, Ui.Get(Function() tab.Text))
             Next
             Assert.Contains("x100000001", File.ReadAllText(preview))
         Finally

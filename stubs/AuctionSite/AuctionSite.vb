@@ -1,8 +1,9 @@
 ' Stand-in for the auction site (auctions.yahoo.co.jp and its page. / img. hosts) that the program
 ' browses. Run `mono AuctionSite.exe PORT` and set http_proxy=http://127.0.0.1:PORT: it answers
 ' proxy requests for the category list, category pages and listings, searches, item pages and item
-' images, the login/logout page, the top page and the account pages (signed in by the cookie Y), all
-' built from site.dat beside the exe and served in EUC-JP. Anything else answers 404.
+' images, the login/logout page, the top page, the account pages (signed in by the cookie Y) and the
+' seller search (a seller's open auctions, or a line saying there are none), all built from site.dat
+' beside the exe and served in EUC-JP. Anything else answers 404.
 Module AuctionSite
     Class Cat
         Public No, Parent As Integer, Name As String
@@ -125,16 +126,16 @@ Module AuctionSite
                     "<a href=""" & MyUrls(j) & """>" & MyNames(j) & "</a>(" & Mine(user, New Uri(MyUrls(j)).Query.TrimStart("?"c)).Count() & ")<br>" & vbLf)), True)
             ElseIf i > 0 Then
                 Dim hits = Mine(user, q)
-                html = Page(MyNames(i) & " - Yahoo!オークション", "<p>ID：<b>" & user & "</b></p>" & vbLf & If(Not hits.Any(), "<p>該当するオークションはありません。</p>" & vbLf,
-                    "<table>" & vbLf & "<tr><th>商品名</th><th>現在の価格</th><th>入札</th><th>終了日時</th></tr>" & vbLf & String.Concat(hits.Select(Function(x) _
-                    "<tr><td><a href=""http://page.auctions.yahoo.co.jp/jp/auction/" & x.Id & """>" & x.Title & "</a></td><td>" & Yen(x.Price) & "円</td><td>" &
-                    x.Bids & "</td><td>" & Stamp(x.Ends) & "</td></tr>" & vbLf)) & "</table>" & vbLf), True)
+                html = Page(MyNames(i) & " - Yahoo!オークション", "<p>ID：<b>" & user & "</b></p>" & vbLf & Table(hits), True)
             End If
         ElseIf host = "auctions.yahoo.co.jp" Then
             m = Regex.Match(p, "^/jp/(\d+)-category\.html$")
             If p = "/jp" OrElse p = "/jp/" Then
                 html = Page("Yahoo!オークション", If(user Is Nothing, "", "<p>ログイン中：<b>" & user & "</b></p>" & vbLf) &
                     String.Concat(Cats.Values.Where(Function(x) x.Parent = 0).Select(Function(x) "<a href=""" & Top & x.No & "-category.html"">" & x.Name & "</a><br>" & vbLf)), True)
+            ElseIf p = "/jp/show/searchAuction" Then
+                Dim seller = HttpUtility.ParseQueryString(q)("userID") & "", now = Date.Now
+                html = Page(seller & "さんの出品リスト", "<p>出品者：<b>" & seller & "</b></p>" & vbLf & Table(Items.Where(Function(x) x.Seller = seller AndAlso x.Ends > now).ToList()))
             ElseIf p = "/jp/0-all.html" Then
                 html = AllPage()
             ElseIf p = "/jp/search/auc" Then
@@ -187,6 +188,14 @@ Module AuctionSite
                                End Select
                                Return False
                            End Function).ToList()
+    End Function
+
+    ' The account lists and the seller search: one row an auction, linking its item page.
+    Function Table(hits As List(Of Item)) As String
+        If hits.Count = 0 Then Return "<p>該当するオークションはありません。</p>" & vbLf
+        Return "<table>" & vbLf & "<tr><th>商品名</th><th>現在の価格</th><th>入札</th><th>終了日時</th></tr>" & vbLf & String.Concat(hits.Select(Function(x) _
+            "<tr><td><a href=""http://page.auctions.yahoo.co.jp/jp/auction/" & x.Id & """>" & x.Title & "</a></td><td>" & Yen(x.Price) & "円</td><td>" &
+            x.Bids & "</td><td>" & Stamp(x.Ends) & "</td></tr>" & vbLf)) & "</table>" & vbLf
     End Function
 
     Function InCat(c As Integer, root As Integer) As Boolean
