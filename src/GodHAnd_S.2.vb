@@ -345,8 +345,7 @@ Partial Public Class GodHand_S
             Case "90"
                 ComboBox8.SelectedIndex = 8
             Case "100"
-                ' Every value from "10" to "90" selects its position in the list in order.
-                ComboBox8.SelectedIndex = 10
+                ComboBox8.SelectedIndex = 9
         End Select
 
         'アクセス方式

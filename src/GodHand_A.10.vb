@@ -189,7 +189,7 @@ Partial Public Class GodHand_A
         ' Tab positions above WebMaxPage - 1 are refused. For example, with WebMaxPage = 10, tabs
         ' 0 to 9 are accepted and the eleventh is removed.
         If bIndex > WebMaxPage - 1 Then
-            NotifyIcon1.ShowBalloonTip(3000, "タブの追加に失敗しました", "警告 【 タブの最大数は " + CStr(bIndex - 1) + " ページです 】", ToolTipIcon.Info)
+            NotifyIcon1.ShowBalloonTip(3000, "タブの追加に失敗しました", "警告 【 タブの最大数は " + CStr(WebMaxPage) + " ページです 】", ToolTipIcon.Info)
             TabControl1.TabPages.RemoveAt(bIndex)
             Exit Sub
         End If

@@ -448,6 +448,7 @@ Partial Public Class GodHand_A
         Me.ToolStripProgressBar1.Visible = False
         Me.ToolStripStatusLabel1.Text = "完了"
         Me.ToolStripStatusLabel1.Image = My.Resources.ftp_normal_b
+        ListCountCheck()
 
     End Sub
     '全てのリストを削除する
@@ -502,14 +503,14 @@ Partial Public Class GodHand_A
     End Sub
 
     Private Sub ToolStripMenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem8.Click
-        Me.Opacity = 0.75
+        Me.Opacity = 0.85
         Me.ToolStripDropDownButton1.ToolTipText = "透過率は15%です"
         CheckOffAll()
         ToolStripMenuItem8.Checked = True
     End Sub
 
     Private Sub ToolStripMenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
-        Me.Opacity = 0.6
+        Me.Opacity = 0.7
         Me.ToolStripDropDownButton1.ToolTipText = "透過率は30%です"
         CheckOffAll()
         ToolStripMenuItem9.Checked = True

@@ -51,7 +51,8 @@ Partial Public Class GodHand_A
         ' list needs at least 16 columns and every item 16 subitems.
         strInputLine = "No"
         ' The header and every row must use the same column set (all 1 to 15, or only 1, 2, 3, 6,
-        ' 7); otherwise the values shift under the wrong headings.
+        ' 7); otherwise the values shift under the wrong headings. A cell is written through
+        ' CsvField, so a comma in it (a price such as "15,000") stays in its own field.
         If SearchSpeedPlus = "0" Then
             For intROOP = 1 To 15
                 strInputLine = strInputLine & "," & ListView1.Columns(intROOP).Text
@@ -75,9 +76,9 @@ Partial Public Class GodHand_A
                     If InStr(ListView1.Items(intii).SubItems(intROOP).Text, "[表示中]") > 0 Then
                         ' Mid from position 7 drops the first six characters, so the "[表示中]"
                         ' marker is taken to lead the cell; only the text after it is written.
-                        strData = strData & "," & Mid(ListView1.Items(intii).SubItems(intROOP).Text, 7)
+                        strData = strData & "," & CsvField(Mid(ListView1.Items(intii).SubItems(intROOP).Text, 7))
                     Else
-                        strData = strData & "," & ListView1.Items(intii).SubItems(intROOP).Text
+                        strData = strData & "," & CsvField(ListView1.Items(intii).SubItems(intROOP).Text)
                     End If
                 Next
             Else
@@ -85,9 +86,9 @@ Partial Public Class GodHand_A
                     Select Case intROOP
                         Case 1, 2, 3, 6, 7
                             If InStr(ListView1.Items(intii).SubItems(intROOP).Text, "[表示中]") > 0 Then
-                                strData = strData & "," & Mid(ListView1.Items(intii).SubItems(intROOP).Text, 7)
+                                strData = strData & "," & CsvField(Mid(ListView1.Items(intii).SubItems(intROOP).Text, 7))
                             Else
-                                strData = strData & "," & ListView1.Items(intii).SubItems(intROOP).Text
+                                strData = strData & "," & CsvField(ListView1.Items(intii).SubItems(intROOP).Text)
                             End If
                         Case Else
                     End Select
@@ -119,6 +120,14 @@ Partial Public Class GodHand_A
         LoadWebBrowserProc3(TabControl1.TabCount - 1, strBuff2 & "CsvData.txt")
         BalloonTipLoad(3000, "リストデータ保存", "ステータス", "データの保存が完了しました。")
     End Sub
+    ''' <summary>
+    ''' One CSV field: a value holding a comma, a quote or a line break is quoted, with its quotes
+    ''' doubled; any other value is written as it is.
+    ''' </summary>
+    Private Function CsvField(ByVal Value As String) As String
+        If Value.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) < 0 Then Return Value
+        Return """" & Replace(Value, """", """""") & """"
+    End Function
 #End Region
 
 #Region " 機能拡張 "
@@ -186,13 +195,13 @@ Partial Public Class GodHand_A
         FileOpen(1, INETUSERID, OpenMode.Input)
         Do Until EOF(1)
             strInputLine = LineInput(1)
-            If (InStr(strInputLine, strUserID) > 0) Then
+            If (InStr(strInputLine, strUserID & ";\%") = 1) Then
                 ' Each ID line holds the password between the first two ";\%" markers; +3 skips
-                ' the marker itself, so "id;\%pw;\%" yields "pw". The first line that contains the
-                ' ID anywhere is taken, not only an exact match.
+                ' the marker itself, so "id;\%pw;\%" yields "pw". The line whose first field is
+                ' the ID is taken.
                 strInputLine = Mid(strInputLine, InStr(strInputLine, ";\%") + 3)
                 strInputLine = Mid(strInputLine, 1, InStr(strInputLine, ";\%") - 1)
-                strFromIDFile = Trim(strInputLine)
+                strFromIDFile = UnprotectPass(Trim(strInputLine))
                 Exit Do
             End If
         Loop
@@ -213,68 +222,72 @@ Partial Public Class GodHand_A
         ' The form stays disabled while the wait loops below call DoEvents, so queued clicks
         ' cannot start a second login or another action partway through.
         Me.Enabled = False
+        Try
 
-        ' Logging out first means the session of a previously used ID does not carry over into the
-        ' new login.
-        mURL = "http://login.yahoo.co.jp/config/login?.lg=jp&.intl=jp&logout=1&.src=www&.done=http://www.yahoo.co.jp"
-        newDialog1.ToolStripLabel7.Text = "Yahoo!オークションログアウト中..."
-        ' The label shows at most the first 40 characters of the address.
-        newDialog1.ToolStripLabel8.Text = Mid(mURL, 1, 40)
-        ' Seven steps: logout wait, login page load, form filling and submit each move the bar.
-        newDialog1.ProgressBar1.Maximum = 7
-        newDialog1.ProgressBar1.Value = 0
-        newDialog1.Opacity = Me.Opacity
-        newDialog1.Show()
-        WebBrowser1.Navigate(mURL)
-        ' Navigate returns at once; ReadyState only advances while messages are pumped, hence
-        ' Sleep plus DoEvents instead of a plain wait.
-        Do While WebBrowser1.ReadyState <> WebBrowserReadyState.Complete
-            ToolStripStatusLabel1.Text = "Yahoo!オークションログアウト中..."
-            ToolStripStatusLabel1.Image = My.Resources.ftp_connect_b
+            ' Logging out first means the session of a previously used ID does not carry over into the
+            ' new login.
+            mURL = "http://login.yahoo.co.jp/config/login?.lg=jp&.intl=jp&logout=1&.src=www&.done=http://www.yahoo.co.jp"
+            newDialog1.ToolStripLabel7.Text = "Yahoo!オークションログアウト中..."
+            ' The label shows at most the first 40 characters of the address.
+            newDialog1.ToolStripLabel8.Text = Mid(mURL, 1, 40)
+            ' Seven steps: logout wait, login page load, form filling and submit each move the bar.
+            newDialog1.ProgressBar1.Maximum = 7
+            newDialog1.ProgressBar1.Value = 0
+            newDialog1.Opacity = Me.Opacity
+            newDialog1.Show()
+            WebBrowser1.Navigate(mURL)
+            ' Navigate returns at once; ReadyState only advances while messages are pumped, hence
+            ' Sleep plus DoEvents instead of a plain wait.
+            Do While WebBrowser1.ReadyState <> WebBrowserReadyState.Complete
+                ToolStripStatusLabel1.Text = "Yahoo!オークションログアウト中..."
+                ToolStripStatusLabel1.Image = My.Resources.ftp_connect_b
+                Threading.Thread.Sleep(50)
+                Application.DoEvents()
+                newDialog1.ProgressBar1.Value = 1
+            Loop
+            newDialog1.ProgressBar1.Value = 2
+            Threading.Thread.Sleep(500)
+            mURL = "http://login.yahoo.co.jp/config/login?.src=auc&.pd=&.protoctl=&.v=0&.last=&promo=&.intl=jp&.bypass=&.partner=&pkg=&stepid=&.done=http%3A//auctions.yahoo.co.jp/jp"
+            newDialog1.ToolStripLabel7.Text = "Yahoo!オークションログイン認証中..."
+            newDialog1.ToolStripLabel8.Text = Mid(mURL, 1, 40)
+            newDialog1.ProgressBar1.Value = 3
+            TabControl1.TabPages.Add(myNewPage)
+            TabControl1.SelectedIndex = TabControl1.TabCount - 1
+            TabControl1.TabPages(TabControl1.TabCount - 1).Text = mURL
+            LoadWebBrowserProc4(TabControl1.TabCount - 1, mURL)
+            ' The new tab's browser is reached through GlobalTabIndex - 1, so LoadWebBrowserProc4 must
+            ' leave GlobalTabIndex pointing just past the tab added above.
+            Do While MyWebBrowser(GlobalTabIndex - 1).ReadyState <> WebBrowserReadyState.Complete
+                ToolStripStatusLabel1.Text = "Yahoo!オークションログイン認証中..."
+                ToolStripStatusLabel1.Image = My.Resources.ftp_connect_b
+                Threading.Thread.Sleep(50)
+                Application.DoEvents()
+                newDialog1.ProgressBar1.Value = 4
+            Loop
+            newDialog1.ProgressBar1.Value = 5
+            Threading.Thread.Sleep(200)
+            newDialog1.ToolStripLabel7.Text = "Yahoo!オークションログイン実行中..."
+            newDialog1.ToolStripLabel8.Text = Mid(mURL, 1, 39)
+            ' The page must expose fields named "login" and "passwd", and the first form on it is the
+            ' one submitted.
+            MyWebBrowser(GlobalTabIndex - 1).Document.All.GetElementsByName("login")(0).InnerText = strUserID
+            MyWebBrowser(GlobalTabIndex - 1).Document.All.GetElementsByName("passwd")(0).InnerText = strFromIDFile
+            MyWebBrowser(GlobalTabIndex - 1).Document.Forms(0).InvokeMember("submit")
+            newDialog1.ProgressBar1.Value = 6
+            ' The pause gives the submit time to start navigating, so the loop below does not see the
+            ' previous page's Complete state and exit early.
+            Threading.Thread.Sleep(500)
+            Do While MyWebBrowser(GlobalTabIndex - 1).ReadyState <> WebBrowserReadyState.Complete
+                Threading.Thread.Sleep(50)
+                Application.DoEvents()
+            Loop
+            newDialog1.ProgressBar1.Value = 7
             Threading.Thread.Sleep(50)
-            Application.DoEvents()
-            newDialog1.ProgressBar1.Value = 1
-        Loop
-        newDialog1.ProgressBar1.Value = 2
-        Threading.Thread.Sleep(500)
-        mURL = "http://login.yahoo.co.jp/config/login?.src=auc&.pd=&.protoctl=&.v=0&.last=&promo=&.intl=jp&.bypass=&.partner=&pkg=&stepid=&.done=http%3A//auctions.yahoo.co.jp/jp"
-        newDialog1.ToolStripLabel7.Text = "Yahoo!オークションログイン認証中..."
-        newDialog1.ToolStripLabel8.Text = Mid(mURL, 1, 40)
-        newDialog1.ProgressBar1.Value = 3
-        TabControl1.TabPages.Add(myNewPage)
-        TabControl1.SelectedIndex = TabControl1.TabCount - 1
-        TabControl1.TabPages(TabControl1.TabCount - 1).Text = mURL
-        LoadWebBrowserProc4(TabControl1.TabCount - 1, mURL)
-        ' The new tab's browser is reached through GlobalTabIndex - 1, so LoadWebBrowserProc4 must
-        ' leave GlobalTabIndex pointing just past the tab added above.
-        Do While MyWebBrowser(GlobalTabIndex - 1).ReadyState <> WebBrowserReadyState.Complete
-            ToolStripStatusLabel1.Text = "Yahoo!オークションログイン認証中..."
-            ToolStripStatusLabel1.Image = My.Resources.ftp_connect_b
-            Threading.Thread.Sleep(50)
-            Application.DoEvents()
-            newDialog1.ProgressBar1.Value = 4
-        Loop
-        newDialog1.ProgressBar1.Value = 5
-        Threading.Thread.Sleep(200)
-        newDialog1.ToolStripLabel7.Text = "Yahoo!オークションログイン実行中..."
-        newDialog1.ToolStripLabel8.Text = Mid(mURL, 1, 39)
-        ' The page must expose fields named "login" and "passwd", and the first form on it is the
-        ' one submitted.
-        MyWebBrowser(GlobalTabIndex - 1).Document.All.GetElementsByName("login")(0).InnerText = strUserID
-        MyWebBrowser(GlobalTabIndex - 1).Document.All.GetElementsByName("passwd")(0).InnerText = strFromIDFile
-        MyWebBrowser(GlobalTabIndex - 1).Document.Forms(0).InvokeMember("submit")
-        newDialog1.ProgressBar1.Value = 6
-        ' The pause gives the submit time to start navigating, so the loop below does not see the
-        ' previous page's Complete state and exit early.
-        Threading.Thread.Sleep(500)
-        Do While MyWebBrowser(GlobalTabIndex - 1).ReadyState <> WebBrowserReadyState.Complete
-            Threading.Thread.Sleep(50)
-            Application.DoEvents()
-        Loop
-        Me.Enabled = True
-        newDialog1.ProgressBar1.Value = 7
-        Threading.Thread.Sleep(50)
-        newDialog1.Close()
+        Finally
+            ' The form is enabled and the progress window closed even when a step above fails.
+            Me.Enabled = True
+            newDialog1.Close()
+        End Try
         Me.Activate()
     End Sub
     Private Sub 過去の検索履歴から検索RToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 過去の検索履歴から検索RToolStripMenuItem1.Click
@@ -373,9 +386,10 @@ Partial Public Class GodHand_A
         ListDispCheckChgColorAndText()
     End Sub
     Private Sub MyWebBrowser_ProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs)
-        ' Maximum is set before Value so the new value is checked against the new range.
+        ' Maximum is set before Value so the new value is checked against the new range. The
+        ' browser reports -1 when a load completes, so the value is kept within the bar's range.
         ToolStripProgressBar1.Maximum = e.MaximumProgress
-        ToolStripProgressBar1.Value = e.CurrentProgress
+        ToolStripProgressBar1.Value = Math.Min(Math.Max(e.CurrentProgress, ToolStripProgressBar1.Minimum), ToolStripProgressBar1.Maximum)
     End Sub
 #End Region
 

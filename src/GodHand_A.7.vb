@@ -78,9 +78,9 @@ Partial Public Class GodHand_A
                 ElseIf InStr(mGodHAnd.GlobalRirekiURL, "&auccat=", vbBinaryCompare) > 0 Then
 
                     strCateNo = Mid(mGodHAnd.GlobalRirekiURL, InStr(mGodHAnd.GlobalRirekiURL, "&auccat=", vbBinaryCompare) + 8)
-                    ' This needs another "&" after the auccat value. Without one the length
-                    ' becomes -1 and Mid raises an error.
-                    strCateNo = Mid(strCateNo, 1, InStr(strCateNo, "&", vbBinaryCompare) - 1)
+                    ' The auccat value ends at the next "&", or at the end of the URL when it is
+                    ' the last parameter.
+                    strCateNo = Mid(strCateNo, 1, InStr(strCateNo & "&", "&", vbBinaryCompare) - 1)
 
                 Else
                     Exit Sub
@@ -306,95 +306,98 @@ Partial Public Class GodHand_A
         ' The form stays disabled while the DoEvents loops below run, so clicks cannot start other
         ' work part-way through the login.
         Me.Enabled = False
+        Try
 
-        strURL = "http://login.yahoo.co.jp/config/login?.lg=jp&.intl=jp&logout=1&.src=www&.done=http://www.yahoo.co.jp"
+            strURL = "http://login.yahoo.co.jp/config/login?.lg=jp&.intl=jp&logout=1&.src=www&.done=http://www.yahoo.co.jp"
 
-        GodHand_D.ToolStripLabel7.Text = "Yahoo!オークションログアウト中..."
-        GodHand_D.ToolStripLabel8.Text = Mid(strURL, 1, 40)
-        GodHand_D.ProgressBar1.Maximum = 7
-        GodHand_D.ProgressBar1.Value = 0
-        GodHand_D.Show()
+            GodHand_D.ToolStripLabel7.Text = "Yahoo!オークションログアウト中..."
+            GodHand_D.ToolStripLabel8.Text = Mid(strURL, 1, 40)
+            GodHand_D.ProgressBar1.Maximum = 7
+            GodHand_D.ProgressBar1.Value = 0
+            GodHand_D.Show()
 
 
-        WebBrowser1.Navigate(strURL)
+            WebBrowser1.Navigate(strURL)
 
-        ' The wait has no timeout. It keeps pumping messages until the page reports Complete.
-        Do While WebBrowser1.ReadyState <> WebBrowserReadyState.Complete
+            ' The wait has no timeout. It keeps pumping messages until the page reports Complete.
+            Do While WebBrowser1.ReadyState <> WebBrowserReadyState.Complete
 
-            ToolStripStatusLabel1.Text = "Yahoo!オークションログアウト中..."
-            ToolStripStatusLabel1.Image = My.Resources.ftp_connect_b
+                ToolStripStatusLabel1.Text = "Yahoo!オークションログアウト中..."
+                ToolStripStatusLabel1.Image = My.Resources.ftp_connect_b
+
+                System.Threading.Thread.Sleep(50)
+                Application.DoEvents()
+                GodHand_D.ProgressBar1.Value = 1
+
+            Loop
+
+            GodHand_D.ProgressBar1.Value = 2
+            System.Threading.Thread.Sleep(500)
+
+            strURL = "http://login.yahoo.co.jp/config/login?.src=auc&.pd=&.protoctl=&.v=0&.last=&promo=&.intl=jp&.bypass=&.partner=&pkg=&stepid=&.done=http%3A//auctions.yahoo.co.jp/jp"
+
+            GodHand_D.ToolStripLabel7.Text = "Yahoo!オークションログイン認証中..."
+            GodHand_D.ToolStripLabel8.Text = Mid(strURL, 1, 40)
+            GodHand_D.ProgressBar1.Value = 3
+
+            TabControl1.SelectedIndex = TabControl1.TabCount - 1
+            TabControl1.TabPages(TabControl1.TabCount - 1).Text = strURL
+
+
+            LoadWebBrowserProc4(TabControl1.TabCount - 1, strURL)
+
+
+            ' This expects the browser loaded above to sit at GlobalTabIndex - 1, the last slot handed
+            ' out.
+            Do While MyWebBrowser(GlobalTabIndex - 1).ReadyState <> WebBrowserReadyState.Complete
+
+                ToolStripStatusLabel1.Text = "Yahoo!オークションログイン認証中..."
+                ToolStripStatusLabel1.Image = My.Resources.ftp_connect_b
+
+                System.Threading.Thread.Sleep(50)
+                Application.DoEvents()
+                GodHand_D.ProgressBar1.Value = 4
+
+            Loop
+
+            GodHand_D.ProgressBar1.Value = 5
+            System.Threading.Thread.Sleep(200)
+
+            GodHand_D.ToolStripLabel7.Text = "Yahoo!オークションログイン実行中..."
+            GodHand_D.ToolStripLabel8.Text = Mid(strURL, 1, 39)
+
+
+            ' The page must have elements named "login" and "passwd". Index (0) raises an error if
+            ' either is missing.
+            MyWebBrowser(GlobalTabIndex - 1).Document.All.GetElementsByName("login")(0).InnerText = mGodHAnd.AutoLoginUser
+            MyWebBrowser(GlobalTabIndex - 1).Document.All.GetElementsByName("passwd")(0).InnerText = mGodHAnd.AutoLoginPass
+            MyWebBrowser(GlobalTabIndex - 1).Document.Forms(0).InvokeMember("submit")
+
+
+            GodHand_D.ProgressBar1.Value = 6
+
+            ' The pause lets the submit start navigating before polling begins. Polling at once could
+            ' still see the old page's Complete state.
+            System.Threading.Thread.Sleep(500)
+
+
+            Do While MyWebBrowser(GlobalTabIndex - 1).ReadyState <> WebBrowserReadyState.Complete
+
+
+                System.Threading.Thread.Sleep(50)
+                Application.DoEvents()
+
+            Loop
+
+
+            GodHand_D.ProgressBar1.Value = 7
 
             System.Threading.Thread.Sleep(50)
-            Application.DoEvents()
-            GodHand_D.ProgressBar1.Value = 1
-
-        Loop
-
-        GodHand_D.ProgressBar1.Value = 2
-        System.Threading.Thread.Sleep(500)
-
-        strURL = "http://login.yahoo.co.jp/config/login?.src=auc&.pd=&.protoctl=&.v=0&.last=&promo=&.intl=jp&.bypass=&.partner=&pkg=&stepid=&.done=http%3A//auctions.yahoo.co.jp/jp"
-
-        GodHand_D.ToolStripLabel7.Text = "Yahoo!オークションログイン認証中..."
-        GodHand_D.ToolStripLabel8.Text = Mid(strURL, 1, 40)
-        GodHand_D.ProgressBar1.Value = 3
-
-        TabControl1.SelectedIndex = TabControl1.TabCount - 1
-        TabControl1.TabPages(TabControl1.TabCount - 1).Text = strURL
-
-
-        LoadWebBrowserProc4(TabControl1.TabCount - 1, strURL)
-
-
-        ' This expects the browser loaded above to sit at GlobalTabIndex - 1, the last slot handed
-        ' out.
-        Do While MyWebBrowser(GlobalTabIndex - 1).ReadyState <> WebBrowserReadyState.Complete
-
-            ToolStripStatusLabel1.Text = "Yahoo!オークションログイン認証中..."
-            ToolStripStatusLabel1.Image = My.Resources.ftp_connect_b
-
-            System.Threading.Thread.Sleep(50)
-            Application.DoEvents()
-            GodHand_D.ProgressBar1.Value = 4
-
-        Loop
-
-        GodHand_D.ProgressBar1.Value = 5
-        System.Threading.Thread.Sleep(200)
-
-        GodHand_D.ToolStripLabel7.Text = "Yahoo!オークションログイン実行中..."
-        GodHand_D.ToolStripLabel8.Text = Mid(strURL, 1, 39)
-
-
-        ' The page must have elements named "login" and "passwd". Index (0) raises an error if
-        ' either is missing.
-        MyWebBrowser(GlobalTabIndex - 1).Document.All.GetElementsByName("login")(0).InnerText = mGodHAnd.AutoLoginUser
-        MyWebBrowser(GlobalTabIndex - 1).Document.All.GetElementsByName("passwd")(0).InnerText = mGodHAnd.AutoLoginPass
-        MyWebBrowser(GlobalTabIndex - 1).Document.Forms(0).InvokeMember("submit")
-
-
-        GodHand_D.ProgressBar1.Value = 6
-
-        ' The pause lets the submit start navigating before polling begins. Polling at once could
-        ' still see the old page's Complete state.
-        System.Threading.Thread.Sleep(500)
-
-
-        Do While MyWebBrowser(GlobalTabIndex - 1).ReadyState <> WebBrowserReadyState.Complete
-
-
-            System.Threading.Thread.Sleep(50)
-            Application.DoEvents()
-
-        Loop
-
-
-        Me.Enabled = True
-        GodHand_D.ProgressBar1.Value = 7
-
-        System.Threading.Thread.Sleep(50)
-
-        GodHand_D.Close()
+        Finally
+            ' The form is enabled and the progress window closed even when a step above fails.
+            Me.Enabled = True
+            GodHand_D.Close()
+        End Try
 
         Me.Activate()
 
@@ -638,10 +641,15 @@ Partial Public Class GodHand_A
 
     ''' <summary>
     ''' The next unused browser slot is placed in a new tab. Its Application object is handed back
-    ''' through ppDisp so the new window opens inside it. GlobalTabIndex then moves on by one and
-    ''' must stay within 0 to WebMaxPage.
+    ''' through ppDisp so the new window opens inside it. GlobalTabIndex then moves on by one. Once
+    ''' every slot up to WebMaxPage is used, the new window is cancelled.
     ''' </summary>
     Private Sub WebBrowser_NewWindow2(ByVal sender As Object, ByVal e As WebBrowserNewWindow2EventArgs)
+
+        If GlobalTabIndex > WebMaxPage Then
+            e.Cancel = True
+            Exit Sub
+        End If
 
         Dim tb_new As New TabPage(CStr(TabControl1.TabCount) & "_展開中....")
 

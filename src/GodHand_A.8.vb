@@ -109,11 +109,9 @@ Partial Public Class GodHand_A
                         cal = GodHand_B.ProgressBar1.Maximum
                     End If
                     GodHand_B.ProgressBar1.Value = cal
-                    ' Exit For leaves only the inner k loop. The outer j loop still runs, but
-                    ' every later row leaves on its first empty slot because the bar stays full.
-                    If (GodHand_B.ProgressBar1.Value >= GodHand_B.ProgressBar1.Maximum) Then
-                        Exit For
-                    End If
+                    ' The rest of the row is counted, so the inner k loop ends here and the outer
+                    ' j loop goes on to the next row.
+                    Exit For
                 End If
             Next
         Next
@@ -238,9 +236,9 @@ Partial Public Class GodHand_A
     End Sub
 
     Private Sub WebBrowser2_ProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles WebBrowser2.ProgressChanged
-        ' Both values pass through CInt from Long, and Value must stay between 0 and Maximum.
+        ' Both values pass through CInt from Long, and Value is kept between Minimum and Maximum.
         ToolStripProgressBar1.Maximum = CInt(e.MaximumProgress)
-        ToolStripProgressBar1.Value = CInt(e.CurrentProgress)
+        ToolStripProgressBar1.Value = Math.Min(Math.Max(CInt(e.CurrentProgress), ToolStripProgressBar1.Minimum), ToolStripProgressBar1.Maximum)
     End Sub
 
     Private Sub TreeView1_BeforeCollapse(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles TreeView1.BeforeCollapse
@@ -602,8 +600,7 @@ Partial Public Class GodHand_A
     End Sub
 
     Private Sub Visibledtaskform()
-        Dim t As New GodHand_A
-        t.ShowInTaskbar = False
+        Me.ShowInTaskbar = False
     End Sub
 
 End Class

@@ -215,11 +215,11 @@ Public Class GodHand_C
         Auction_ID = Trim(TextBox1.Text)  'バインドする文字列を取得
         Auction_PASS = Trim(TextBox2.Text)    'バインドする文字列を取得
         AddData = Now.Year() & "/" & Now.Month() & "/" & Now.Day()
-        SQLDate = Auction_ID & LineData & Auction_PASS & LineData & AddData
+        SQLDate = Auction_ID & LineData & ProtectPass(Auction_PASS) & LineData & AddData
         FileOpen(1, INETUSERID, OpenMode.Input)
         While FileSystem.EOF(1) = False
             SQLLine = FileSystem.LineInput(1)
-            If SQLLine = SQLDate Then
+            If InStr(SQLLine, Auction_ID & LineData) = 1 Then
                 MsgBox("入力されたユーザは既に登録済みです", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Yahoo!ログイン設定")
                 TextBox1.Focus()
                 FileClose(1)

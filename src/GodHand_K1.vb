@@ -654,7 +654,7 @@ AucIDMatch:
                 If InStr(BufLine, DoumeiHantei) > 0 And InStr(BufLine, "<td ALIGN=") > 0 Then
 
 
-                    While BufLine <> "</tr>"
+                    While BufLine <> "</tr>" And EOF(FileNum) = False
 
                         AucID = Trim(Mid(DoumeiHantei, InStr(DoumeiHantei, "/auction/") + 9))
                         If InStr(BufLine, DoumeiHantei) > 0 Then
@@ -707,13 +707,13 @@ AucIDMatch:
                     End While
 
 
-                    While InStr(BufLine, "<img src=") <= 0
+                    While InStr(BufLine, "<img src=") <= 0 And EOF(FileNum) = False
                         BufLine = LineInput(FileNum)
                     End While
                     ImgURL = Mid(BufLine, InStr(BufLine, "<img src=") + 10)
                     ImgURL = Mid(ImgURL, 1, InStr(ImgURL, ".jpg") + 3)
 
-                    While InStr(BufLine, "出品者") <= 0
+                    While InStr(BufLine, "出品者") <= 0 And EOF(FileNum) = False
                         BufLine = LineInput(FileNum)
                     End While
 
@@ -1460,9 +1460,11 @@ AucIDMatch:
 
             GodHand_B.Text = "画像展開中[" & JpgFileName & ".jpg]"
 
+            TokutyouCnt = 0
             Do
                 img = Image.FromFile(Path.Combine(localinetfilestr, JpgFileName & ".jpg"))
                 canvas = createThumbnail(img, width, height)
+                img.Dispose()
                 If Err.Number <> 0 Then
                     Err.Clear()
                     TokutyouCnt += 1
@@ -1532,6 +1534,7 @@ AllTokutyou:
         img = Image.FromFile(Path.Combine(localinetfilestr, JpegName & ".jpg"))
         'thumbnail create -> canvas
         canvas = createThumbnail(img, width, height)
+        img.Dispose()
         'add image list
         GodHand_A.AuctionPic.Images.Add(CStr(PictureCnt), canvas)
 

@@ -148,24 +148,27 @@ Partial Public Class GodHand_S
         ' File number 1 is used directly, so nothing else may have number 1 open while this runs.
         FileOpen(1, INETUSERID, OpenMode.Input, OpenAccess.Default, OpenShare.Default)
 
-        Do Until EOF(1)
-            li_buffer = LineInput(1)
+        Try
+            Do Until EOF(1)
+                li_buffer = LineInput(1)
 
-            ' Each line must hold at least two ";\%" separators: name before the first, ID between
-            ' the first and second. Without the second, InStr returns 0, Mid gets a length of -1
-            ' and throws. Example: "name;\%id;\%rest" becomes "name/id".
-            uname = Mid(li_buffer, 1, InStr(li_buffer, ";\%") - 1)
-            li_buffer = Mid(li_buffer, InStr(li_buffer, ";\%") + 3)
-            userid = Mid(li_buffer, 1, InStr(li_buffer, ";\%") - 1)
+                ' Each line must hold at least two ";\%" separators: the ID before the first, the
+                ' password as ActID.dat keeps it between the first and second. Without the second,
+                ' InStr returns 0, Mid gets a length of -1 and throws; file number 1 is still
+                ' closed. Example: "id;\%pw;\%rest" becomes "id/pw".
+                uname = Mid(li_buffer, 1, InStr(li_buffer, ";\%") - 1)
+                li_buffer = Mid(li_buffer, InStr(li_buffer, ";\%") + 3)
+                userid = Mid(li_buffer, 1, InStr(li_buffer, ";\%") - 1)
 
-            ComboBox3.Items.Add(uname & "/" & userid)
+                ComboBox3.Items.Add(uname & "/" & userid)
 
-            i = i + 1
+                i = i + 1
 
 
-        Loop
-
-        FileClose(1)
+            Loop
+        Finally
+            FileClose(1)
+        End Try
 
 
         ' With no account lines, a placeholder is added and selected, and the switch box is

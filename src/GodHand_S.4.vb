@@ -256,7 +256,7 @@ Partial Public Class GodHand_S
             AutoLoginCMB = ComboBox3.SelectedIndex
             If Not Trim(ComboBox3.Text) = "" Then
                 IDdata = Mid(Trim(CStr(ComboBox3.Text)), 1, InStr(Trim(CStr(ComboBox3.Text)), "/") - 1)
-                Pasdata = Mid(Trim(CStr(ComboBox3.Text)), InStr(Trim(CStr(ComboBox3.Text)), "/") + 1)
+                Pasdata = UnprotectPass(Mid(Trim(CStr(ComboBox3.Text)), InStr(Trim(CStr(ComboBox3.Text)), "/") + 1))
             End If
         Else
             AutoLoginFlg = "0"

@@ -212,6 +212,25 @@ Module mGodHAnd
         ' Param deletes the key, and Nothing as KeyName deletes the whole section.
         WritePrivateProfileString(ApName, KeyName, Param, Filename)
     End Sub
+    ''' <summary>
+    ''' A login password as ActID.dat keeps it: protected for the current user and written as
+    ''' Base64.
+    ''' </summary>
+    Function ProtectPass(ByVal Pass As String) As String
+        Return Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(Pass), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+    End Function
+
+    ''' <summary>
+    ''' The password that ProtectPass kept. A value it did not write, such as a password saved
+    ''' before passwords were protected, is returned as it is.
+    ''' </summary>
+    Function UnprotectPass(ByVal Stored As String) As String
+        Try
+            Return System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(Stored), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+        Catch
+            Return Stored
+        End Try
+    End Function
     'MSライブラリー参照(業界参照サイト確認)
 
 End Module

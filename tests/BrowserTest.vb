@@ -29,6 +29,11 @@ Public Class BrowserTest
         Loaded(main, url)
     End Sub
 
+    ' The browser's ProgressChanged as a load completes: the current progress is -1.
+    Public Shared Sub ProgressDone(ByVal b As WebBrowser)
+        Ui.Run(Sub() GetType(WebBrowser).GetMethod("OnProgressChanged", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {New WebBrowserProgressChangedEventArgs(-1, 100)}))
+    End Sub
+
     ' Leaves one tab, as アクティブなタブ以外を閉じる does.
     Private Shared Sub OneTab(ByVal main As GodHand_A)
         Click(main.アクティブなタブ以外を閉じるAToolStripMenuItem)
@@ -76,6 +81,8 @@ Public Class BrowserTest
         Dim first As String = Loaded(main)(0)
         Go(main, Item1)
         Assert.Contains(Item1, File.ReadAllLines(career))
+        ProgressDone(Browser(main))
+        Assert.Equal(0, Ui.Get(Function() main.ToolStripProgressBar1.Value))
         Click(main.ToolStripButton9)
         Loaded(main, first)
         Click(main.ToolStripButton10)
@@ -126,14 +133,26 @@ Public Class BrowserTest
         Loaded(main, Item2)
     End Sub
 
-    ' ユーザ切替 with id registered in ログイン設定 (system\ActID.dat) under password.
+    ' ユーザ切替 with id registered in ログイン設定 (GodHand_C, system\ActID.dat) under password, the
+    ' only ID; neither the file nor the dialog's list shows the password.
     Private Shared Sub LogIn(ByVal main As GodHand_A, ByVal id As String, ByVal password As String)
-        File.WriteAllText(GodHand_A.GetAppPath() & "/system/ActID.dat", id & ";\%" & password & ";\%2026/12/14" & vbCrLf)
-        Ui.Run(Sub()
-                   main.GetType().GetMethod("SetUserIDDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, Nothing)
-                   main.GetType().GetMethod("ToolStripDropDownButton2_DropDownItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).
-                       Invoke(main, {main.ToolStripDropDownButton2, New ToolStripItemClickedEventArgs(main.ToolStripDropDownButton2.DropDownItems(0))})
-               End Sub)
+        Dim ids As String = GodHand_A.GetAppPath() & "/system/ActID.dat"
+        Dim shown As String = Nothing
+        File.WriteAllText(ids, "")
+        Ui.WhenOpen("GodHand_C", Sub(f)
+                                     Dim c As GodHand_C = f
+                                     c.TextBox1.Text = id
+                                     c.TextBox2.Text = password
+                                     c.Button1.PerformClick()
+                                     shown = c.ListView1.Items(0).SubItems(1).Text & " " & c.ListView1.Items(0).SubItems(2).Text
+                                     c.Close()
+                                 End Sub)
+        Click(main.ログイン設定ToolStripMenuItem)
+        Assert.StartsWith(id & " ", shown)
+        Assert.DoesNotContain(password, shown.Substring(id.Length))
+        Assert.DoesNotContain(";\%" & password & ";\%", File.ReadAllText(ids))
+        Ui.Run(Sub() main.GetType().GetMethod("ToolStripDropDownButton2_DropDownItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).
+                   Invoke(main, {main.ToolStripDropDownButton2, New ToolStripItemClickedEventArgs(main.ToolStripDropDownButton2.DropDownItems(0))}))
     End Sub
 
     ' The item pages the page in the selected tab links to.

@@ -103,6 +103,7 @@ Public Class SearchDialogsTest
                 Dim done As String = If(choice = "RadioButton2", "Preview.html", "searchAuction?userID=seller01")
                 Ui.WaitFor(Function() CType(shown, WebBrowser).ReadyState = WebBrowserReadyState.Complete AndAlso CType(shown, WebBrowser).Url.AbsoluteUri.EndsWith(done))
                 Assert.Equal(text, Ui.Get(Function() tab.Text))
+                BrowserTest.ProgressDone(shown)
             Next
             Assert.Contains("x100000001", File.ReadAllText(preview))
         Finally
@@ -125,14 +126,18 @@ Public Class SearchDialogsTest
         ' この条件で検索 fetches the list again from the site.
         History(main, "Button1")
         Assert.Equal(Bihin, Ids(main))
-        ' 条件を変更して検索 opens GodHand_K2 with the keyword filled in.
-        Dim kw As String = Nothing
-        Ui.WhenOpen("GodHand_K2", Sub(f)
-                                      kw = CType(f, GodHand_K2).TextBox1.Text
-                                      CType(f, GodHand_K2).Button2.PerformClick()
-                                  End Sub)
-        History(main, "Button2")
-        Assert.Equal("美品", kw)
-        Assert.Equal(Bihin, Ids(main))
+        ' 条件を変更して検索 opens GodHand_K2 with the keyword filled in, also where the category
+        ' number is the last parameter of the logged URL.
+        For Each logged As String In {"&auccat=23110&", "&auccat=23110"}
+            File.WriteAllText(LogFile, File.ReadAllText(LogFile).Replace("&auccat=23110&", logged))
+            Dim kw As String = Nothing
+            Ui.WhenOpen("GodHand_K2", Sub(f)
+                                          kw = CType(f, GodHand_K2).TextBox1.Text
+                                          CType(f, GodHand_K2).Button2.PerformClick()
+                                      End Sub)
+            History(main, "Button2")
+            Assert.Equal("美品", kw)
+            Assert.Equal(Bihin, Ids(main))
+        Next
     End Sub
 End Class

@@ -6,6 +6,9 @@ Public Class SettingsTest
         Dim ini As String = Path.Combine(GodHand_A.GetAppPath(), "system", "Secure.ini")
         Dim grid As Boolean = Ui.Get(Function() main.ListView1.GridLines)
         Dim pixel As String = Nothing
+        Dim timeout As String = Nothing
+        ' The last access timeout in the list, saved before, is shown when the dialog loads.
+        mGodHAnd.AccessTimeOut = "100"
         Ui.Run(Sub()
                    main.ListView1.Items.Clear()
                    main.ListView1.Items.Add("kept")
@@ -13,6 +16,7 @@ Public Class SettingsTest
         Ui.WhenOpen("GodHand_S", Sub(f)
                                      Dim s As GodHand_S = f
                                      pixel = s.ComboBox12.Text
+                                     timeout = s.ComboBox8.Text
                                      s.CheckBox31.Checked = Not grid
                                      s.ToolStripButton2.PerformClick()
                                  End Sub)
@@ -23,6 +27,7 @@ Public Class SettingsTest
         Assert.Equal(Not grid, Ui.Get(Function() main.ListView1.GridLines))
         ' The image size saved is the one shown, so the item list is kept.
         Assert.Equal(pixel, GetIni("ListViewPalam", "ImgPixel", "", ini))
+        Assert.Equal({"100", "100"}, {timeout, GetIni("Browser", "Timeout", "", ini)})
         Assert.Equal(1, Ui.Get(Function() main.ListView1.Items.Count))
         Ui.Run(Sub() main.ListView1.Items.Clear())
     End Sub

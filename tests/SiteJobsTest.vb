@@ -84,6 +84,33 @@ Public Class SiteJobsTest
         Assert.Contains("%$|コンピュータ\パソコン\デスクトップ%$|none%$|http://auctions.yahoo.co.jp/jp/23110-category.html", File.ReadAllText(sys & "SerchLog.dat"))
     End Sub
 
+    ' J17: リストデータの保存 to a file chosen in the save dialog; a price such as "15,000" stays one field.
+    <Fact>
+    Public Sub SavedListKeepsEachCellInItsColumn()
+        Dim main As GodHand_A = MainWindow.Open()
+        Click(main.標準検索HToolStripMenuItem)
+        Pick(main, "コンピュータ", "パソコン", "デスクトップ")
+        FetchAll(main)
+        Dim csv As String = Path.Combine(Path.GetTempPath(), "J17-" & Guid.NewGuid().ToString("N") & ".csv")
+        Ui.WhenOpen("DialogForm", Sub(f)
+                                      f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = csv
+                                      CType(f.AcceptButton, Button).PerformClick()
+                                  End Sub)
+        Click(main.リストデータの保存PToolStripMenuItem)
+        Dim rows As New List(Of String())
+        Using p As New FileIO.TextFieldParser(csv) With {.Delimiters = {","}, .HasFieldsEnclosedInQuotes = True}
+            While Not p.EndOfData
+                rows.Add(p.ReadFields())
+            End While
+        End Using
+        File.Delete(csv)
+        Assert.Equal(31, rows.Count)
+        Assert.All(rows, Sub(r) Assert.Equal(16, r.Length))
+        Assert.Equal({"デスクトップパソコン美品", "15,000", "500"}, rows.First(Function(r) r(1) = "x100000001").Skip(2).Take(3))
+        ' The preview tab it opened is the one left.
+        Click(main.アクティブなタブ以外を閉じるAToolStripMenuItem)
+    End Sub
+
     <Fact>
     Public Sub FastModesFillTheListFromTheListingInTheChosenOrder()
         Dim main As GodHand_A = MainWindow.Open()
