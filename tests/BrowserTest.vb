@@ -137,19 +137,19 @@ Public Class BrowserTest
     ' only ID; neither the file nor the dialog's list shows the password.
     Private Shared Sub LogIn(ByVal main As GodHand_A, ByVal id As String, ByVal password As String)
         Dim ids As String = GodHand_A.GetAppPath() & "/system/ActID.dat"
-        Dim shown As String = Nothing
+        Dim shown As String() = Nothing
         File.WriteAllText(ids, "")
         Ui.WhenOpen("GodHand_C", Sub(f)
                                      Dim c As GodHand_C = f
                                      c.TextBox1.Text = id
                                      c.TextBox2.Text = password
                                      c.Button1.PerformClick()
-                                     shown = c.ListView1.Items(0).SubItems(1).Text & " " & c.ListView1.Items(0).SubItems(2).Text
+                                     shown = {c.ListView1.Items(0).SubItems(1).Text, c.ListView1.Items(0).SubItems(2).Text}
                                      c.Close()
                                  End Sub)
         Click(main.ログイン設定ToolStripMenuItem)
-        Assert.StartsWith(id & " ", shown)
-        Assert.DoesNotContain(password, shown.Substring(id.Length))
+        Assert.Equal(id, shown(0))
+        Assert.DoesNotContain(password, shown(1))
         Assert.DoesNotContain(";\%" & password & ";\%", File.ReadAllText(ids))
         Ui.Run(Sub() main.GetType().GetMethod("ToolStripDropDownButton2_DropDownItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).
                    Invoke(main, {main.ToolStripDropDownButton2, New ToolStripItemClickedEventArgs(main.ToolStripDropDownButton2.DropDownItems(0))}))
