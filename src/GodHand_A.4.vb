@@ -26,14 +26,14 @@ Partial Public Class GodHand_A
 
     ''' <summary>
     ''' Rebuilds the login ID dropdown from the INETUSERID file. Each line holds fields ended by
-    ''' ";\%", and the first field is the ID shown. For example, "abc;\%xyz;\%" gives dim_tmp "abc"
-    ''' and dim_righttmp "xyz".
+    ''' ";\%", and the first field is the ID shown. For example, "abc;\%xyz;\%" gives AuctionID "abc"
+    ''' and AuctionPASS "xyz".
     ''' </summary>
     Private Sub SetUserIDDrop()
         Dim Temp As String = ""
         Dim idcnt As Integer = 0
-        Dim dim_tmp As String = ""
-        Dim dim_righttmp As String = ""
+        Dim AuctionID As String = ""
+        Dim AuctionPASS As String = ""
         Dim freeNum As Integer
 
         freeNum = FreeFile()
@@ -46,11 +46,11 @@ Partial Public Class GodHand_A
             Temp = LineInput(freeNum)        ' 1行読み込む
             ' Every line must contain ";\%". Without it, InStr returns 0, the length becomes -1,
             ' and Mid raises an exception.
-            dim_tmp = Mid(Temp, 1, InStr(Temp, ";\%") - 1)
+            AuctionID = Mid(Temp, 1, InStr(Temp, ";\%") - 1)
             Temp = Mid(Temp, InStr(Temp, ";\%") + 3)
-            dim_righttmp = Mid(Temp, 1, InStr(Temp, ";\%") - 1)
-            ToolStripDropDownButton2.DropDownItems.Add(dim_tmp, My.Resources.status_offline)
-            ToolStripDropDownButton2.DropDownItems(idcnt).ToolTipText = dim_tmp & "でYahoo!オークションにログインします"
+            AuctionPASS = Mid(Temp, 1, InStr(Temp, ";\%") - 1)
+            ToolStripDropDownButton2.DropDownItems.Add(AuctionID, My.Resources.status_offline)
+            ToolStripDropDownButton2.DropDownItems(idcnt).ToolTipText = AuctionID & "でYahoo!オークションにログインします"
             idcnt += 1
         Loop
 

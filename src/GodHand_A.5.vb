@@ -121,7 +121,7 @@ Partial Public Class GodHand_A
 
                 ' FormOpacity is a transparency percentage, so opacity is its complement. For
                 ' example, "30" gives (100 - 30) / 100 = 0.7.
-                OpacityWork = CDbl((100 - CDbl(FormOpacity)) / 100)
+                OpacityWork = (100 - CDbl(FormOpacity)) / 100
 
                 Me.Opacity = OpacityWork
                 ' All transparency checks are cleared first so that exactly one item ends up

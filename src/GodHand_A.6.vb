@@ -37,13 +37,11 @@ Partial Public Class GodHand_A
         Dim FLine As String
         Dim strPrintda As String
         Dim WK As Integer
-        Dim blnChartSet As Boolean
         Dim strFTPCMDLine As String
 
         CateKubun = "CATE"
         CateCount = 0
         CountX = 0
-        blnChartSet = False
 
         'Header.datの採取
         strFTPCMDLine = "-d " & INETFILEPATH & " -j sjis -o Header.dat " + "http://auctions.yahoo.co.jp/jp/0-all.html"
@@ -60,9 +58,9 @@ Partial Public Class GodHand_A
             Dim EncodeX As System.Text.Encoding = System.Text.Encoding.GetEncoding("euc-jp")
             Dim TargetStream As System.IO.Stream = Response.GetResponseStream()
             Dim ReadStream As New System.IO.StreamReader(TargetStream, EncodeX)
-            Dim sw2 As String = ReadStream.ReadToEnd()
+            Dim strHtml As String = ReadStream.ReadToEnd()
             FileOpen(1, INETFILEPATH & "Header.dat", OpenMode.Output) '出力
-            PrintLine(1, sw2)
+            PrintLine(1, strHtml)
             FileClose(1)
             ReadStream.Close()
         End If
@@ -150,10 +148,10 @@ Partial Public Class GodHand_A
         Dim CateCount As Integer
         Dim CateCountX As Integer
         Dim nodX As Object
-        Dim punpun As String
+        Dim strRest As String
         Dim Option1Set As String
-        Dim Option2Set As String
-        Dim nodChild As TreeNode = New TreeNode()
+        Dim strCacheName As String
+        Dim nodChild As TreeNode
         Dim strPath As String
 
         nodChild = TreeView1.SelectedNode
@@ -178,10 +176,10 @@ Partial Public Class GodHand_A
             ' search. The record counts only when its full path equals the selected node's path.
             If InStr(strLine, ";\%" & nodChild.Text & ";\%") > 0 Then
                 stKenHensu3 = Mid(strLine, 1, InStr(strLine, ";\%") - 1)
-                punpun = Mid(strLine, InStr(strLine, ";\%") + 3)
-                stKenName = Mid(punpun, 1, InStr(punpun, ";\%") - 1)
-                punpun = Mid(punpun, InStr(punpun, ";\%") + 3)
-                stKakutyousi = Trim(punpun)
+                strRest = Mid(strLine, InStr(strLine, ";\%") + 3)
+                stKenName = Mid(strRest, 1, InStr(strRest, ";\%") - 1)
+                strRest = Mid(strRest, InStr(strRest, ";\%") + 3)
+                stKakutyousi = Trim(strRest)
 
                 If stKenHensu3 = strPath Then
                     CateCount = CateCount + 1
@@ -193,7 +191,7 @@ Partial Public Class GodHand_A
 
         'サブカテゴリーへの連結
         Option1Set = ""
-        Option2Set = ""
+        strCacheName = ""
         CateCountX = 0
 
         ' Removes every "/" from the name, so "A/B/C" becomes "ABC". The loop stops after 100
@@ -214,16 +212,16 @@ Partial Public Class GodHand_A
         stKenName = ToLocalFileName(stKenName)
         ' stKenName is reused in the loop below, so the cache file base name is kept here for the
         ' deletes at the end.
-        Option2Set = stKenName
+        strCacheName = stKenName
 
         ' CateCount is 1 only when an exact record was found, which stops being true once the node
         ' has been expanded.
         If CateCount <> 0 Then
             '次のノードが存在しない場合にのみ実行する
             Dim CateCount2 As Integer
-            Dim ReadURL As String
+            Dim strHtml As String
             Dim strFTPCMDLine As String
-            Dim strFILEDATA() As Byte
+            Dim bytFileData() As Byte
             Dim bytsz As Integer
             Dim strLine2 As String
             Dim WebClientX As System.Net.WebClient
@@ -251,14 +249,14 @@ Partial Public Class GodHand_A
                 WebClientX.Dispose()
                 FileOpen(1, INETFILEPATH & stKenName & ".dat", OpenMode.Binary, OpenAccess.Read)
                 bytsz = CInt(LOF(1))
-                ReDim strFILEDATA(bytsz - 1)
-                FileGet(1, strFILEDATA)
+                ReDim bytFileData(bytsz - 1)
+                FileGet(1, bytFileData)
                 FileClose(1)
                 ' The fallback file holds raw EUC-JP (code page 51932) bytes. It is rewritten
                 ' through PrintLine so LineInput can read it back as text.
-                ReadURL = System.Text.Encoding.GetEncoding(51932).GetString(strFILEDATA)
+                strHtml = System.Text.Encoding.GetEncoding(51932).GetString(bytFileData)
                 FileOpen(1, INETFILEPATH & stKenName & ".dat", OpenMode.Output) '出力
-                PrintLine(1, ReadURL)
+                PrintLine(1, strHtml)
                 FileClose(1)
             End If
 
@@ -343,8 +341,8 @@ Partial Public Class GodHand_A
             ' when its target exists.
             Kill(INETFILEPATH & "Catelist_Dum.dat")
             ' Uses the saved base name, because stKenName now holds the last child's label.
-            Kill(INETFILEPATH & Option2Set & "_Reader.dat")
-            Kill(INETFILEPATH & Option2Set & ".dat")
+            Kill(INETFILEPATH & strCacheName & "_Reader.dat")
+            Kill(INETFILEPATH & strCacheName & ".dat")
 
             ToolStripStatusLabel1.Text = "完了"
             ToolStripStatusLabel1.Image = My.Resources.ftp_normal_b
@@ -363,24 +361,22 @@ Partial Public Class GodHand_A
         ' Closes the default instance before a new GodHand_K1 is shown.
         GodHand_K1.Close()
 
-        Dim result As Integer
-        Dim KKK As GodHand_K1
-        KKK = New GodHand_K1
-        Dim X3 As String
-        Dim oW As String
+        Dim GodHand_K1X As GodHand_K1
+        GodHand_K1X = New GodHand_K1
+        Dim strDay As String
+        Dim strMonth As String
 
-        oW = ""
-        X3 = ""
-        result = 0
+        strMonth = ""
+        strDay = ""
 
         '全商品対象で検索します
         If AllSearchMsg = "1" Then
 
-            Dim X2 As DialogResult
+            Dim Answer As DialogResult
             ' MsgBoxResult and DialogResult share the values Yes = 6 and No = 7, so the cast keeps
             ' the comparison valid.
-            X2 = CType(MsgBox("カテゴリ内の全商品を検索します", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "実行確認 [全商品検索]"), DialogResult)
-            If X2 = Windows.Forms.DialogResult.No Then
+            Answer = CType(MsgBox("カテゴリ内の全商品を検索します", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "実行確認 [全商品検索]"), DialogResult)
+            If Answer = Windows.Forms.DialogResult.No Then
                 ' Declining returns 0 without logging or opening a window.
                 Exit Function
             End If
@@ -393,14 +389,14 @@ Partial Public Class GodHand_A
 
         ' Builds "yyyy/MM/dd%$|" by padding month and day to two digits, so month 3 becomes "03".
         Global_J_Print = CStr(Now.Year) & "/"
-        oW = CStr(Now.Month)
-        If oW.Length <> 2 Then
+        strMonth = CStr(Now.Month)
+        If strMonth.Length <> 2 Then
             Global_J_Print = Global_J_Print & "0" & CStr(Now.Month) & "/"
         Else
             Global_J_Print = Global_J_Print & CStr(Now.Month) & "/"
         End If
-        X3 = CStr(Now.Day)
-        If X3.Length <> 2 Then
+        strDay = CStr(Now.Day)
+        If strDay.Length <> 2 Then
             Global_J_Print = Global_J_Print & "0" & CStr(Now.Day) & "%$|"
         Else
             Global_J_Print = Global_J_Print & CStr(Now.Day) & "%$|"
@@ -414,11 +410,11 @@ Partial Public Class GodHand_A
         WriteSerchLogProc()
 
         'キーワード検索へジャンプ
-        KKK.Opacity = Me.Opacity
-        KKK.Show()
+        GodHand_K1X.Opacity = Me.Opacity
+        GodHand_K1X.Show()
 
         ' Always 0 on this path.
-        Return result
+        Return 0
 
     End Function
 
@@ -426,22 +422,20 @@ Partial Public Class GodHand_A
     Private Sub MakeJyoukenURLProc()
         GodHand_K1.Close()
 
-        Dim GWK2 As String
-        Dim GWK3 As String
-        Dim GWK4 As String
+        Dim strRest As String
+        Dim strURL As String
         Dim GodHand_K2X As GodHand_K2
-        Dim Accessit As GodHand_K1
+        Dim GodHand_K1X As GodHand_K1
         Dim strLine As String
         Dim stKenName As String
         Dim stKakutyousi As String
         Dim stKenHensu3 As String
         Dim CateCount As Integer
-        Dim nodChild As TreeNode = New TreeNode()
-        Dim nodChildX As String
+        Dim nodChild As TreeNode
+        Dim strPath As String
 
-        GWK2 = ""
         CateCount = 0
-        Accessit = New GodHand_K1
+        GodHand_K1X = New GodHand_K1
         GodHand_K2X = New GodHand_K2
         nodChild = TreeView1.SelectedNode
 
@@ -450,7 +444,7 @@ Partial Public Class GodHand_A
             Exit Sub
         End If
 
-        nodChildX = nodChild.FullPath
+        strPath = nodChild.FullPath
 
         'おまじない
         Global_J_Jyouken = ""
@@ -467,11 +461,11 @@ Partial Public Class GodHand_A
 
             If InStr(strLine, ";\%" & Trim(nodChild.Text) & ";\%") > 0 Then
                 stKenHensu3 = Mid(strLine, 1, InStr(strLine, ";\%") - 1)
-                GWK3 = Mid(strLine, InStr(strLine, ";\%") + 3)
-                stKenName = Mid(GWK3, 1, InStr(GWK3, ";\%") - 1)
-                GWK3 = Mid(GWK3, InStr(GWK3, ";\%") + 3)
-                stKakutyousi = Trim(GWK3)
-                If stKenHensu3 = nodChildX Then
+                strRest = Mid(strLine, InStr(strLine, ";\%") + 3)
+                stKenName = Mid(strRest, 1, InStr(strRest, ";\%") - 1)
+                strRest = Mid(strRest, InStr(strRest, ";\%") + 3)
+                stKakutyousi = Trim(strRest)
+                If stKenHensu3 = strPath Then
                     CateCount = CateCount + 1
                     Exit While
                 End If
@@ -483,7 +477,7 @@ Partial Public Class GodHand_A
         Global_J_URL = ""
 
         Global_J_URL = ""
-        GWK4 = ""
+        strURL = ""
         Global_J_CateName = ""
         Global_J_CateNo = ""
         Global_J_CateType = ""
@@ -493,7 +487,7 @@ Partial Public Class GodHand_A
         If CateCount > 0 Then
             ' Keeps the link through "/jp/" and appends "search/auc?". For
             ' ".../jp/123-category.html", the number taken below is "123".
-            GWK4 = _
+            strURL = _
                 Mid(stKakutyousi, 1, InStr(stKakutyousi, "/jp/") + 3) & "search/auc?"
 
             stKakutyousi = Mid(stKakutyousi, InStr(stKakutyousi, "/jp/") + 4)
@@ -523,23 +517,23 @@ Partial Public Class GodHand_A
 
                     '検索条件がKuro:はじまりのダイレクトアクセスの場合
                     If Mid(Global_J_URL, 1, 5) = "Kuro:" Then
-                        GlobalKensakuURL = GWK4 & Mid(Global_J_URL, 6)
+                        GlobalKensakuURL = strURL & Mid(Global_J_URL, 6)
                         WriteSerchLogProc()
                         DirectAccessProc()
                         Exit Sub
                     Else
-                        GlobalKensakuURL = GWK4 & Global_J_URL
+                        GlobalKensakuURL = strURL & Global_J_URL
                         WriteSerchLogProc()
                     End If
 
-                    GlobalKensakuURL = GWK4 & Global_J_URL
+                    GlobalKensakuURL = strURL & Global_J_URL
                     GlobalKensakuName = stKenName
                     GlobalKensakuPath = stKenHensu3
 
                     ''[V3.0.2.8]ListView1をクリア
                     ListViewResetProc2()
 
-                    With Accessit
+                    With GodHand_K1X
                         .Opacity = Me.Opacity
                         .Show()
                     End With

@@ -153,7 +153,7 @@ Partial Public Class GodHand_A
         Dim strFilePath As String = "Preview.html"
         Dim intRes As Integer
         Dim tex As String
-        Dim env As Encoding
+        Dim enc As Encoding
         Dim st As StreamReader
         Dim stm As Stream
         Dim req As HttpWebRequest
@@ -169,9 +169,9 @@ Partial Public Class GodHand_A
 
             req = CType(System.Net.WebRequest.Create(mGodHAnd.GlobalKensakuURL), System.Net.HttpWebRequest)
             res = CType(req.GetResponse(), System.Net.HttpWebResponse)
-            env = System.Text.Encoding.GetEncoding("euc-jp")
+            enc = System.Text.Encoding.GetEncoding("euc-jp")
             stm = res.GetResponseStream()
-            st = New StreamReader(stm, env)
+            st = New StreamReader(stm, enc)
             tex = st.ReadToEnd()
 
             FileOpen(1, INETFILEPATH & strFilePath, OpenMode.Output)
@@ -299,9 +299,6 @@ Partial Public Class GodHand_A
 
         Dim GodHand_D As New GodHand_D
         Dim strURL As String
-        Dim strTemp As String
-
-        strTemp = ""
 
         ' The form stays disabled while the DoEvents loops below run, so clicks cannot start other
         ' work part-way through the login.

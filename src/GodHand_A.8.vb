@@ -86,7 +86,7 @@ Partial Public Class GodHand_A
         GodHand_B.ProgressBar1.Value = cal
         GodHand_B.Opacity = Me.Opacity
         GodHand_B.Show()
-        For j = 0 To 1000
+        For j = 0 To WebMaxPage
             For k = 0 To 2000
                 CateList(j).Initialize()
 
@@ -219,9 +219,7 @@ Partial Public Class GodHand_A
         ToolStripStatusLabel1.Image = My.Resources.ftp_connect_b
         ' The URL is kept so that NewWindow can label the new tab with it.
         GlobalAccessUrl = e.Url.ToString
-        Dim Array1 As String
-        Array1 = e.Url.ToString
-        If Array1.Length > 10 And InStr(e.Url.ToString, "res://") = 0 Then
+        If e.Url.ToString.Length > 10 And InStr(e.Url.ToString, "res://") = 0 Then
             ToolStripComboBox1.Text = e.Url.ToString
         End If
     End Sub
@@ -279,27 +277,23 @@ Partial Public Class GodHand_A
     Private Sub TreeView1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TreeView1.MouseDown
         'マウスの右クリック時に、ポインタのある位置のノードをアクティブノードにする
 
-        Dim myNode As New System.Windows.Forms.TreeNode()
         ' This selects the node under the pointer before the context menu opens, so the menu acts
         ' on the clicked node and not the old selection.
-        myNode = TreeView1.GetNodeAt(e.X, e.Y)
-        TreeView1.SelectedNode = myNode
+        TreeView1.SelectedNode = TreeView1.GetNodeAt(e.X, e.Y)
 
     End Sub
 
     Private Sub TreeView1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TreeView1.MouseMove
-        Dim myNode As New System.Windows.Forms.TreeNode()
-        Dim Rtn As IntPtr
+        Dim activeHandle As IntPtr
         ' This runs only while this form is the active window, so hovering over the tree does not
         ' pull focus from another window.
-        Rtn = GetActiveWindow()
-        If Me.Handle = Rtn Then
+        activeHandle = GetActiveWindow()
+        If Me.Handle = activeHandle Then
             Me.TreeView1.Focus()
             ' The selection follows the pointer, so the context menus always describe the node
             ' under the mouse. GetNodeAt returns Nothing over empty space, which clears the
             ' selection.
-            myNode = TreeView1.GetNodeAt(e.X, e.Y)
-            TreeView1.SelectedNode = myNode
+            TreeView1.SelectedNode = TreeView1.GetNodeAt(e.X, e.Y)
             If TreeView1.SelectedNode Is Nothing Then
                 カテゴリを開くOToolStripMenuItem1.Enabled = False
                 カテゴリを開くOToolStripMenuItem.Enabled = False
