@@ -17,19 +17,19 @@ Partial Public Class GodHand_A
     '▲-----------------------------------------------------
     'このタブを閉じる
     Private Sub タブを閉じるToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles タブを閉じるToolStripMenuItem.Click
-        Dim CountTemp As Integer = 0
+        Dim ClosedIndex As Integer = 0
         ' A single tab is never closed, so at least one tab always remains for GetWebBrowserIndex
         ' below.
         If TabControl1.TabCount > 1 Then
             'アクティブなタブインデックス番号を取得する
-            CountTemp = TabControl1.SelectedIndex
+            ClosedIndex = TabControl1.SelectedIndex
             'アクティブなタブを閉じる
             TabControl1.TabPages.RemoveAt(TabControl1.SelectedIndex)
             'もし閉じたタブが一番の右端のタブでなければ、そのアクティブインデックス番号のタブを選択する
-            If TabControl1.TabCount > CountTemp Then
-                TabControl1.SelectedIndex = CountTemp
+            If TabControl1.TabCount > ClosedIndex Then
+                TabControl1.SelectedIndex = ClosedIndex
             Else
-                TabControl1.SelectedIndex = CountTemp - 1
+                TabControl1.SelectedIndex = ClosedIndex - 1
             End If
         End If
         'アクティブブラウザオブジェクト取得
@@ -594,35 +594,34 @@ Partial Public Class GodHand_A
         '▼-------------------------------------------------------
         '▼　選択されたカテゴリ内の全商品を取得
         '▼-------------------------------------------------------
-        Dim fn As String
-        Dim OnkID As String
-        Dim LstCount As String
-        Dim LineStr As String
-        Dim Kt As String
+        Dim CateName As String
+        Dim CatePath As String
+        Dim CateLine As String
+        Dim CateURL As String
+        Dim FileLine As String
         Dim FPath As String
         Dim TL As New TreeNode
         If TreeView1.SelectedNode Is Nothing Then Exit Sub
         TL = TreeView1.SelectedNode
         FPath = TL.FullPath
-        fn = Trim(TreeView1.SelectedNode.Text)
-        LineStr = ""
-        OnkID = ""
-        OnkID = Trim(FPath)
+        CateName = Trim(TreeView1.SelectedNode.Text)
+        CateURL = ""
+        CatePath = Trim(FPath)
         ' File number 1 is fixed here, and FileOpen raises an error if that number is already
         ' open. INETRIREKI is joined without a separator, so it must end with one.
         FileOpen(1, INETRIREKI & "CateList.dat", OpenMode.Input)
         Do Until EOF(1)
-            Kt = LineInput(1)
+            FileLine = LineInput(1)
             ' This is a substring test, not an exact match. The first line that contains the path,
             ' separator and node text wins, and the rest of the file is not read.
-            If InStr(Kt, FPath & ";" & "\" & "%" & fn) > 0 Then
-                LstCount = Trim(Kt)
+            If InStr(FileLine, FPath & ";" & "\" & "%" & CateName) > 0 Then
+                CateLine = Trim(FileLine)
                 ' Each line has the form "<path>;\%<name>;\%<rest>", and the separator is 3
                 ' characters long, hence the +3. The first Mid skips past the first separator. The
                 ' second Mid then keeps what follows the next one. Example: "A\B;\%B;\%xyz" gives
-                ' "B;\%xyz", then LineStr "xyz".
-                LstCount = Mid(LstCount, InStr(LstCount, ";" & "\" & "%") + 3)
-                LineStr = Trim(Mid(LstCount, InStr(LstCount, ";" & "\" & "%") + 3))
+                ' "B;\%xyz", then CateURL "xyz".
+                CateLine = Mid(CateLine, InStr(CateLine, ";" & "\" & "%") + 3)
+                CateURL = Trim(Mid(CateLine, InStr(CateLine, ";" & "\" & "%") + 3))
                 Exit Do
             End If
         Loop
@@ -630,7 +629,7 @@ Partial Public Class GodHand_A
         FileClose(1)
         ' If no line matches, or nothing follows the second separator, the handler returns without
         ' a message.
-        If LineStr = "" Then
+        If CateURL = "" Then
             Exit Sub
         End If
         ' GlobalInfoPages is emptied before each category fetch.
@@ -638,12 +637,9 @@ Partial Public Class GodHand_A
         '検索クエリを作成
         ListViewResetProc2()
 
-        Dim ResultNumber As Integer
-
-        ResultNumber = CategoryKensaku_All(OnkID, fn, LineStr)
         ' Any nonzero result counts as failure. The reset above has already run when the error is
         ' shown, and SetListViewColor is skipped.
-        If ResultNumber <> 0 Then
+        If CategoryKensaku_All(CatePath, CateName, CateURL) <> 0 Then
             MessageBox.Show("カテゴリの取得に失敗しました", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -659,11 +655,11 @@ Partial Public Class GodHand_A
     End Sub
     'カテゴリ内の全商品を取得メニュー
     Private Sub カテゴリ内の全商品を取得ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles カテゴリ内の全商品を取得ToolStripMenuItem.Click
-        Dim fn As String
-        Dim OnkID As String
-        Dim LstCount As String
-        Dim LineStr As String
-        Dim Kt As String
+        Dim CateName As String
+        Dim CatePath As String
+        Dim CateLine As String
+        Dim CateURL As String
+        Dim FileLine As String
         Dim FPath As String
         Dim TL As New TreeNode
         If TreeView1.SelectedNode Is Nothing Then Exit Sub
@@ -672,32 +668,28 @@ Partial Public Class GodHand_A
         If TreeView1.SelectedNode.ImageIndex <> 3 Then Exit Sub
         TL = TreeView1.SelectedNode
         FPath = TL.FullPath
-        fn = Trim(TreeView1.SelectedNode.Text)
-        LineStr = ""
-        OnkID = ""
-        OnkID = Trim(FPath)
+        CateName = Trim(TreeView1.SelectedNode.Text)
+        CateURL = ""
+        CatePath = Trim(FPath)
         FileOpen(1, INETRIREKI & "CateList.dat", OpenMode.Input)
         Do Until EOF(1)
-            Kt = LineInput(1)
-            If InStr(Kt, FPath & ";" & "\" & "%" & fn) > 0 Then
-                LstCount = Trim(Kt)
-                LstCount = Mid(LstCount, InStr(LstCount, ";" & "\" & "%") + 3)
-                LineStr = Trim(Mid(LstCount, InStr(LstCount, ";" & "\" & "%") + 3))
+            FileLine = LineInput(1)
+            If InStr(FileLine, FPath & ";" & "\" & "%" & CateName) > 0 Then
+                CateLine = Trim(FileLine)
+                CateLine = Mid(CateLine, InStr(CateLine, ";" & "\" & "%") + 3)
+                CateURL = Trim(Mid(CateLine, InStr(CateLine, ";" & "\" & "%") + 3))
                 Exit Do
             End If
         Loop
         FileClose(1)
-        If LineStr = "" Then
+        If CateURL = "" Then
             Exit Sub
         End If
         GlobalInfoPages = ""
         '検索クエリを作成
         ListViewResetProc2()
 
-        Dim ResultNumber As Integer
-
-        ResultNumber = CategoryKensaku_All(OnkID, fn, LineStr)
-        If ResultNumber <> 0 Then
+        If CategoryKensaku_All(CatePath, CateName, CateURL) <> 0 Then
             MessageBox.Show("カテゴリの取得に失敗しました", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If

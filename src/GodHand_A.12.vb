@@ -19,8 +19,8 @@ Partial Public Class GodHand_A
         Dim intProgressCnt As Integer = 0
         Dim intROOP As Integer
         Dim strSelectingFilePath As String = ""
-        Dim strBuff2 As String = INETFILEPATH
-        Dim strInputLine As String = ""
+        Dim strPreviewFolder As String = INETFILEPATH
+        Dim strHeaderLine As String = ""
 
         strData = ""
         'フォルダ指定画面の設定
@@ -49,25 +49,25 @@ Partial Public Class GodHand_A
         FileOpen(1, strSelectingFilePath, OpenMode.Output)
         ' Column 0 is replaced by a 1-based "No" counter, and columns 1 to 15 are read, so the
         ' list needs at least 16 columns and every item 16 subitems.
-        strInputLine = "No"
+        strHeaderLine = "No"
         ' The header and every row must use the same column set (all 1 to 15, or only 1, 2, 3, 6,
         ' 7); otherwise the values shift under the wrong headings. A cell is written through
         ' CsvField, so a comma in it (a price such as "15,000") stays in its own field.
         If SearchSpeedPlus = "0" Then
             For intROOP = 1 To 15
-                strInputLine = strInputLine & "," & ListView1.Columns(intROOP).Text
+                strHeaderLine = strHeaderLine & "," & ListView1.Columns(intROOP).Text
             Next
         Else
             For intROOP = 1 To 15
                 Select Case intROOP
                     Case 1, 2, 3, 6, 7
-                        strInputLine = strInputLine & "," & ListView1.Columns(intROOP).Text
+                        strHeaderLine = strHeaderLine & "," & ListView1.Columns(intROOP).Text
                     Case Else
                 End Select
             Next
         End If
 
-        PrintLine(1, strInputLine)
+        PrintLine(1, strHeaderLine)
         For intii = 0 To ListView1.Items.Count - 1
             ' The row number is 1-based: the first item is written as "1,...".
             strData = intii + 1
@@ -107,7 +107,7 @@ Partial Public Class GodHand_A
         FileClose(1)
         ' INETFILEPATH is joined directly to the file name, so it has to end with a path
         ' separator. The preview tab shows this copy, not the file the user chose.
-        FileCopy(strSelectingFilePath, strBuff2 & "CsvData.txt")
+        FileCopy(strSelectingFilePath, strPreviewFolder & "CsvData.txt")
         ToolStripProgressBar1.Visible = False
         ToolStripStatusLabel1.Text = "完了"
         ToolStripStatusLabel1.Image = My.Resources.ftp_normal_b
@@ -117,7 +117,7 @@ Partial Public Class GodHand_A
         TabControl1.TabPages.Add(myNewPage)
         TabControl1.SelectedIndex = TabControl1.TabCount - 1
         TabControl1.TabPages(TabControl1.SelectedIndex).Text = "CSVプレビュー"
-        LoadWebBrowserProc3(TabControl1.TabCount - 1, strBuff2 & "CsvData.txt")
+        LoadWebBrowserProc3(TabControl1.TabCount - 1, strPreviewFolder & "CsvData.txt")
         BalloonTipLoad(3000, "リストデータ保存", "ステータス", "データの保存が完了しました。")
     End Sub
     ''' <summary>
@@ -568,7 +568,7 @@ Partial Public Class GodHand_A
             listViewItemSorter.ColumnModes = New ListViewItemComparer.ComparerMode() _
                     {ListViewItemComparer.ComparerMode.String, _
                     ListViewItemComparer.ComparerMode.Integer}
-            ListView1.ListViewItemSorter = CType(listViewItemSorter, System.Collections.IComparer)
+            ListView1.ListViewItemSorter = listViewItemSorter
             ListView1.Sort()
             ListView1.Height = SplitContainer2.Panel1.Height - 2
             If PanelType = 0 Then
@@ -580,8 +580,8 @@ Partial Public Class GodHand_A
                 ' In this layout 159 pixels are left beside the list; the other layout leaves 2.
                 ListView1.Width = SplitContainer2.Panel1.Width - 159
             Else
-                ToolStrip2.Anchor = CType((AnchorStyles.Left Or AnchorStyles.Top Or _
-                    AnchorStyles.Right Or AnchorStyles.Bottom), System.Windows.Forms.AnchorStyles)
+                ToolStrip2.Anchor = (AnchorStyles.Left Or AnchorStyles.Top Or _
+                    AnchorStyles.Right Or AnchorStyles.Bottom)
                 ' In the side-by-side layout, e.g. a width of 1000 gives a splitter at 400.
                 SplitContainer2.SplitterDistance = SplitContainer2.Width / 2.5
                 ListView1.Width = SplitContainer2.Panel1.Width - 2
@@ -599,8 +599,8 @@ Partial Public Class GodHand_A
             ListView1.Cursor = Cursors.Hand
             ListView1.HideSelection = True
             ListView1.CheckBoxes = True
-            ListView1.Anchor = CType((AnchorStyles.Top Or AnchorStyles.Bottom Or _
-                        AnchorStyles.Left Or AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+            ListView1.Anchor = (AnchorStyles.Top Or AnchorStyles.Bottom Or _
+                        AnchorStyles.Left Or AnchorStyles.Right)
             ' Without this the new list is never shown on the form.
             SplitContainer2.Panel1.Controls.Add(ListView1)
             ListView1.Visible = True

@@ -26,15 +26,15 @@ Partial Public Class GodHand_A
         Me.ListView1.Height = Me.SplitContainer2.Panel1.Height - 2
 
         If mGodHAnd.PanelType = 0 Then
-            Me.ToolStrip2.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+            Me.ToolStrip2.Anchor = (System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left)
             Me.ToolStrip2.Dock = System.Windows.Forms.DockStyle.Top
             ' The Double result is rounded into the Integer SplitterDistance. A height of 460
             ' gives 200. In the vertical case a width of 800 gives 320.
             SplitContainer2.SplitterDistance = SplitContainer2.Height / 2.3
             Me.ListView1.Width = Me.SplitContainer2.Panel1.Width - 159
         Else
-            Me.ToolStrip2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
-                Or (System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right)), System.Windows.Forms.AnchorStyles)
+            Me.ToolStrip2.Anchor = ((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                Or (System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right))
             SplitContainer2.SplitterDistance = SplitContainer2.Width / 2.5
             Me.ListView1.Width = Me.SplitContainer2.Panel1.Width - 2
         End If
@@ -53,8 +53,8 @@ Partial Public Class GodHand_A
         Me.ListView1.HideSelection = True
         Me.ListView1.CheckBoxes = True
 
-        Me.ListView1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
-            Or (System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right)), System.Windows.Forms.AnchorStyles)
+        Me.ListView1.Anchor = ((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or (System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right))
 
         Me.SplitContainer2.Panel1.Controls.Add(Me.ListView1)
 
@@ -70,7 +70,7 @@ Partial Public Class GodHand_A
     Private Sub ListDispCheckChgColorAndText()
 
         Dim LpCnt As Integer
-        Dim BrowserTabText As String
+        Dim SelectedTabText As String
 
         For LpCnt = 0 To Me.ListView1.Items.Count - 1
             ' The marker is only added as a prefix of exactly six characters ("[表示中] " including
@@ -105,7 +105,7 @@ Partial Public Class GodHand_A
         If Me.TabControl1.SelectedTab.Text = "" Then
             Exit Sub
         End If
-        BrowserTabText = Me.TabControl1.SelectedTab.Text
+        SelectedTabText = Me.TabControl1.SelectedTab.Text
 
         For LpCnt = 0 To Me.ListView1.Items.Count - 1
             ' Mode "0" matches the tab text against column 1 and mode "1" against column 2. In
@@ -113,12 +113,12 @@ Partial Public Class GodHand_A
             ' there.
             Select Case mGodHAnd.BrowserTabText
                 Case "0"
-                    If Me.ListView1.Items(LpCnt).SubItems(1).Text = BrowserTabText Then
+                    If Me.ListView1.Items(LpCnt).SubItems(1).Text = SelectedTabText Then
                         Me.ListView1.Items(LpCnt).SubItems(1).Text = "[表示中] " & Me.ListView1.Items(LpCnt).SubItems(1).Text
                         Me.ListView1.Items(LpCnt).ForeColor = Color.Red
                     End If
                 Case "1"
-                    If Me.ListView1.Items(LpCnt).SubItems(2).Text = BrowserTabText Then
+                    If Me.ListView1.Items(LpCnt).SubItems(2).Text = SelectedTabText Then
                         Me.ListView1.Items(LpCnt).SubItems(1).Text = "[表示中] " & Me.ListView1.Items(LpCnt).SubItems(1).Text
                         Me.ListView1.Items(LpCnt).ForeColor = Color.Red
                     End If
@@ -157,7 +157,7 @@ Partial Public Class GodHand_A
         mGodHAnd.MenuRGBColorG = mGodHAnd.RGBColorG
         mGodHAnd.MenuRGBColorB = mGodHAnd.RGBColorB
         ' The Menu colour fields are filled from the back colour before the renderer is replaced.
-        ToolStripManager.Renderer = New System.Windows.Forms.ToolStripProfessionalRenderer(New CustomProfessionalRenderer())
+        ToolStripManager.Renderer = New System.Windows.Forms.ToolStripProfessionalRenderer(New CustomProfessionalColorTable())
 
         mGodHAnd.RGBCutData = ""
 
@@ -320,7 +320,7 @@ Partial Public Class GodHand_A
 
         Select Case PanelTypeMode
             Case "0"
-                Me.ToolStrip2.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+                Me.ToolStrip2.Anchor = (System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left)
                 Me.ToolStrip2.Dock = System.Windows.Forms.DockStyle.Top
                 ' Orientation is set before SplitterDistance because the distance is measured
                 ' along the new axis.
@@ -330,8 +330,8 @@ Partial Public Class GodHand_A
                 mGodHAnd.PanelType = 0
 
             Case "1"
-                Me.ToolStrip2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
-                Or (System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right)), System.Windows.Forms.AnchorStyles)
+                Me.ToolStrip2.Anchor = ((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                Or (System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right))
                 Me.SplitContainer2.Orientation = Orientation.Vertical
                 Me.SplitContainer2.SplitterDistance = Me.SplitContainer2.Width / 2.5
                 Me.ListView1.Width = Me.SplitContainer2.Panel1.Width - 2
@@ -600,7 +600,7 @@ End Class
     ''' <summary>
     ''' メニューの色を MenuRGBColorR/G/B から取る配色表
     ''' </summary>
-    Public Class CustomProfessionalRenderer
+    Public Class CustomProfessionalColorTable
         Inherits ProfessionalColorTable
 
         Private ReadOnly Property MenuColor() As Color

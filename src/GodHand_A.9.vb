@@ -6,12 +6,11 @@ Partial Public Class GodHand_A
     Private Sub ListView1_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListView1.ColumnClick
 
         Dim ListIndex As Integer
-        Dim intIndex As Integer
         Dim strSort As String
 
-        Dim Gakusya As String
-        Dim Gakusya_idx As Integer
-        Dim Hirs As Integer
+        Dim CellText As String
+        Dim PartIndex As Integer
+        Dim PadIndex As Integer
 
         strSort = ""
 
@@ -32,18 +31,18 @@ Partial Public Class GodHand_A
             Case 3, 4, 5
                 For ListIndex = 0 To ListView1.Items.Count - 1
                     strSort = ""
-                    Gakusya = ListView1.Items(ListIndex).SubItems(e.Column).Text
-                    For Gakusya_idx = 0 To 10
-                        If InStr(Gakusya, ",") > 0 Then
+                    CellText = ListView1.Items(ListIndex).SubItems(e.Column).Text
+                    For PartIndex = 0 To 10
+                        If InStr(CellText, ",") > 0 Then
 
-                            strSort = strSort & Mid(Gakusya, 1, InStr(Gakusya, ",") - 1)
-                            Gakusya = (Mid(Gakusya, InStr(Gakusya, ",") + 1))
+                            strSort = strSort & Mid(CellText, 1, InStr(CellText, ",") - 1)
+                            CellText = (Mid(CellText, InStr(CellText, ",") + 1))
 
                         Else
 
-                            strSort = strSort & Gakusya
+                            strSort = strSort & CellText
 
-                            For Hirs = 1 To 12 - strSort.Length
+                            For PadIndex = 1 To 12 - strSort.Length
                                 strSort = "0" & strSort
                             Next
 
@@ -59,14 +58,14 @@ Partial Public Class GodHand_A
             Case 6
                 For ListIndex = 0 To ListView1.Items.Count - 1
                     strSort = ""
-                    Gakusya = ListView1.Items(ListIndex).SubItems(e.Column).Text
+                    CellText = ListView1.Items(ListIndex).SubItems(e.Column).Text
 
-                    If InStr(Gakusya, "分") > 0 Then
-                        strSort = "A" & HoseiAdd(Gakusya)
-                    ElseIf InStr(Gakusya, "時間") > 0 Then
-                        strSort = "B" & HoseiAdd(Gakusya)
+                    If InStr(CellText, "分") > 0 Then
+                        strSort = "A" & HoseiAdd(CellText)
+                    ElseIf InStr(CellText, "時間") > 0 Then
+                        strSort = "B" & HoseiAdd(CellText)
                     Else
-                        strSort = "C" & HoseiAdd(Gakusya)
+                        strSort = "C" & HoseiAdd(CellText)
                     End If
 
 
@@ -76,10 +75,10 @@ Partial Public Class GodHand_A
             Case 7
                 For ListIndex = 0 To ListView1.Items.Count - 1
                     strSort = ""
-                    Gakusya = ListView1.Items(ListIndex).SubItems(e.Column).Text
-                    strSort = strSort & Gakusya
+                    CellText = ListView1.Items(ListIndex).SubItems(e.Column).Text
+                    strSort = strSort & CellText
                     ' Bid counts are padded to five characters, e.g. "7" becomes "00007".
-                    For Hirs = 1 To 5 - strSort.Length
+                    For PadIndex = 1 To 5 - strSort.Length
                         strSort = "0" & strSort
                     Next
                     ListView1.Items(ListIndex).SubItems(e.Column).Text = Trim(strSort)
@@ -121,22 +120,22 @@ Partial Public Class GodHand_A
             ' value of zero comes back as an empty string.
             Case 3, 4, 5
                 For ListIndex = 0 To ListView1.Items.Count - 1
-                    Gakusya = ListView1.Items(ListIndex).SubItems(e.Column).Text
-                    For Hirs = 1 To 12
-                        If Mid(Gakusya, 1, 1) = "0" Then
-                            Gakusya = Mid(Gakusya, 2)
+                    CellText = ListView1.Items(ListIndex).SubItems(e.Column).Text
+                    For PadIndex = 1 To 12
+                        If Mid(CellText, 1, 1) = "0" Then
+                            CellText = Mid(CellText, 2)
                         Else
                             Exit For
                         End If
                     Next
-                    strSort = Format(Val(Gakusya), "#,#")
+                    strSort = Format(Val(CellText), "#,#")
                     ListView1.Items(ListIndex).SubItems(e.Column).Text = Trim(strSort)
                 Next
             Case 6
                 For ListIndex = 0 To ListView1.Items.Count - 1
-                    Gakusya = ListView1.Items(ListIndex).SubItems(e.Column).Text
+                    CellText = ListView1.Items(ListIndex).SubItems(e.Column).Text
                     ' Mid(..., 2) removes the A/B/C class letter added before sorting.
-                    strSort = HoseiDell(Mid(Gakusya, 2))
+                    strSort = HoseiDell(Mid(CellText, 2))
 
                     ListView1.Items(ListIndex).SubItems(e.Column).Text = Trim(strSort)
                 Next
@@ -144,14 +143,14 @@ Partial Public Class GodHand_A
             Case 7
                 '入札数部分の表示を0を消して修正
                 For ListIndex = 0 To ListView1.Items.Count - 1
-                    Gakusya = ListView1.Items(ListIndex).SubItems(e.Column).Text
+                    CellText = ListView1.Items(ListIndex).SubItems(e.Column).Text
 
-                    For Hirs = 1 To 5
-                        If Mid(Gakusya, 1, 1) = "0" Then
+                    For PadIndex = 1 To 5
+                        If Mid(CellText, 1, 1) = "0" Then
                             ' Keeps the last digit, so a bid count of zero still shows "0" instead
                             ' of an empty cell.
-                            If Gakusya.Length > 1 Then
-                                Gakusya = Mid(Gakusya, 2)
+                            If CellText.Length > 1 Then
+                                CellText = Mid(CellText, 2)
                             Else
                                 Exit For
                             End If
@@ -159,7 +158,7 @@ Partial Public Class GodHand_A
                             Exit For
                         End If
                     Next
-                    strSort = Trim(Gakusya)
+                    strSort = Trim(CellText)
 
                     ListView1.Items(ListIndex).SubItems(e.Column).Text = Trim(strSort)
                 Next
@@ -173,33 +172,32 @@ Partial Public Class GodHand_A
     ''' reattaches the unit after a space.
     ''' </summary>
     Private Function HoseiAdd(ByVal hData As String) As String
-        Dim Hirs As Integer
-        Dim strwk As String
-        Dim HosuStr As String
+        Dim PadIndex As Integer
+        Dim strUnit As String
         Dim hd_byte As Integer
 
         HoseiAdd = ""
 
         If InStr(hData, "日") > 0 Then
             hData = Trim(Mid(hData, 1, InStr(hData, "日") - 1))
-            strwk = " 日"
+            strUnit = " 日"
         ElseIf InStr(hData, "時間") > 0 Then
             hData = Trim(Mid(hData, 1, InStr(hData, "時間") - 1))
-            strwk = " 時間"
+            strUnit = " 時間"
         Else
             hData = Trim(Mid(hData, 1, InStr(hData, "分") - 1))
-            strwk = " 分"
+            strUnit = " 分"
         End If
 
-        hd_byte = System.Text.Encoding.GetEncoding("Shift_Jis").GetByteCount(hData.ToString)
+        hd_byte = System.Text.Encoding.GetEncoding("Shift_Jis").GetByteCount(hData)
 
         ' Pads to five Shift_JIS bytes: the loop runs 5 - hd_byte times, so "12" (2 bytes) gets
         ' three zeros and becomes "00012". Full-width digits count two bytes each and so receive
         ' fewer zeros.
-        For Hirs = 0 To 4 - CDbl(hd_byte.ToString)
+        For PadIndex = 0 To 4 - hd_byte
             hData = "0" & hData
         Next
-        HoseiAdd = hData & strwk
+        HoseiAdd = hData & strUnit
 
     End Function
     ''' <summary>
@@ -207,31 +205,31 @@ Partial Public Class GodHand_A
     ''' "00003 時間" back into "3 時間".
     ''' </summary>
     Private Function HoseiDell(ByVal hData As String) As String
-        Dim Hirs As Integer
-        Dim strwk As String
+        Dim PadIndex As Integer
+        Dim strUnit As String
 
         HoseiDell = ""
 
         'データから「時間」「分」を切り出し
         If InStr(hData, "日") > 0 Then
             hData = Trim(Mid(hData, 1, InStr(hData, "日") - 1))
-            strwk = " 日"
+            strUnit = " 日"
         ElseIf InStr(hData, "時間") > 0 Then
             hData = Trim(Mid(hData, 1, InStr(hData, "時間") - 1))
-            strwk = " 時間"
+            strUnit = " 時間"
         Else
             hData = Trim(Mid(hData, 1, InStr(hData, "分") - 1))
-            strwk = " 分"
+            strUnit = " 分"
         End If
 
-        For Hirs = 0 To 5
+        For PadIndex = 0 To 5
             If Mid(hData, 1, 1) = "0" Then
                 hData = Mid(hData, 2)
             Else
                 Exit For
             End If
         Next
-        HoseiDell = hData & strwk
+        HoseiDell = hData & strUnit
     End Function
     ''' <summary>
     ''' Colours come from settings strings in "R,G,B" form. When DrowGrdRevers is "1", rows
@@ -240,13 +238,10 @@ Partial Public Class GodHand_A
     ''' error handler then skips that row's colour assignment.
     ''' </summary>
     Private Sub SetListViewColor()
-        Dim wkset As Boolean
+        Dim ReverseRow As Boolean
         Dim ListIndex As Integer
-        Dim ListCount As Integer
-        Dim ColorSetFlg As Integer
 
-        wkset = True
-        ColorSetFlg = 0
+        ReverseRow = True
 
         If ListView1.Items.Count = 0 Then Exit Sub
         On Error Resume Next
@@ -255,7 +250,7 @@ Partial Public Class GodHand_A
         With Me.ListView1
             If DrowGrdRevers = "1" Then
                 For ListIndex = 0 To ListView1.Items.Count - 1
-                    If wkset = True Then
+                    If ReverseRow = True Then
                         '//文字列のセット処理
                         RGBCutData = Trim(ListReversColRGB)
 
@@ -267,7 +262,7 @@ Partial Public Class GodHand_A
 
                         .Items(ListIndex).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
                         RGBCutData = ""
-                        wkset = False
+                        ReverseRow = False
                     Else
                         '//文字列のセット処理
                         RGBCutData = Trim(ListBackColorRGB)
@@ -280,7 +275,7 @@ Partial Public Class GodHand_A
 
                         .Items(ListIndex).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
                         RGBCutData = ""
-                        wkset = True
+                        ReverseRow = True
                     End If
                 Next
             Else
@@ -374,39 +369,38 @@ Partial Public Class GodHand_A
     End Sub
 
     Private Sub ListView1_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles ListView1.ItemChecked
-        Dim Mei1 As Integer
-        Dim Mei2 As Integer
+        Dim ItemCount As Integer
+        Dim CheckedCount As Integer
 
         ' Label3 ends with " [" so that it and label4 read together as the total count followed by
         ' the checked count.
-        Mei1 = ListView1.Items.Count
-        Mei2 = ListView1.CheckedItems().Count
+        ItemCount = ListView1.Items.Count
+        CheckedCount = ListView1.CheckedItems().Count
 
         'ステータスバーへの件数表示
-        ToolStripStatusLabel3.Text = Mei1 & "件 ["
-        ToolStripStatusLabel4.Text = Mei2 & "件"         'チェックされている項目数
+        ToolStripStatusLabel3.Text = ItemCount & "件 ["
+        ToolStripStatusLabel4.Text = CheckedCount & "件"         'チェックされている項目数
     End Sub
 
     Private Sub ListView1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDown
-        Dim wflg As Boolean
-        Dim hirs As Integer
+        Dim blnOnItem As Boolean
 
 
         If e.Button = Windows.Forms.MouseButtons.Left Then
             blnMouseDown = True
         End If
 
-        wflg = False
+        blnOnItem = False
 
 
         If ListView1.GetItemAt(e.X, e.Y) IsNot Nothing Then
             ' GlobalMouseIndex feeds the ItemCheck filter and the preview below; a press on empty
             ' space sets it to 0.
             GlobalMouseIndex = ListView1.GetItemAt(e.X, e.Y).Index
-            wflg = True
+            blnOnItem = True
         Else
             GlobalMouseIndex = 0
-            wflg = False
+            blnOnItem = False
         End If
 
 
@@ -436,11 +430,11 @@ Partial Public Class GodHand_A
 
         If e.Button = Windows.Forms.MouseButtons.Left Then
 
-            If ListView1.Items.Count = 0 Or wflg = False Then Exit Sub
+            If ListView1.Items.Count = 0 Or blnOnItem = False Then Exit Sub
 
 
             Dim strFName As String
-            Dim i As Object
+            Dim browserIndex As Object
             strFName = ListView1.Items(GlobalMouseIndex).SubItems(1).Text
 
             ' In these search modes the preview loads the image URL held in column 15 directly.
@@ -448,21 +442,21 @@ Partial Public Class GodHand_A
             ' only when that file exists. PicPreview "0" turns previews off in both paths.
             If SearchSpeedPlus = "1" Or SearchSpeedPlus = "2" Then
                 If PicPreview = "0" Then Exit Sub
-                i = GetWebBrowserIndex()
+                browserIndex = GetWebBrowserIndex()
                 PicturePreview = True
                 TabControl1.TabPages(TabControl1.SelectedIndex).Text = "商品画像プレビュー"
-                Me.MyWebBrowser(i).Navigate(ListView1.Items(GlobalMouseIndex).SubItems(15).Text)
+                Me.MyWebBrowser(browserIndex).Navigate(ListView1.Items(GlobalMouseIndex).SubItems(15).Text)
                 Exit Sub
             End If
 
             If File.Exists(INETFILEPATH & strFName & ".jpg") Then
 
                 If PicPreview = "0" Then Exit Sub
-                i = GetWebBrowserIndex()
+                browserIndex = GetWebBrowserIndex()
                 PicturePreview = True
 
                 TabControl1.TabPages(TabControl1.SelectedIndex).Text = "商品画像プレビュー"
-                Me.MyWebBrowser(i).Navigate(INETFILEPATH & strFName & ".jpg")
+                Me.MyWebBrowser(browserIndex).Navigate(INETFILEPATH & strFName & ".jpg")
 
             End If
 
@@ -597,15 +591,11 @@ Partial Public Class GodHand_A
     End Sub
 
     Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton12.Click
-        Dim ss As String
         Dim browserIndex As Object
         browserIndex = GetWebBrowserIndex()
 
         ' Reload navigates again to the current URL instead of calling Refresh.
-        ss = MyWebBrowser(browserIndex).Url.ToString()
-
-
-        MyWebBrowser(browserIndex).Navigate(ss)
+        MyWebBrowser(browserIndex).Navigate(MyWebBrowser(browserIndex).Url.ToString())
 
 
     End Sub
