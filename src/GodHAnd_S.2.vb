@@ -527,8 +527,6 @@ Partial Public Class GodHand_S
     ''' </summary>
     Private Sub setfonttype()
 
-        Dim TestFont As Font
-
         'TreeView用サンプル
         Label23.Text = "AaBbCcXxYyZz"
         Label23.Font = GodHand_A.TreeView1.Font
@@ -546,9 +544,8 @@ Partial Public Class GodHand_S
         ListView1.ForeColor = GodHand_A.ListView1.ForeColor
 
         'GodHand_A含むソフト全体のフォントが対象
-        TestFont = GodHand_A.Font
         Label37.Text = "AaBbCcXxYyZz"
-        Label37.Font = TestFont
+        Label37.Font = GodHand_A.Font
 
     End Sub
 
@@ -881,11 +878,8 @@ Partial Public Class GodHand_S
                                     ByVal e As System.Windows.Forms.MouseEventArgs _
                                     ) Handles TreeView1.MouseDown
 
-        Dim NewNode As New System.Windows.Forms.TreeNode
-
         ' GetNodeAt returns Nothing over empty space, which clears the selection.
-        NewNode = TreeView1.GetNodeAt(e.X, e.Y)
-        TreeView1.SelectedNode = NewNode
+        TreeView1.SelectedNode = TreeView1.GetNodeAt(e.X, e.Y)
 
     End Sub
 

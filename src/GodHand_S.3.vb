@@ -141,7 +141,7 @@ Partial Public Class GodHand_S
         Dim li_buffer As String = ""
         Dim i As Integer = 0
         Dim uname As String = ""
-        Dim userid As String = ""
+        Dim userpass As String = ""
 
         ComboBox3.Items.Clear()
 
@@ -158,9 +158,9 @@ Partial Public Class GodHand_S
                 ' closed. Example: "id;\%pw;\%rest" becomes "id/pw".
                 uname = Mid(li_buffer, 1, InStr(li_buffer, ";\%") - 1)
                 li_buffer = Mid(li_buffer, InStr(li_buffer, ";\%") + 3)
-                userid = Mid(li_buffer, 1, InStr(li_buffer, ";\%") - 1)
+                userpass = Mid(li_buffer, 1, InStr(li_buffer, ";\%") - 1)
 
-                ComboBox3.Items.Add(uname & "/" & userid)
+                ComboBox3.Items.Add(uname & "/" & userpass)
 
                 i = i + 1
 
@@ -368,8 +368,6 @@ Partial Public Class GodHand_S
         ''コンボボックスで現在選択されている色を取得する
         Dim bgColor As Color = System.Drawing.Color.FromName(colorCombo.Items(e.Index).ToString)
 
-        Dim itemColor As System.Drawing.Color = bgColor
-
         ' The frame is placed relative to the bitmap, not to e.Bounds, which is why drawing goes
         ' to a bitmap the size of the item and is copied to e.Bounds afterwards.
         Dim frameRect As New Rectangle(2, 2, e.Bounds.Width - 4, _
@@ -386,17 +384,17 @@ Partial Public Class GodHand_S
         Dim g As Graphics = Graphics.FromImage(Bm)
 
         'Brushオブジェクトを作成する
-        Dim backBrush As Brush = New SolidBrush(GetForeColor(bgColor))
+        Dim textBrush As Brush = New SolidBrush(GetForeColor(bgColor))
 
         '枠描写・色描写
-        DrawFrameBox(g, Color.Black, itemColor, frameRect)
+        DrawFrameBox(g, Color.Black, bgColor, frameRect)
         '色名を描く
-        g.DrawString(bgColor.Name, colorCombo.Font, backBrush, itemLeft)
+        g.DrawString(bgColor.Name, colorCombo.Font, textBrush, itemLeft)
 
         '作成したBitmapをここに貼り付け
         e.Graphics.DrawImage(Bm, e.Bounds)
 
-        backBrush.Dispose()
+        textBrush.Dispose()
         g.Dispose()
         Bm.Dispose()
     End Sub

@@ -65,7 +65,7 @@ Partial Public Class GodHand_S
             StatusBarDisp = "0"
         End If
 
-        FormOpacity = Mid(Trim(CStr(ComboBox1.Text)), 1, InStr(Trim(CStr(ComboBox1.Text)), "%") - 1)
+        FormOpacity = Mid(Trim(ComboBox1.Text), 1, InStr(Trim(ComboBox1.Text), "%") - 1)
 
         If (CheckBox7.Checked = True) Then
             SystemToolsBar = "1"
@@ -255,8 +255,8 @@ Partial Public Class GodHand_S
             AutoLoginFlg = "1"
             AutoLoginCMB = ComboBox3.SelectedIndex
             If Not Trim(ComboBox3.Text) = "" Then
-                IDdata = Mid(Trim(CStr(ComboBox3.Text)), 1, InStr(Trim(CStr(ComboBox3.Text)), "/") - 1)
-                Pasdata = UnprotectPass(Mid(Trim(CStr(ComboBox3.Text)), InStr(Trim(CStr(ComboBox3.Text)), "/") + 1))
+                IDdata = Mid(Trim(ComboBox3.Text), 1, InStr(Trim(ComboBox3.Text), "/") - 1)
+                Pasdata = UnprotectPass(Mid(Trim(ComboBox3.Text), InStr(Trim(ComboBox3.Text), "/") + 1))
             End If
         Else
             AutoLoginFlg = "0"
@@ -291,50 +291,50 @@ Partial Public Class GodHand_S
         '検索完了表示時間
         Select Case ComboBox5.SelectedIndex
             Case 0
-                CompletPopTimer = CInt("1")
+                CompletPopTimer = 1
             Case 1
-                CompletPopTimer = CInt("2")
+                CompletPopTimer = 2
             Case 2
-                CompletPopTimer = CInt("3")
+                CompletPopTimer = 3
             Case 3
-                CompletPopTimer = CInt("4")
+                CompletPopTimer = 4
             Case 4
-                CompletPopTimer = CInt("5")
+                CompletPopTimer = 5
             Case 5
-                CompletPopTimer = CInt("6")
+                CompletPopTimer = 6
             Case 6
-                CompletPopTimer = CInt("7")
+                CompletPopTimer = 7
             Case 7
-                CompletPopTimer = CInt("8")
+                CompletPopTimer = 8
             Case 8
-                CompletPopTimer = CInt("9")
+                CompletPopTimer = 9
             Case 9
-                CompletPopTimer = CInt("10")
+                CompletPopTimer = 10
 
         End Select
 
         '検索後キャンセル画面表示時間
         Select Case ComboBox6.SelectedIndex
             Case 0
-                CancelPopTimer = CInt("1")
+                CancelPopTimer = 1
             Case 1
-                CancelPopTimer = CInt("2")
+                CancelPopTimer = 2
             Case 2
-                CancelPopTimer = CInt("3")
+                CancelPopTimer = 3
             Case 3
-                CancelPopTimer = CInt("4")
+                CancelPopTimer = 4
             Case 4
-                CancelPopTimer = CInt("5")
+                CancelPopTimer = 5
             Case 5
-                CancelPopTimer = CInt("6")
+                CancelPopTimer = 6
             Case 6
-                CancelPopTimer = CInt("7")
+                CancelPopTimer = 7
             Case 7
-                CancelPopTimer = CInt("8")
+                CancelPopTimer = 8
             Case 8
-                CancelPopTimer = CInt("9")
+                CancelPopTimer = 9
             Case 9
-                CancelPopTimer = CInt("10")
+                CancelPopTimer = 10
 
         End Select
 
@@ -542,8 +542,8 @@ Partial Public Class GodHand_S
         Dim ListRGB As String = ""
         Dim ListCombo As String = ""
 
-        Dim ListReversRGB As String = ""
-        Dim ListReversCombo As String = ""
+        Dim ListFontRGB As String = ""
+        Dim ListFontCombo As String = ""
 
         '背景色
         ListFontName = Label30.Font.Name
@@ -551,9 +551,9 @@ Partial Public Class GodHand_S
         ListFontBold = Label30.Font.Bold
         ListFontItalic = Label30.Font.Italic
         ListRGB = Trim(Label32.Text)
-        ListReversRGB = Trim(Label33.Text)
+        ListFontRGB = Trim(Label33.Text)
         ListCombo = colorCombo3.SelectedIndex
-        ListReversCombo = colorCombo4.SelectedIndex
+        ListFontCombo = colorCombo4.SelectedIndex
 
         '反転色
         Dim Wrk_ReversRGB As String = ""
@@ -566,8 +566,8 @@ Partial Public Class GodHand_S
         PutIni("ListViewPalam", "ListBackColorRGB", ListRGB, AUCTIONINI)
         PutIni("ListViewPalam", "ListBackColorCMB", ListCombo, AUCTIONINI)
         '文字色
-        PutIni("ListViewPalam", "ListFontColorRGB", ListReversRGB, AUCTIONINI)
-        PutIni("ListViewPalam", "ListFontColorCMB", ListReversCombo, AUCTIONINI)
+        PutIni("ListViewPalam", "ListFontColorRGB", ListFontRGB, AUCTIONINI)
+        PutIni("ListViewPalam", "ListFontColorCMB", ListFontCombo, AUCTIONINI)
         'フォント
         PutIni("ListViewPalam", "ListFontType", ListFontName, AUCTIONINI)
         PutIni("ListViewPalam", "ListFontSize", ListFontsize, AUCTIONINI)
@@ -584,17 +584,17 @@ Partial Public Class GodHand_S
         ListFontBold = Label37.Font.Bold
         ListFontItalic = Label37.Font.Italic
         ListRGB = Trim(Label35.Text)
-        ListReversRGB = Trim(Label36.Text)
+        ListFontRGB = Trim(Label36.Text)
         ListCombo = colorCombo6.SelectedIndex
-        ListReversCombo = colorCombo7.SelectedIndex
+        ListFontCombo = colorCombo7.SelectedIndex
 
 
         '背景色
         PutIni("SystemOption", "FormBackColorRGB", ListRGB, AUCTIONINI)
         PutIni("SystemOption", "FormBackColorCMB", ListCombo, AUCTIONINI)
         'フォント
-        PutIni("SystemOption", "FormFontColorRGB", ListReversRGB, AUCTIONINI)
-        PutIni("SystemOption", "FormFontColorCMB", ListReversCombo, AUCTIONINI)
+        PutIni("SystemOption", "FormFontColorRGB", ListFontRGB, AUCTIONINI)
+        PutIni("SystemOption", "FormFontColorCMB", ListFontCombo, AUCTIONINI)
         PutIni("SystemOption", "FormFontType", ListFontName, AUCTIONINI)
         PutIni("SystemOption", "FormFontSize", ListFontsize, AUCTIONINI)
         PutIni("SystemOption", "FormFontBold", ListFontBold, AUCTIONINI)

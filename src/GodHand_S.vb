@@ -150,11 +150,11 @@ Partial Public Class GodHand_S
                 Label42.Text = ": 不明"
         End Select
         '画面解像度
-        Dim i As Integer = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
-        Dim j As Integer = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width
+        Dim screenHeight As Integer = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
+        Dim screenWidth As Integer = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width
         ' Height is shown first. For example, a 1920 by 1080 primary screen shows ": 1080 * 1920
         ' Pixel".
-        Label44.Text = ": " & i & " * " & j & " Pixel"
+        Label44.Text = ": " & screenHeight & " * " & screenWidth & " Pixel"
         '電源状況
         ' Mono has no power status (NotImplementedException, which would end the program): unknown then.
         Dim pLine As PowerLineStatus = PowerLineStatus.Unknown

@@ -193,7 +193,6 @@ Module mGodHAnd
     ''' Reads one INI value as a string and falls back to Defaults when the entry is absent.
     ''' </summary>
     Function GetIni(ByVal ApName As String, ByVal KeyName As String, ByVal Defaults As String, ByVal Filename As String) As String
-        Dim result As String
         Dim sEntry As String
         ' The buffer holds 255 characters, so the API returns at most 254 and cuts longer values
         ' short, always ending with a null.
@@ -203,8 +202,7 @@ Module mGodHAnd
         GetPrivateProfileString(ApName, KeyName, Defaults, sEntry, Len(sEntry), Filename)
         ' Dropping everything from the first null on removes both the terminator and the leftover
         ' padding spaces.
-        result = Left(sEntry, InStr(sEntry, vbNullChar) - 1)
-        GetIni = result
+        GetIni = Left(sEntry, InStr(sEntry, vbNullChar) - 1)
     End Function
 
     Sub PutIni(ByVal ApName As String, ByVal KeyName As String, ByVal Param As String, ByVal Filename As String)
