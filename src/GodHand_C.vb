@@ -86,29 +86,29 @@ Public Class GodHand_C
     End Sub
     Private Sub ReadAuctionID()
         'オークションIDファイルの読込
-        Dim Colr As Boolean
-        Dim LineData, AuctionID, AuctionPASS, AuctionUORK, sqlr As String
-        Dim fff, ff As Integer
+        Dim ReverseColorFlg As Boolean
+        Dim Separator, AuctionID, AuctionPASS, AuctionDate, BufLine As String
+        Dim FileNum, ListCnt As Integer
         AuctionID = ""
-        AuctionUORK = ""
+        AuctionDate = ""
         AuctionPASS = ""
-        LineData = ";\%"
-        ff = 0
-        Colr = True
+        Separator = ";\%"
+        ListCnt = 0
+        ReverseColorFlg = True
         'ファイルの読込
-        fff = FreeFile()        'ファイルディスクリプタの設定
-        FileOpen(fff, INETUSERID, OpenMode.Input)
-        While FileSystem.EOF(fff) = False
-            sqlr = FileSystem.LineInput(fff)
-            AuctionID = Mid$(sqlr, 1, InStr(sqlr, LineData) - 1)        'オークションID
-            sqlr = Mid$(sqlr, InStr(sqlr, LineData) + 3)
-            AuctionPASS = Mid$(sqlr, 1, InStr(sqlr, LineData) - 1)      'パスワード
-            sqlr = Mid$(sqlr, InStr(sqlr, LineData) + 3)
-            AuctionUORK = Trim(sqlr)                                    '登録日
+        FileNum = FreeFile()        'ファイルディスクリプタの設定
+        FileOpen(FileNum, INETUSERID, OpenMode.Input)
+        While FileSystem.EOF(FileNum) = False
+            BufLine = FileSystem.LineInput(FileNum)
+            AuctionID = Mid$(BufLine, 1, InStr(BufLine, Separator) - 1)        'オークションID
+            BufLine = Mid$(BufLine, InStr(BufLine, Separator) + 3)
+            AuctionPASS = Mid$(BufLine, 1, InStr(BufLine, Separator) - 1)      'パスワード
+            BufLine = Mid$(BufLine, InStr(BufLine, Separator) + 3)
+            AuctionDate = Trim(BufLine)                                    '登録日
             '
-            ListView1.Items.Add(ff + 1)
+            ListView1.Items.Add(ListCnt + 1)
             If DrowGrdRevers = "1" Then
-                If Colr <> False Then
+                If ReverseColorFlg <> False Then
                     '行の色設定（反転色）------------------------
                     RGBCutData = Trim(ListReversColRGB)
                     RGBColorR = Mid$(RGBCutData, 1, InStr(RGBCutData, ",") - 1)    '赤
@@ -116,10 +116,10 @@ Public Class GodHand_C
                     RGBColorG = Mid$(RGBCutData, 1, InStr(RGBCutData, ",") - 1)   '緑
                     RGBCutData = Mid$(RGBCutData, InStr(RGBCutData, ",") + 1)
                     RGBColorB = Trim(RGBCutData)     '青
-                    ListView1.Items(ff).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
+                    ListView1.Items(ListCnt).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
                     '-----------------------------------------------------------------------------------------------
                     RGBCutData = ""
-                    Colr = False
+                    ReverseColorFlg = False
                 Else
                     '行の色設定（背景色）------------------------
                     RGBCutData = Trim(ListBackColorRGB)
@@ -128,18 +128,18 @@ Public Class GodHand_C
                     RGBColorG = Mid$(RGBCutData, 1, InStr(RGBCutData, ",") - 1)   '緑
                     RGBCutData = Mid$(RGBCutData, InStr(RGBCutData, ",") + 1)
                     RGBColorB = Trim(RGBCutData)     '青
-                    ListView1.Items(ff).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
+                    ListView1.Items(ListCnt).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
                     '-----------------------------------------------------------------------------------------------
                     RGBCutData = ""
-                    Colr = True
+                    ReverseColorFlg = True
                 End If
             End If
-            ListView1.Items(ff).SubItems.Add(AuctionID)
-            ListView1.Items(ff).SubItems.Add(AuctionPASS)
-            ListView1.Items(ff).SubItems.Add(AuctionUORK)
-            ff += 1
+            ListView1.Items(ListCnt).SubItems.Add(AuctionID)
+            ListView1.Items(ListCnt).SubItems.Add(AuctionPASS)
+            ListView1.Items(ListCnt).SubItems.Add(AuctionDate)
+            ListCnt += 1
         End While
-        FileClose(fff)
+        FileClose(FileNum)
     End Sub
     Private Sub ViewSetProc()
         'リストビュー設定
@@ -184,14 +184,14 @@ Public Class GodHand_C
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         'Addボタンクリック
-        Dim SQLLine, SQLDate, AddData As String
+        Dim BufLine, RecordLine, AddDate As String
         Dim Auction_ID, Auction_PASS As String
-        Dim LineData As String
+        Dim Separator As String
         Auction_ID = ""
         Auction_PASS = ""
-        LineData = ";\%"
-        SQLLine = ""
-        AddData = ""
+        Separator = ";\%"
+        BufLine = ""
+        AddDate = ""
         If TextBox1.Text = "" Or TextBox2.Text = "" Then
             Exit Sub
         End If
@@ -214,12 +214,12 @@ Public Class GodHand_C
         End If
         Auction_ID = Trim(TextBox1.Text)  'バインドする文字列を取得
         Auction_PASS = Trim(TextBox2.Text)    'バインドする文字列を取得
-        AddData = Now.Year() & "/" & Now.Month() & "/" & Now.Day()
-        SQLDate = Auction_ID & LineData & ProtectPass(Auction_PASS) & LineData & AddData
+        AddDate = Now.Year() & "/" & Now.Month() & "/" & Now.Day()
+        RecordLine = Auction_ID & Separator & ProtectPass(Auction_PASS) & Separator & AddDate
         FileOpen(1, INETUSERID, OpenMode.Input)
         While FileSystem.EOF(1) = False
-            SQLLine = FileSystem.LineInput(1)
-            If InStr(SQLLine, Auction_ID & LineData) = 1 Then
+            BufLine = FileSystem.LineInput(1)
+            If InStr(BufLine, Auction_ID & Separator) = 1 Then
                 MsgBox("入力されたユーザは既に登録済みです", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Yahoo!ログイン設定")
                 TextBox1.Focus()
                 FileClose(1)
@@ -231,7 +231,7 @@ Public Class GodHand_C
         TextBox1.Text = ""
         TextBox2.Text = ""
         FileOpen(1, INETUSERID, OpenMode.Append)
-        PrintLine(1, SQLDate)
+        PrintLine(1, RecordLine)
         FileClose(1)
         ListView1.Clear()
         Call ViewSetProc()
@@ -245,11 +245,11 @@ Public Class GodHand_C
 
     Private Sub ListView1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDown
         'GetItemAtでListViewItemを取得してそのIndexを取得する
-        Dim NS As Integer
+        Dim ItemIndex As Integer
         If ListView1.GetItemAt(e.X, e.Y) IsNot Nothing Then
-            NS = ListView1.GetItemAt(e.X, e.Y).Index
+            ItemIndex = ListView1.GetItemAt(e.X, e.Y).Index
         Else
-            NS = 0
+            ItemIndex = 0
         End If
     End Sub
 
@@ -263,32 +263,32 @@ Public Class GodHand_C
     End Sub
 
     Private Sub 選択中のユーザを削除するDToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 選択中のユーザを削除するDToolStripMenuItem.Click
-        Dim SQLLine, SQLDate As String
-        Dim Auction_ID, Auction_PASS, Auction_UORK As String
-        Dim LineData As String
+        Dim BufLine, RecordLine As String
+        Dim Auction_ID, Auction_PASS, Auction_Date As String
+        Dim Separator As String
         Auction_ID = ""
         Auction_PASS = ""
-        Auction_UORK = ""
-        LineData = ";\%"
-        SQLLine = ""
+        Auction_Date = ""
+        Separator = ";\%"
+        BufLine = ""
         If ListView1.SelectedItems.Count = 0 Then Exit Sub
         For Count As Integer = 0 To ListView1.Items.Count - 1
             If ListView1.Items(Count).Selected = True Then
                 Auction_ID = ListView1.Items(Count).SubItems(1).Text       '選択行の「オークションID」を取得 
                 Auction_PASS = ListView1.Items(Count).SubItems(2).Text     '選択行の「パスワード」を取得 
-                Auction_UORK = ListView1.Items(Count).SubItems(3).Text      '選択行の「登録日」を取得
+                Auction_Date = ListView1.Items(Count).SubItems(3).Text      '選択行の「登録日」を取得
                 ListView1.Items.RemoveAt(Count)
                 Exit For
             End If
         Next
-        SQLDate = Auction_ID & LineData & Auction_PASS & LineData & Auction_UORK
+        RecordLine = Auction_ID & Separator & Auction_PASS & Separator & Auction_Date
         '第1ファイルオープン
         FileOpen(2, INETUSERID, OpenMode.Input)
         FileOpen(1, INETUSERID2, OpenMode.Output)
         While FileSystem.EOF(2) = False
-            SQLLine = FileSystem.LineInput(2)
-            If SQLDate <> SQLLine Then
-                PrintLine(1, SQLLine)
+            BufLine = FileSystem.LineInput(2)
+            If RecordLine <> BufLine Then
+                PrintLine(1, BufLine)
             End If
         End While
         FileClose(1)
@@ -301,32 +301,32 @@ Public Class GodHand_C
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
-        Dim SQLLine, SQLDate As String
-        Dim Auction_ID, Auction_PASS, Auction_UORK As String
-        Dim LineData As String
+        Dim BufLine, RecordLine As String
+        Dim Auction_ID, Auction_PASS, Auction_Date As String
+        Dim Separator As String
         Auction_ID = ""
         Auction_PASS = ""
-        Auction_UORK = ""
-        LineData = ";\%"
-        SQLLine = ""
+        Auction_Date = ""
+        Separator = ";\%"
+        BufLine = ""
         If ListView1.SelectedItems.Count = 0 Then Exit Sub
         For Count As Integer = 0 To ListView1.Items.Count - 1
             If ListView1.Items(Count).Selected = True Then
                 Auction_ID = ListView1.Items(Count).SubItems(1).Text       '選択行の「オークションID」を取得 
                 Auction_PASS = ListView1.Items(Count).SubItems(2).Text     '選択行の「パスワード」を取得 
-                Auction_UORK = ListView1.Items(Count).SubItems(3).Text      '選択行の「登録日」を取得
+                Auction_Date = ListView1.Items(Count).SubItems(3).Text      '選択行の「登録日」を取得
                 ListView1.Items.RemoveAt(Count)
                 Exit For
             End If
         Next
-        SQLDate = Auction_ID & LineData & Auction_PASS & LineData & Auction_UORK
+        RecordLine = Auction_ID & Separator & Auction_PASS & Separator & Auction_Date
         '第1ファイルオープン
         FileOpen(2, INETUSERID, OpenMode.Input)
         FileOpen(1, INETUSERID2, OpenMode.Output)
         While FileSystem.EOF(2) = False
-            SQLLine = FileSystem.LineInput(2)
-            If SQLDate <> SQLLine Then
-                PrintLine(1, SQLLine)
+            BufLine = FileSystem.LineInput(2)
+            If RecordLine <> BufLine Then
+                PrintLine(1, BufLine)
             End If
         End While
         FileClose(1)

@@ -51,16 +51,15 @@ Public Class GodHand_K1
 
         On Error Resume Next
 
-        Dim PicCountReset As Boolean
+        Dim ReverseColorFlg As Boolean
         Dim BufLine As String
         Dim FileNum As Integer
-        Dim SyosaiNum As Integer
         Dim JpgFileName As String
         Dim JpgFileName2 As String
         Dim StartsPos As Integer
 
-        Dim POS As String
-        Dim HANBETU_STRING As String
+        Dim TimeText As String
+        Dim THUMBNAIL_STRING As String
         Dim IKO_FLG As Integer
 
         Dim LogKen As String
@@ -74,9 +73,8 @@ Public Class GodHand_K1
             LogSyo = "LogSyo_J_Data"
         End If
 
-        PicCountReset = True
+        ReverseColorFlg = True
         FileNum = FreeFile()
-        SyosaiNum = FreeFile()
         StartsPos = 0
         ProgressBar2.Maximum = GlobalSyouhinCnt
         ProgressBar2.Value = StartsPos
@@ -85,23 +83,23 @@ Public Class GodHand_K1
         Dim ii As Integer
         Dim AucID As String
         Dim Chiiki As String
-        Dim SyouhinCntNum As Integer
-        Dim Tobira1 As String
+        Dim PayLineCnt As Integer
+        Dim SellerRating As String
         Dim StartDate As String
-        Dim Susupe8 As String
-        Dim Tobira2 As String
-        Dim Susupe1 As String
-        Dim Susupe2 As String
+        Dim StartPrice As String
+        Dim EasyPay As String
+        Dim NowPrice As String
+        Dim RestTime As String
         Dim HyoukaSeigen As String
-        Dim Susupe6 As String
-        Dim Susupe7 As String
-        Dim Susupe3 As String
-        Dim Susupe5 As String
+        Dim BidUnit As String
+        Dim BidCount As String
+        Dim TopBidder As String
+        Dim Quantity As String
         Dim EndDate As String
-        Dim Susupe4 As String
+        Dim SellerID As String
         Dim AucTitle As String
         Dim ListCnt As Integer
-        Dim ITEM_LIST_MOGO As String
+        Dim ITEM_PAGE_TEXT As String
         Dim strURL As String
         Dim objEncode As System.Text.Encoding
         Dim objStreamReader As System.IO.StreamReader
@@ -130,10 +128,10 @@ Public Class GodHand_K1
                 objEncode = System.Text.Encoding.GetEncoding("euc-jp")
                 objStream = objWebRes.GetResponseStream()
                 objStreamReader = New System.IO.StreamReader(objStream, objEncode)
-                ITEM_LIST_MOGO = objStreamReader.ReadToEnd
+                ITEM_PAGE_TEXT = objStreamReader.ReadToEnd
 
                 FileOpen(1, INETFILEPATH & LogSyo & ".dat", OpenMode.Output)
-                PrintLine(1, ITEM_LIST_MOGO)
+                PrintLine(1, ITEM_PAGE_TEXT)
                 FileClose(1)
                 objStreamReader.Close()
 
@@ -145,25 +143,25 @@ Public Class GodHand_K1
             End If
 
             AucTitle = ""
-            Susupe4 = ""
-            Tobira1 = ""
+            SellerID = ""
+            SellerRating = ""
             AucID = ""
-            SyouhinCntNum = 0
-            Tobira2 = ""
-            Susupe1 = ""
-            Susupe2 = ""
-            POS = ""
-            Susupe3 = ""
-            Susupe5 = ""
-            Susupe7 = ""
-            Susupe8 = ""
-            Susupe6 = ""
+            PayLineCnt = 0
+            EasyPay = ""
+            NowPrice = ""
+            RestTime = ""
+            TimeText = ""
+            TopBidder = ""
+            Quantity = ""
+            BidCount = ""
+            StartPrice = ""
+            BidUnit = ""
             Chiiki = ""
             StartDate = ""
             EndDate = ""
             HyoukaSeigen = ""
             JpgFileName2 = ""
-            HANBETU_STRING = ""
+            THUMBNAIL_STRING = ""
 
             HyoukaSeigen = "なし"
             '/////////詳細ページロード
@@ -195,35 +193,35 @@ Public Class GodHand_K1
 
                 '出品者
                 If InStr(BufLine, "http://openuser.auctions.yahoo.co.jp/jp/user/") > 0 And InStr(BufLine, "出品者のその他のオークション") = 0 And InStr(BufLine, "<B>Copyright(C)") = 0 Then
-                    If Susupe4 = "" Then
+                    If SellerID = "" Then
                         If InStr(BufLine, "userID=") > 0 Then
-                            Susupe4 = Mid(BufLine, InStr(BufLine, ">") + 1)
+                            SellerID = Mid(BufLine, InStr(BufLine, ">") + 1)
                             BufLine = Mid(BufLine, InStr(BufLine, ">") + 1)
-                            Susupe4 = Mid(Susupe4, 1, InStr(Susupe4, "</A>") - 1)
-                            BufLine = Mid(BufLine, InStr(BufLine, "userID=" & Susupe4))
-                            Tobira1 = Mid(BufLine, InStr(BufLine, ">") + 1)
-                            Tobira1 = Mid(Tobira1, 1, InStr(Tobira1, "</A>") - 1)
+                            SellerID = Mid(SellerID, 1, InStr(SellerID, "</A>") - 1)
+                            BufLine = Mid(BufLine, InStr(BufLine, "userID=" & SellerID))
+                            SellerRating = Mid(BufLine, InStr(BufLine, ">") + 1)
+                            SellerRating = Mid(SellerRating, 1, InStr(SellerRating, "</A>") - 1)
                         End If
                     End If
                 End If
 
                 '支払い方法
                 If InStr(BufLine, "支払い方法") > 0 Then
-                    SyouhinCntNum = 0
+                    PayLineCnt = 0
                     Do
-                        Tobira2 = "×"
+                        EasyPay = "×"
                         If InStr(BufLine, "発送方法") > 0 Then
                             Exit Do
                         End If
                         If InStr(BufLine, "・Yahoo!かんたん決済") > 0 Then
-                            Tobira2 = "○"
+                            EasyPay = "○"
                             Exit Do
                         End If
                         If BufLine <> "" Then
                             BufLine = LineInput(FileNum)
                         End If
-                        SyouhinCntNum += 1
-                        If SyouhinCntNum > 50 Then
+                        PayLineCnt += 1
+                        If PayLineCnt > 50 Then
                             Exit Do
                         End If
                     Loop
@@ -232,9 +230,9 @@ Public Class GodHand_K1
 
                 '現在の価格
                 If InStr(BufLine, "現在の価格：") > 0 Then
-                    Susupe1 = Mid(BufLine, InStr(BufLine, "<B>") + 3)
-                    Susupe1 = Mid(Susupe1, 1, InStr(Susupe1, "</B>") - 1)
-                    Susupe1 = Trim(Mid(Susupe1, 1, InStr(Susupe1, "円") - 1))
+                    NowPrice = Mid(BufLine, InStr(BufLine, "<B>") + 3)
+                    NowPrice = Mid(NowPrice, 1, InStr(NowPrice, "</B>") - 1)
+                    NowPrice = Trim(Mid(NowPrice, 1, InStr(NowPrice, "円") - 1))
                 End If
 
                 '残り時間
@@ -242,15 +240,15 @@ Public Class GodHand_K1
 
                     BufLine = LineInput(FileNum)
                     If InStr(BufLine, "<font color=""red"">") = 0 Then
-                        Susupe2 = BufLine
+                        RestTime = BufLine
                     Else
-                        Susupe2 = Mid(BufLine, InStr(BufLine, "red") + 5)
-                        Susupe2 = Mid(Susupe2, 1, InStr(Susupe2, "</font>") - 1)
+                        RestTime = Mid(BufLine, InStr(BufLine, "red") + 5)
+                        RestTime = Mid(RestTime, 1, InStr(RestTime, "</font>") - 1)
                     End If
-                    If InStr(Susupe2, " ") > 0 Then
-                        POS = Mid(Susupe2, 1, InStr(Susupe2, " ") - 1)
-                        POS = POS & Mid(Susupe2, InStr(Susupe2, " ") + 1)
-                        Susupe2 = POS
+                    If InStr(RestTime, " ") > 0 Then
+                        TimeText = Mid(RestTime, 1, InStr(RestTime, " ") - 1)
+                        TimeText = TimeText & Mid(RestTime, InStr(RestTime, " ") + 1)
+                        RestTime = TimeText
                     End If
 
                 End If
@@ -261,10 +259,10 @@ Public Class GodHand_K1
                     BufLine = LineInput(FileNum)
 
                     If BufLine <> "なし" Then
-                        Susupe3 = Mid(BufLine, InStr(BufLine, ">") + 1)
-                        Susupe3 = Trim(Mid(Susupe3, 1, InStr(Susupe3, "</") - 1))
+                        TopBidder = Mid(BufLine, InStr(BufLine, ">") + 1)
+                        TopBidder = Trim(Mid(TopBidder, 1, InStr(TopBidder, "</") - 1))
                     Else
-                        Susupe3 = ""
+                        TopBidder = ""
                     End If
 
                 End If
@@ -273,11 +271,11 @@ Public Class GodHand_K1
                 '数量
                 If InStr(BufLine, "数量：") > 0 Then
 
-                    Susupe5 = Mid(BufLine, InStr(BufLine, "</FONT></TD><TD><FONT COLOR=""#000000"">") + 38)
-                    Susupe5 = Trim(Mid(Susupe5, 1, InStr(Susupe5, "</FONT") - 1))
-                    If InStr(Susupe5, "COLOR=") > 0 Then
-                        Susupe5 = Mid(Susupe5, InStr(Susupe5, "COLOR="))
-                        Susupe5 = Trim(Mid(Susupe5, InStr(Susupe5, ">") + 1))
+                    Quantity = Mid(BufLine, InStr(BufLine, "</FONT></TD><TD><FONT COLOR=""#000000"">") + 38)
+                    Quantity = Trim(Mid(Quantity, 1, InStr(Quantity, "</FONT") - 1))
+                    If InStr(Quantity, "COLOR=") > 0 Then
+                        Quantity = Mid(Quantity, InStr(Quantity, "COLOR="))
+                        Quantity = Trim(Mid(Quantity, InStr(Quantity, ">") + 1))
                     End If
 
                 End If
@@ -286,19 +284,19 @@ Public Class GodHand_K1
                 '入札件数
                 If InStr(BufLine, "入札件数：") > 0 Then
 
-                    Susupe7 = Mid(BufLine, InStr(BufLine, "<SMALL>") - 10)
-                    Susupe7 = Mid(Susupe7, InStr(Susupe7, ">") + 1)
-                    Susupe7 = Trim(Mid(Susupe7, 1, InStr(Susupe7, "<") - 1))
+                    BidCount = Mid(BufLine, InStr(BufLine, "<SMALL>") - 10)
+                    BidCount = Mid(BidCount, InStr(BidCount, ">") + 1)
+                    BidCount = Trim(Mid(BidCount, 1, InStr(BidCount, "<") - 1))
 
                 End If
 
                 '開始価格
                 If InStr(BufLine, "開始価格：") > 0 Then
 
-                    Susupe8 = Mid(BufLine, InStr(BufLine, "円") - 15)
-                    Susupe8 = Mid(Susupe8, InStr(Susupe8, ">") + 1)
-                    Susupe8 = Mid(Susupe8, 1, InStr(Susupe8, "<") - 1)
-                    Susupe8 = Trim(Mid(Susupe8, 1, InStr(Susupe8, "円") - 1))
+                    StartPrice = Mid(BufLine, InStr(BufLine, "円") - 15)
+                    StartPrice = Mid(StartPrice, InStr(StartPrice, ">") + 1)
+                    StartPrice = Mid(StartPrice, 1, InStr(StartPrice, "<") - 1)
+                    StartPrice = Trim(Mid(StartPrice, 1, InStr(StartPrice, "円") - 1))
 
 
                 End If
@@ -307,10 +305,10 @@ Public Class GodHand_K1
                 '入札単位
                 If InStr(BufLine, "入札単位：") > 0 Then
 
-                    Susupe6 = Mid(BufLine, InStr(BufLine, "円") - 20, 25)
-                    Susupe6 = Mid(Susupe6, InStr(Susupe6, ">") + 1)
-                    Susupe6 = Mid(Susupe6, 1, InStr(Susupe6, "<") - 1)
-                    Susupe6 = Trim(Mid(Susupe6, 1, InStr(Susupe6, "円") - 1))
+                    BidUnit = Mid(BufLine, InStr(BufLine, "円") - 20, 25)
+                    BidUnit = Mid(BidUnit, InStr(BidUnit, ">") + 1)
+                    BidUnit = Mid(BidUnit, 1, InStr(BidUnit, "<") - 1)
+                    BidUnit = Trim(Mid(BidUnit, 1, InStr(BidUnit, "円") - 1))
 
 
                 End If
@@ -444,13 +442,13 @@ Public Class GodHand_K1
             If JpgFileName2 <> "" Then
 
 
-                HANBETU_STRING = ""
-                HANBETU_STRING = HANBETU_STRING & "<a href=" & strURL
-                HANBETU_STRING = HANBETU_STRING & " target=""_blank"" title=""価格:\" & Susupe1
-                HANBETU_STRING = HANBETU_STRING & "　入札:" & Susupe7 & "件　残り:" & Susupe2 & """>"
-                HANBETU_STRING = HANBETU_STRING & "<img src=" & JpgFileName2 & " WIDTH=130 HEIGHT=120 BORDER=0></a>"
+                THUMBNAIL_STRING = ""
+                THUMBNAIL_STRING = THUMBNAIL_STRING & "<a href=" & strURL
+                THUMBNAIL_STRING = THUMBNAIL_STRING & " target=""_blank"" title=""価格:\" & NowPrice
+                THUMBNAIL_STRING = THUMBNAIL_STRING & "　入札:" & BidCount & "件　残り:" & RestTime & """>"
+                THUMBNAIL_STRING = THUMBNAIL_STRING & "<img src=" & JpgFileName2 & " WIDTH=130 HEIGHT=120 BORDER=0></a>"
 
-                PrintLine(4, HANBETU_STRING)
+                PrintLine(4, THUMBNAIL_STRING)
             End If
 
             With GodHand_A.ListView1
@@ -464,7 +462,7 @@ Public Class GodHand_K1
                 .Items.Add("", 0)
 
                 If DrowGrdRevers = "1" Then ' リバースする時
-                    If PicCountReset = True Then
+                    If ReverseColorFlg = True Then
                         RGBCutData = Trim(ListReversColRGB)
                         RGBColorR = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
                         RGBCutData = Mid(RGBCutData, InStr(RGBCutData, ",") + 1)
@@ -473,7 +471,7 @@ Public Class GodHand_K1
                         RGBColorB = Trim(RGBCutData)
                         .Items.Item(ListCnt).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
                         RGBCutData = ""
-                        PicCountReset = False
+                        ReverseColorFlg = False
                     Else
                         RGBCutData = Trim(ListBackColorRGB)
                         RGBColorR = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
@@ -483,7 +481,7 @@ Public Class GodHand_K1
                         RGBColorB = Trim(RGBCutData)
                         .Items.Item(ListCnt).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
                         RGBCutData = ""
-                        PicCountReset = True
+                        ReverseColorFlg = True
                     End If
                 End If
 
@@ -495,17 +493,17 @@ Public Class GodHand_K1
 
                 .Items.Item(ListCnt).SubItems.Add(AucID)
                 .Items.Item(ListCnt).SubItems.Add(AucTitle)
-                .Items.Item(ListCnt).SubItems.Add(Susupe1)
-                .Items.Item(ListCnt).SubItems.Add(Susupe6)
-                .Items.Item(ListCnt).SubItems.Add(Susupe8)
-                .Items.Item(ListCnt).SubItems.Add(Susupe2)
-                .Items.Item(ListCnt).SubItems.Add(Susupe7)
-                .Items.Item(ListCnt).SubItems.Add(Susupe3)
-                .Items.Item(ListCnt).SubItems.Add(Tobira2)
+                .Items.Item(ListCnt).SubItems.Add(NowPrice)
+                .Items.Item(ListCnt).SubItems.Add(BidUnit)
+                .Items.Item(ListCnt).SubItems.Add(StartPrice)
+                .Items.Item(ListCnt).SubItems.Add(RestTime)
+                .Items.Item(ListCnt).SubItems.Add(BidCount)
+                .Items.Item(ListCnt).SubItems.Add(TopBidder)
+                .Items.Item(ListCnt).SubItems.Add(EasyPay)
                 .Items.Item(ListCnt).SubItems.Add(StartDate)
                 .Items.Item(ListCnt).SubItems.Add(EndDate)
-                .Items.Item(ListCnt).SubItems.Add(Susupe5)
-                .Items.Item(ListCnt).SubItems.Add(Susupe4 & "(" & Tobira1 & ")")
+                .Items.Item(ListCnt).SubItems.Add(Quantity)
+                .Items.Item(ListCnt).SubItems.Add(SellerID & "(" & SellerRating & ")")
                 .Items.Item(ListCnt).SubItems.Add(Chiiki)
                 .Items.Item(ListCnt).SubItems.Add(HyoukaSeigen)
                 .Items.Item(ListCnt).SubItems.Add(strURL)
@@ -577,15 +575,14 @@ AucIDMatch:
 
         On Error Resume Next
 
-        Dim PicCountReset As Boolean
+        Dim ReverseColorFlg As Boolean
         Dim BufLine As String
         Dim FileNum As Integer
-        Dim SyosaiNum As Integer
         Dim StartsPos As Integer
 
-        Dim HANBETU_STRING As String
+        Dim THUMBNAIL_STRING As String
 
-        Dim DoumeiHantei As String
+        Dim ItemURL As String
 
         Dim LogKen As String
         Dim LogSyo As String
@@ -598,23 +595,21 @@ AucIDMatch:
             LogSyo = "LogSyo_J_Data"
         End If
 
-        PicCountReset = True
+        ReverseColorFlg = True
         FileNum = FreeFile()
-        SyosaiNum = FreeFile()
         StartsPos = 0
         ProgressBar2.Maximum = GlobalSyouhinCnt
         ProgressBar2.Value = StartsPos
         ToolStripLabel8.Text = "[" & SyohinCnt & "]件中[" & 1 & "]件目 取得中"
 
-        Dim JapanTime As String
-        Dim JapanSize As String
+        Dim RestTime As String
+        Dim NowPrice As String
 
         Dim AucID As String
         Dim AucTitle As String
         Dim SellerID As String
-        Dim SyouhinCntNum As Integer
         Dim ListCnt As Integer
-        Dim Tekkai As String
+        Dim BidCount As String
 
         Dim ImgURL As String
 
@@ -626,7 +621,7 @@ AucIDMatch:
         While EOF(3) = False
 
             BufLine = LineInput(3)
-            DoumeiHantei = BufLine
+            ItemURL = BufLine
 
 
             If CateLoadCancelFlg = False Then
@@ -638,12 +633,11 @@ AucIDMatch:
             AucTitle = ""
             SellerID = ""
             AucID = ""
-            SyouhinCntNum = 0
-            JapanSize = ""
-            JapanTime = ""
-            Tekkai = ""
+            NowPrice = ""
+            RestTime = ""
+            BidCount = ""
             ImgURL = ""
-            HANBETU_STRING = ""
+            THUMBNAIL_STRING = ""
 
             '/////////一覧ページロード
             FileOpen(FileNum, INETFILEPATH & LogKen & ".dat", OpenMode.Input)
@@ -651,13 +645,13 @@ AucIDMatch:
 
                 BufLine = LineInput(FileNum)
 
-                If InStr(BufLine, DoumeiHantei) > 0 And InStr(BufLine, "<td ALIGN=") > 0 Then
+                If InStr(BufLine, ItemURL) > 0 And InStr(BufLine, "<td ALIGN=") > 0 Then
 
 
                     While BufLine <> "</tr>" And EOF(FileNum) = False
 
-                        AucID = Trim(Mid(DoumeiHantei, InStr(DoumeiHantei, "/auction/") + 9))
-                        If InStr(BufLine, DoumeiHantei) > 0 Then
+                        AucID = Trim(Mid(ItemURL, InStr(ItemURL, "/auction/") + 9))
+                        If InStr(BufLine, ItemURL) > 0 Then
                             AucTitle = Mid(BufLine, InStr(BufLine, AucID))
                             AucTitle = Mid(AucTitle, InStr(AucTitle, ">") + 1)
                             AucTitle = Mid(AucTitle, 1, InStr(AucTitle, "<") - 1)
@@ -666,40 +660,40 @@ AucIDMatch:
 
                         '入札件数
                         If InStr(BufLine, "<td ALIGN=""center"" nowrap>") > 0 Then
-                            Tekkai = Mid(BufLine, InStr(BufLine, ">") + 1)
-                            If Mid(Tekkai, 1, 1) = "-" Then
-                                Tekkai = "0"
+                            BidCount = Mid(BufLine, InStr(BufLine, ">") + 1)
+                            If Mid(BidCount, 1, 1) = "-" Then
+                                BidCount = "0"
                             Else
-                                Tekkai = Mid(Tekkai, InStr(Tekkai, "<b>") + 3)
-                                Tekkai = Mid(Tekkai, InStr(Tekkai, ">") + 1)
-                                Tekkai = Mid(Tekkai, 1, InStr(Tekkai, "<") - 1)
+                                BidCount = Mid(BidCount, InStr(BidCount, "<b>") + 3)
+                                BidCount = Mid(BidCount, InStr(BidCount, ">") + 1)
+                                BidCount = Mid(BidCount, 1, InStr(BidCount, "<") - 1)
                             End If
                         End If
 
 
                         '価格
                         If InStr(BufLine, "円</") > 0 Then
-                            JapanSize = Mid(BufLine, InStr(BufLine, "<b>") + 3)
-                            JapanSize = Trim(Mid(JapanSize, 1, InStr(JapanSize, "円") - 1))
+                            NowPrice = Mid(BufLine, InStr(BufLine, "<b>") + 3)
+                            NowPrice = Trim(Mid(NowPrice, 1, InStr(NowPrice, "円") - 1))
                         End If
 
                         '残り時間
                         If InStr(BufLine, "日</") > 0 Then
-                            JapanTime = Mid(BufLine, InStr(BufLine, "日") - 4)
-                            JapanTime = Mid(JapanTime, InStr(JapanTime, ">") + 1)
-                            JapanTime = Trim(Mid(JapanTime, 1, InStr(JapanTime, "日")))
+                            RestTime = Mid(BufLine, InStr(BufLine, "日") - 4)
+                            RestTime = Mid(RestTime, InStr(RestTime, ">") + 1)
+                            RestTime = Trim(Mid(RestTime, 1, InStr(RestTime, "日")))
                         End If
 
                         If InStr(BufLine, "時間</") > 0 Then
-                            JapanTime = Mid(BufLine, InStr(BufLine, "時間") - 5)
-                            JapanTime = Mid(JapanTime, InStr(JapanTime, ">") + 1)
-                            JapanTime = Trim(Mid(JapanTime, 1, InStr(JapanTime, "時間") + 1))
+                            RestTime = Mid(BufLine, InStr(BufLine, "時間") - 5)
+                            RestTime = Mid(RestTime, InStr(RestTime, ">") + 1)
+                            RestTime = Trim(Mid(RestTime, 1, InStr(RestTime, "時間") + 1))
                         End If
 
                         If InStr(BufLine, "分</") > 0 Then
-                            JapanTime = Mid(BufLine, InStr(BufLine, "分") - 4)
-                            JapanTime = Mid(JapanTime, InStr(JapanTime, ">") + 1)
-                            JapanTime = Trim(Mid(JapanTime, 1, InStr(JapanTime, "分")))
+                            RestTime = Mid(BufLine, InStr(BufLine, "分") - 4)
+                            RestTime = Mid(RestTime, InStr(RestTime, ">") + 1)
+                            RestTime = Trim(Mid(RestTime, 1, InStr(RestTime, "分")))
                         End If
 
                         BufLine = LineInput(FileNum)
@@ -724,13 +718,13 @@ AucIDMatch:
                     ListCnt = GodHand_A.ListView1.Items.Count()
 
                     If ImgURL <> "" Then
-                        HANBETU_STRING = ""
-                        HANBETU_STRING = "<a href=" & DoumeiHantei
-                        HANBETU_STRING = HANBETU_STRING & " target=""_blank"" title=""価格:\" & JapanSize
-                        HANBETU_STRING = HANBETU_STRING & "　入札:" & Tekkai & "件　残り:" & JapanTime & """>"
-                        HANBETU_STRING = HANBETU_STRING & "<img src=" & ImgURL & " WIDTH=130 HEIGHT=120 BORDER=0></a>"
+                        THUMBNAIL_STRING = ""
+                        THUMBNAIL_STRING = "<a href=" & ItemURL
+                        THUMBNAIL_STRING = THUMBNAIL_STRING & " target=""_blank"" title=""価格:\" & NowPrice
+                        THUMBNAIL_STRING = THUMBNAIL_STRING & "　入札:" & BidCount & "件　残り:" & RestTime & """>"
+                        THUMBNAIL_STRING = THUMBNAIL_STRING & "<img src=" & ImgURL & " WIDTH=130 HEIGHT=120 BORDER=0></a>"
 
-                        PrintLine(4, HANBETU_STRING)
+                        PrintLine(4, THUMBNAIL_STRING)
                     End If
 
                     With GodHand_A.ListView1
@@ -738,7 +732,7 @@ AucIDMatch:
                         .Items.Add("", 0)
 
                         If DrowGrdRevers = "1" Then ' リバースする時
-                            If PicCountReset = True Then
+                            If ReverseColorFlg = True Then
                                 RGBCutData = Trim(ListReversColRGB)
                                 RGBColorR = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
                                 RGBCutData = Mid(RGBCutData, InStr(RGBCutData, ",") + 1)
@@ -747,7 +741,7 @@ AucIDMatch:
                                 RGBColorB = Trim(RGBCutData)
                                 .Items.Item(ListCnt).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
                                 RGBCutData = ""
-                                PicCountReset = False
+                                ReverseColorFlg = False
                             Else
                                 RGBCutData = Trim(ListBackColorRGB)
                                 RGBColorR = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
@@ -757,17 +751,17 @@ AucIDMatch:
                                 RGBColorB = Trim(RGBCutData)
                                 .Items.Item(ListCnt).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
                                 RGBCutData = ""
-                                PicCountReset = True
+                                ReverseColorFlg = True
                             End If
                         End If
 
                         .Items.Item(ListCnt).SubItems.Add(AucID)
                         .Items.Item(ListCnt).SubItems.Add(AucTitle)
-                        .Items.Item(ListCnt).SubItems.Add(JapanSize)
+                        .Items.Item(ListCnt).SubItems.Add(NowPrice)
                         .Items.Item(ListCnt).SubItems.Add("")
                         .Items.Item(ListCnt).SubItems.Add("")
-                        .Items.Item(ListCnt).SubItems.Add(JapanTime)
-                        .Items.Item(ListCnt).SubItems.Add(Tekkai)
+                        .Items.Item(ListCnt).SubItems.Add(RestTime)
+                        .Items.Item(ListCnt).SubItems.Add(BidCount)
                         .Items.Item(ListCnt).SubItems.Add("")
                         .Items.Item(ListCnt).SubItems.Add("")
                         .Items.Item(ListCnt).SubItems.Add("")
@@ -776,7 +770,7 @@ AucIDMatch:
                         .Items.Item(ListCnt).SubItems.Add(SellerID)
                         .Items.Item(ListCnt).SubItems.Add("")
                         .Items.Item(ListCnt).SubItems.Add(ImgURL)
-                        .Items.Item(ListCnt).SubItems.Add(DoumeiHantei)
+                        .Items.Item(ListCnt).SubItems.Add(ItemURL)
 
                         My.Application.DoEvents()
 
@@ -861,15 +855,10 @@ AucIDMatch:
 
 
     Private Sub ItemPicDownloadProc(ByVal DownURL As String, ByVal jpgName As String)
-        Dim FileDLrl As String
-        Dim SaveFile As String
         Dim uri As Uri
         Dim downloadClient As System.Net.WebClient = Nothing
 
-        FileDLrl = DownURL
-
-        SaveFile = jpgName
-        uri = New Uri(FileDLrl)
+        uri = New Uri(DownURL)
 
         If downloadClient Is Nothing Then
             downloadClient = New System.Net.WebClient()
@@ -877,7 +866,7 @@ AucIDMatch:
             AddHandler downloadClient.DownloadFileCompleted, AddressOf downloadClient_DownloadFileCompleted
         End If
 
-        downloadClient.DownloadFileAsync(uri, SaveFile)
+        downloadClient.DownloadFileAsync(uri, jpgName)
 
     End Sub
 
@@ -917,14 +906,14 @@ AucIDMatch:
 
         g.FillRectangle(New SolidBrush(Color.White), 0, 0, w, h)
 
-        Dim vRatio As Double = CDbl(w) / CDbl(image.Width)
+        Dim wRatio As Double = CDbl(w) / CDbl(image.Width)
         Dim hRatio As Double = CDbl(h) / CDbl(image.Height)
-        Dim Ratio As Double = Math.Min(vRatio, hRatio)
+        Dim Ratio As Double = Math.Min(wRatio, hRatio)
 
-        Dim width2 As Integer = CInt(image.Width * Ratio)
+        Dim width As Integer = CInt(image.Width * Ratio)
         Dim height As Integer = CInt(image.Height * Ratio)
 
-        g.DrawImage(image, (w - width2) \ 2, (h - height) \ 2, width2, height)
+        g.DrawImage(image, (w - width) \ 2, (h - height) \ 2, width, height)
         g.Dispose()
 
         Return canvas
@@ -946,10 +935,10 @@ AucIDMatch:
         Dim r As Integer
 
 
-        Dim TitleURL As String
+        Dim SiteURL As String
         Dim ShouhinCount As Integer
-        Dim NextPageStart As String
-        Dim NextPageEnd As String
+        Dim AllPages As String
+        Dim NextPagePath As String
         Dim objEncode As System.Text.Encoding
         Dim objStreamReader As System.IO.StreamReader
         Dim objStream As System.IO.Stream
@@ -1029,8 +1018,8 @@ AucIDMatch:
         GlobalNextURL = ""
         ShouhinCount = 0
 
-        NextPageStart = CStr(0)
-        NextPageEnd = ""
+        AllPages = "0"
+        NextPagePath = ""
 
         FileOpen(2, INETFILEPATH & LogKen & "_Load.dat", OpenMode.Output)
 
@@ -1062,17 +1051,17 @@ AucIDMatch:
 
             'ページング数
             If InStr(ITEM_LIST_TEXT, "ページ目を表示") > 0 Then
-                NextPageStart = Mid(ITEM_LIST_TEXT, InStr(ITEM_LIST_TEXT, "<small><b>") + 10)
-                NextPageStart = Mid(NextPageStart, 1, InStr(NextPageStart, "</b>") - 1)
+                AllPages = Mid(ITEM_LIST_TEXT, InStr(ITEM_LIST_TEXT, "<small><b>") + 10)
+                AllPages = Mid(AllPages, 1, InStr(AllPages, "</b>") - 1)
             End If
 
             '次ページのURL
             If InStr(ITEM_LIST_TEXT, "次の25件") > 0 Or (InStr(ITEM_LIST_TEXT, "/search?") > 0 And InStr(ITEM_LIST_TEXT, "&apg=") > 0) Then
 
                 If InStr(ITEM_LIST_TEXT, "<a href=") > 0 Then
-                    NextPageEnd = Mid(ITEM_LIST_TEXT, InStr(ITEM_LIST_TEXT, "<a href=") + 9)
+                    NextPagePath = Mid(ITEM_LIST_TEXT, InStr(ITEM_LIST_TEXT, "<a href=") + 9)
 
-                    NextPageEnd = Mid(NextPageEnd, 1, InStr(NextPageEnd, ">") - 2)
+                    NextPagePath = Mid(NextPagePath, 1, InStr(NextPagePath, ">") - 2)
                 End If
 
 
@@ -1094,18 +1083,18 @@ AucIDMatch:
         FileClose(2)
 
 
-        If Val(NextPageStart) > 1 Then
+        If Val(AllPages) > 1 Then
             If InStr(GlobalKensakuURL, "/jp/") > 0 Then
-                TitleURL = Mid(GlobalKensakuURL, 1, InStr(GlobalKensakuURL, "/jp/") - 1)
+                SiteURL = Mid(GlobalKensakuURL, 1, InStr(GlobalKensakuURL, "/jp/") - 1)
             Else
-                TitleURL = Mid(GlobalKensakuURL, 1, InStr(GlobalKensakuURL, ".jp/") + 2)
+                SiteURL = Mid(GlobalKensakuURL, 1, InStr(GlobalKensakuURL, ".jp/") + 2)
             End If
-            GlobalAllPages = NextPageStart
-            GlobalNextURL = TitleURL & NextPageEnd
+            GlobalAllPages = AllPages
+            GlobalNextURL = SiteURL & NextPagePath
             GlobalSyouhinCnt = ShouhinCount
 
         Else
-            GlobalAllPages = NextPageStart
+            GlobalAllPages = AllPages
             GlobalNextURL = ""
             GlobalSyouhinCnt = ShouhinCount
         End If
@@ -1173,9 +1162,7 @@ AucIDMatch:
         For iii = 0 To files.Length - 1
 
             On Error Resume Next
-            Dim dddd As String
-            dddd = INETFILEPATH & "*.jpg"
-            Kill(dddd)
+            Kill(INETFILEPATH & "*.jpg")
 
             Exit Sub
         Next
@@ -1411,7 +1398,7 @@ AucIDMatch:
     Private Sub ChangesListPictures()
         Dim listview_cnt As Integer
         Dim JpgFileName As String
-        Dim TokutyouCnt As Integer
+        Dim RetryCnt As Integer
         Dim ItemName As String = ""
         Dim localinetfilestr As String
         Dim width As Integer
@@ -1420,7 +1407,7 @@ AucIDMatch:
         Dim canvas As Image
 
         JpgFileName = ""
-        TokutyouCnt = 0
+        RetryCnt = 0
         PictureCnt = 0
         On Error Resume Next
         GodHand_A.ListView1.Items(0).Selected = True
@@ -1460,25 +1447,25 @@ AucIDMatch:
 
             GodHand_B.Text = "画像展開中[" & JpgFileName & ".jpg]"
 
-            TokutyouCnt = 0
+            RetryCnt = 0
             Do
                 img = Image.FromFile(Path.Combine(localinetfilestr, JpgFileName & ".jpg"))
                 canvas = createThumbnail(img, width, height)
                 img.Dispose()
                 If Err.Number <> 0 Then
                     Err.Clear()
-                    TokutyouCnt += 1
-                    If TokutyouCnt < 20 Then
+                    RetryCnt += 1
+                    If RetryCnt < 20 Then
                         System.Threading.Thread.Sleep(100)
                     End If
-                    If TokutyouCnt = 20 Then
+                    If RetryCnt = 20 Then
                         JpgFileName = "None"
                         If Not System.IO.File.Exists(INETFILEPATH & "None.jpg") Then
                             FileCopy(INETRIREKI & "dat\None.jpg", INETFILEPATH & "None.jpg")
                         End If
                     End If
-                    If TokutyouCnt > 20 Then
-                        GoTo AllTokutyou
+                    If RetryCnt > 20 Then
+                        GoTo RetryOver
                     End If
                     JpgFileName = "None"
                 Else
@@ -1500,7 +1487,7 @@ AucIDMatch:
 
         Next listview_cnt
 
-AllTokutyou:
+RetryOver:
         GodHand_A.ListView1.EndUpdate()
 
 
@@ -1545,8 +1532,8 @@ AllTokutyou:
 
     Private Sub SetListViewColor()
         Dim i As Integer
-        Dim FlgCloce As Boolean
-        FlgCloce = True
+        Dim ReverseColorFlg As Boolean
+        ReverseColorFlg = True
 
         If GodHand_A.ListView1.Items.Count = 0 Then
             Exit Sub
@@ -1555,7 +1542,7 @@ AllTokutyou:
         With GodHand_A.ListView1
             If DrowGrdRevers = "1" Then ' リバースする時
                 For i = 0 To GodHand_A.ListView1.Items.Count - 1
-                    If FlgCloce Then
+                    If ReverseColorFlg Then
                         RGBCutData = Trim(ListReversColRGB)
                         RGBColorR = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
                         RGBCutData = Mid(RGBCutData, InStr(RGBCutData, ",") + 1)
@@ -1564,7 +1551,7 @@ AllTokutyou:
                         RGBColorB = Trim(RGBCutData)
                         GodHand_A.ListView1.Items(i).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
                         RGBCutData = ""
-                        FlgCloce = False
+                        ReverseColorFlg = False
                     Else
                         RGBCutData = Trim(ListBackColorRGB)
                         RGBColorR = Mid(RGBCutData, 1, InStr(RGBCutData, ",") - 1)
@@ -1574,7 +1561,7 @@ AllTokutyou:
                         RGBColorB = Trim(RGBCutData)
                         GodHand_A.ListView1.Items(i).BackColor = Color.FromArgb(Val(RGBColorR), Val(RGBColorG), Val(RGBColorB))
                         RGBCutData = ""
-                        FlgCloce = True
+                        ReverseColorFlg = True
 
                     End If
                 Next
