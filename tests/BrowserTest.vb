@@ -1,5 +1,6 @@
-' J20, J22, J23, J27, J30: the tabs' browsers, driven through the program's handlers, with the
-' renderer stand-in (mono-webkit) loading the pages from the site stand-in.
+' The tabs' browsers (open items, browse, tabs, log in, help and buy pages), driven through the
+' program's handlers, with the renderer stand-in (mono-webkit) loading the pages from the site
+' stand-in.
 Public Class BrowserTest
     Private Const Item1 As String = "http://page.auctions.yahoo.co.jp/jp/auction/x100000001"
     Private Const Item2 As String = "http://page.auctions.yahoo.co.jp/jp/auction/x100000002"
@@ -41,7 +42,7 @@ Public Class BrowserTest
     End Sub
 
     <Fact>
-    Public Sub J20RowsOpenInTheTabAndInNewTabs()
+    Public Sub RowsOpenInTheTabAndInNewTabs()
         Dim main As GodHand_A = MainWindow.Open()
         Loaded(main)
         Dim rows As ListViewItem() = Ui.Get(Function() {Item1, Item2}.Select(Function(u)
@@ -75,7 +76,7 @@ Public Class BrowserTest
     End Sub
 
     <Fact>
-    Public Sub J22BrowseAndTheAddressHistory()
+    Public Sub BrowseAndTheAddressHistory()
         Dim main As GodHand_A = MainWindow.Open()
         Dim career As String = GodHand_A.GetAppPath() & "/system/Career.dat"
         Dim first As String = Loaded(main)(0)
@@ -102,7 +103,7 @@ Public Class BrowserTest
     End Sub
 
     <Fact>
-    Public Sub J23TabsOpenMoveAndClose()
+    Public Sub TabsOpenMoveAndClose()
         Dim main As GodHand_A = MainWindow.Open()
         Loaded(main)
         OneTab(main)
@@ -162,7 +163,7 @@ Public Class BrowserTest
     End Function
 
     <Fact>
-    Public Sub J27LogInAndTheAccountPages()
+    Public Sub LogInAndTheAccountPages()
         Dim main As GodHand_A = MainWindow.Open()
         Loaded(main)
         Dim ids As String = File.ReadAllText(GodHand_A.GetAppPath() & "/system/ActID.dat")
@@ -185,7 +186,7 @@ Public Class BrowserTest
     End Sub
 
     <Fact>
-    Public Sub J30HelpAndBuyPages()
+    Public Sub HelpAndBuyPages()
         Dim main As GodHand_A = MainWindow.Open()
         Loaded(main)
         Click(main.製品版の購入BToolStripMenuItem)

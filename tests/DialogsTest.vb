@@ -1,4 +1,4 @@
-' J31 (shortcut reference) and J33 (licence check) on the shared main window.
+' The shortcut reference and the licence check on the shared main window.
 Public Class DialogsTest
 
     <Fact>

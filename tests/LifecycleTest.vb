@@ -1,5 +1,6 @@
-' J2 and J3: the built program started as the start command starts it (mono, the test's
-' environment), each copy in a folder and work folder of its own, driven through X by xdotool.
+' A second copy refused, and exit: the built program started as the start command starts it (mono,
+' the test's environment), each copy in a folder and work folder of its own, driven through X by
+' xdotool.
 Public Class LifecycleTest
     Implements IDisposable
 

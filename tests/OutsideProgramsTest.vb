@@ -1,5 +1,6 @@
-' J21 (DefaultBrowser not "1"), J24, J29: the jobs that hand work to outside programs, here the stand-ins in stubs/,
-' which leave their records in this run's temp folder.
+' An outside browser (DefaultBrowser not "1"), internet options and the desktop shortcut: the jobs
+' that hand work to outside programs, here the stand-ins in stubs/, which leave their records in
+' this run's temp folder.
 Public Class OutsideProgramsTest
     Private Shared ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "outside")
 
@@ -46,13 +47,13 @@ Public Class OutsideProgramsTest
     End Sub
 
     <Fact>
-    Public Sub J21InternetExplorerOpensTheUrl()
+    Public Sub InternetExplorerOpensTheUrl()
         OpenRow("0", "http://page.auctions.yahoo.co.jp/jp/auction/j21ie")
         AssertRecorded("xdg-open.log", "http://page.auctions.yahoo.co.jp/jp/auction/j21ie")
     End Sub
 
     <Fact>
-    Public Sub J24InternetOptions()
+    Public Sub InternetOptions()
         Dim main As GodHand_A = MainWindow.Open()
         ClearRecord("rundll32.log")
         Ui.Run(Sub() main.オプションOToolStripMenuItem.PerformClick())
@@ -60,7 +61,7 @@ Public Class OutsideProgramsTest
     End Sub
 
     <Fact>
-    Public Sub J29DesktopShortcut()
+    Public Sub DesktopShortcut()
         Dim main As GodHand_A = MainWindow.Open()
         Dim desktop As String = Path.Combine(dir, "Desktop")
         If Directory.Exists(desktop) Then Directory.Delete(desktop, True)

@@ -1,4 +1,4 @@
-' J10 (search with conditions, GodHand_K2) and J11 (search from the history, GodHand_K3).
+' Search with conditions (GodHand_K2) and search from the history (GodHand_K3).
 Public Class SearchDialogsTest
     Private Shared ReadOnly Bihin() As String = {"x100000001", "x100000006", "x100000013", "x100000020"}
     Private Shared ReadOnly LogFile As String = Path.Combine(GodHand_A.GetAppPath(), "system", "SerchLog.dat")
@@ -67,7 +67,7 @@ Public Class SearchDialogsTest
     End Function
 
     <Fact>
-    Public Sub J10_KeywordSearchFillsTheListAndIsLogged()
+    Public Sub KeywordSearchFillsTheListAndIsLogged()
         Dim main As GodHand_A = SelectDesktop()
         File.WriteAllText(LogFile, "")
         Ui.Run(Sub() main.ListView1.Items.Clear())
@@ -84,7 +84,7 @@ Public Class SearchDialogsTest
 
     ' Browser: the site's own result page (Preview.html) and a seller search open in the current tab.
     <Fact>
-    Public Sub J10_SitePageAndSellerSearchOpenInTheTab()
+    Public Sub SitePageAndSellerSearchOpenInTheTab()
         Dim main As GodHand_A = SelectDesktop()
         Dim preview As String = Path.Combine(Path.GetTempPath(), "GodHand.NET", "Preview.html")
         File.Delete(preview)
@@ -116,7 +116,7 @@ Public Class SearchDialogsTest
     End Sub
 
     <Fact>
-    Public Sub J11_HistoryRerunsOrChangesASearch()
+    Public Sub HistoryRerunsOrChangesASearch()
         Dim main As GodHand_A = SelectDesktop()
         Search(main, "美品")
         Ui.Run(Sub() main.ListView1.Items.Clear())

@@ -1,4 +1,4 @@
-' J28: ツール > システム設定 (GodHand_S) writes Secure.ini on apply, and the main window applies it.
+' ツール > システム設定 (GodHand_S) writes Secure.ini on apply, and the main window applies it.
 Public Class SettingsTest
     <Fact>
     Public Sub ApplyWritesSecureIniAndTheMainWindowAppliesIt()

@@ -1,4 +1,5 @@
-' J6, J9, J12, J13: the tree and the item list fill from the site stand-in, started as a user starts them.
+' Subcategories, all items of a category, search mode and order, and cancel: the tree and the item
+' list fill from the site stand-in, started as a user starts them.
 Public Class SiteJobsTest
 
     ' Double-clicks each node of the path below the root in turn, as the mouse does, and leaves
@@ -84,14 +85,14 @@ Public Class SiteJobsTest
         Assert.Contains("%$|コンピュータ\パソコン\デスクトップ%$|none%$|http://auctions.yahoo.co.jp/jp/23110-category.html", File.ReadAllText(sys & "SerchLog.dat"))
     End Sub
 
-    ' J17: リストデータの保存 to a file chosen in the save dialog; a price such as "15,000" stays one field.
+    ' リストデータの保存 to a file chosen in the save dialog; a price such as "15,000" stays one field.
     <Fact>
     Public Sub SavedListKeepsEachCellInItsColumn()
         Dim main As GodHand_A = MainWindow.Open()
         Click(main.標準検索HToolStripMenuItem)
         Pick(main, "コンピュータ", "パソコン", "デスクトップ")
         FetchAll(main)
-        Dim csv As String = Path.Combine(Path.GetTempPath(), "J17-" & Guid.NewGuid().ToString("N") & ".csv")
+        Dim csv As String = Path.Combine(Path.GetTempPath(), "list-" & Guid.NewGuid().ToString("N") & ".csv")
         Ui.WhenOpen("DialogForm", Sub(f)
                                       f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = csv
                                       CType(f.AcceptButton, Button).PerformClick()

@@ -1,4 +1,4 @@
-' J1: the main window, started as the program starts it, shows the site's categories.
+' The main window, started as the program starts it, shows the site's categories.
 Public Class StartTest
     <Fact>
     Public Sub MainWindowShowsTheSiteCategories()
