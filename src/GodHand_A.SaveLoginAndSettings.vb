@@ -386,10 +386,8 @@ Partial Public Class GodHand_A
         ListDispCheckChgColorAndText()
     End Sub
     Private Sub MyWebBrowser_ProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs)
-        ' Maximum is set before Value so the new value is checked against the new range. The
-        ' browser reports -1 when a load completes, so the value is kept within the bar's range.
-        ToolStripProgressBar1.Maximum = e.MaximumProgress
-        ToolStripProgressBar1.Value = Math.Min(Math.Max(e.CurrentProgress, ToolStripProgressBar1.Minimum), ToolStripProgressBar1.Maximum)
+        ' The tabs' browsers show their progress on the same bar as WebBrowser2.
+        WebBrowser2_ProgressChanged(sender, e)
     End Sub
 #End Region
 

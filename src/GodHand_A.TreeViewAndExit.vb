@@ -234,7 +234,9 @@ Partial Public Class GodHand_A
     End Sub
 
     Private Sub WebBrowser2_ProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles WebBrowser2.ProgressChanged
-        ' Both values pass through CInt from Long, and Value is kept between Minimum and Maximum.
+        ' Both values pass through CInt from Long. Maximum is set before Value so the new value is
+        ' checked against the new range. The browser reports -1 when a load completes, so the value
+        ' is kept within the bar's range.
         ToolStripProgressBar1.Maximum = CInt(e.MaximumProgress)
         ToolStripProgressBar1.Value = Math.Min(Math.Max(CInt(e.CurrentProgress), ToolStripProgressBar1.Minimum), ToolStripProgressBar1.Maximum)
     End Sub

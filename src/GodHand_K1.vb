@@ -1407,7 +1407,6 @@ AucIDMatch:
         Dim canvas As Image
 
         JpgFileName = ""
-        RetryCnt = 0
         PictureCnt = 0
         On Error Resume Next
         GodHand_A.ListView1.Items(0).Selected = True
