@@ -136,9 +136,9 @@ Namespace Mono.WebKit
             Reload(ReloadOption.Full)
         End Sub
         ' Mono's WebBrowser reloads (its Refresh, ReloadOption.Proxy) whenever its form is enabled or
-        ' disabled: the page is shown again from the cache, as only ReloadOption.Full fetches it
-        ' anew, and a reload asked for while another page is on its way, which would drop that page,
-        ' is left out.
+        ' disabled, as a repaint: only ReloadOption.Full fetches the page anew, with its load events;
+        ' any other option makes the page on show ready again and raises none. A reload asked for
+        ' while another page is on its way, which would drop that page, is left out.
         Public Sub Reload(ByVal opt As ReloadOption) Implements INavigation.Reload
             If Not waiting AndAlso index >= 0 Then Open(history(index), Nothing, False, opt <> ReloadOption.Full)
         End Sub
@@ -184,10 +184,14 @@ Namespace Mono.WebKit
         Private Sub Show(ByVal url As String, ByVal body As Byte(), ByVal isNew As Boolean, ByVal cached As Boolean, ByVal mine As Integer)
             If mine <> asked Then Return
             waiting = False
+            If cached Then
+                MakeReady()
+                Return
+            End If
             Dim started As New LoadStartedEventArgs(url, "")
             RaiseEvent LoadStarted(Me, started)
             If started.Cancel Then Return
-            Dim page As Document = If(cached, current, Fetch(url, body))
+            Dim page As Document = Fetch(url, body)
             ' A new page goes into the history; the page shown again (as a reload) takes its place.
             If isNew AndAlso (index < 0 OrElse history(index) <> page.Url) Then
                 history.RemoveRange(index + 1, history.Count - index - 1)
@@ -199,15 +203,19 @@ Namespace Mono.WebKit
             current = page
             RaiseEvent LoadCommited(Me, New LoadCommitedEventArgs(page.Url))
             RaiseEvent ProgressChanged(Me, New ProgressChangedEventArgs(page.Size, page.Size))
+            MakeReady()
+            RaiseEvent LoadFinished(Me, New LoadFinishedEventArgs(page.Url))
+        End Sub
+
+        ' Mono's WebBrowser makes its HtmlDocument only when its Document is read, and its
+        ' DocumentTitle is empty until then: the page's document is made ready for it, as a
+        ' browser's is when the load finishes.
+        Private Sub MakeReady()
             If LoadFinishedEvent Is Nothing Then Return
-            ' Mono's WebBrowser makes its HtmlDocument only when its Document is read, and its
-            ' DocumentTitle is empty until then: the page's document is made ready for it first, as
-            ' a browser's is when the load finishes.
             For Each control As Windows.Forms.WebBrowser In LoadFinishedEvent.GetInvocationList().Select(Function(h) h.Target)
                 DocumentReady.SetValue(control, True)
                 Dim made As Windows.Forms.HtmlDocument = control.Document
             Next
-            RaiseEvent LoadFinished(Me, New LoadFinishedEventArgs(page.Url))
         End Sub
 
         ' The page at url: http through the proxy with the browser's cookies, redirects followed, or
