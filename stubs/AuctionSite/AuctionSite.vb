@@ -291,15 +291,21 @@ Module AuctionSite
             If(x.Limit, "<P>入札者評価制限あり</P>" & vbLf, ""))
     End Function
 
+    ' Pango, which libgdiplus draws text with, aborts the process when two threads draw at once:
+    ' the pictures are drawn one at a time.
+    ReadOnly Drawing As New Object
+
     ' A 300x225 picture coloured by the ID, with a bar for the bids and the ID and price as text.
     Function Jpeg(x As Item) As Byte()
         Dim n = CLng(Val(x.Id.Substring(1)))
-        Using b As New Bitmap(300, 225), g = Graphics.FromImage(b), f As New Font(FontFamily.GenericSansSerif, 20), ms As New MemoryStream
-            g.Clear(Color.FromArgb(CInt(n * 67 Mod 200) + 40, CInt(n * 131 Mod 200) + 40, CInt(n * 199 Mod 200) + 40))
-            g.FillRectangle(Brushes.White, 20, 20, Math.Min(260, 20 + x.Bids * 8), 30)
-            g.DrawString(x.Id & vbLf & Yen(x.Price) & " yen", f, Brushes.Black, 20, 90)
-            b.Save(ms, Imaging.ImageFormat.Jpeg)
-            Return ms.ToArray()
-        End Using
+        SyncLock Drawing
+            Using b As New Bitmap(300, 225), g = Graphics.FromImage(b), f As New Font(FontFamily.GenericSansSerif, 20), ms As New MemoryStream
+                g.Clear(Color.FromArgb(CInt(n * 67 Mod 200) + 40, CInt(n * 131 Mod 200) + 40, CInt(n * 199 Mod 200) + 40))
+                g.FillRectangle(Brushes.White, 20, 20, Math.Min(260, 20 + x.Bids * 8), 30)
+                g.DrawString(x.Id & vbLf & Yen(x.Price) & " yen", f, Brushes.Black, 20, 90)
+                b.Save(ms, Imaging.ImageFormat.Jpeg)
+                Return ms.ToArray()
+            End Using
+        End SyncLock
     End Function
 End Module
